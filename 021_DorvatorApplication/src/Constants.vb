@@ -1,0 +1,7 @@
+Class Constants
+    Public ReadOnly Property RootNamespace() As String
+        Get
+            Return "DorvaTor.Application"
+        End Get
+    End Property
+End Class

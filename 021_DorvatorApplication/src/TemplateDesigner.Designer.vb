@@ -1,0 +1,64 @@
+Partial Public Class TemplateDesigner
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents lblName As System.Windows.Forms.Label
+    Friend WithEvents lblNameDesc As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblHelp2 As System.Windows.Forms.Label
+    Friend WithEvents lblIcons As System.Windows.Forms.Label
+    Friend WithEvents butApply As System.Windows.Forms.Button
+    Friend WithEvents butAdd As System.Windows.Forms.Button
+    Friend WithEvents txtFieldDescription As System.Windows.Forms.TextBox
+    Friend WithEvents txtFieldName As System.Windows.Forms.TextBox
+    Friend WithEvents lblCreated As System.Windows.Forms.Label
+    Friend WithEvents lblFieldDescription As System.Windows.Forms.Label
+    Friend WithEvents lblFieldName As System.Windows.Forms.Label
+    Friend WithEvents butRemove As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents rdoSmallIcons As System.Windows.Forms.RadioButton
+    Friend WithEvents rdoLargeIcons As System.Windows.Forms.RadioButton
+    Friend WithEvents lblHelp3 As System.Windows.Forms.Label
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents txtMaximumChars As System.Windows.Forms.TextBox
+    Friend WithEvents lblMaxNumber As System.Windows.Forms.Label
+    Friend WithEvents txtMinimumChars As System.Windows.Forms.TextBox
+    Friend WithEvents lblMinNumber As System.Windows.Forms.Label
+    Friend WithEvents butAdvanced As System.Windows.Forms.Button
+    Friend WithEvents lblPolicyType As System.Windows.Forms.Label
+    Friend WithEvents cboPolicyType As System.Windows.Forms.ComboBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents lstCreated As System.Windows.Forms.ListView
+    Friend WithEvents clmName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents clmDescription As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lstPasswordFields As System.Windows.Forms.ListView
+    Friend WithEvents clmFieldName As System.Windows.Forms.ColumnHeader
+    Friend WithEvents clmMin As System.Windows.Forms.ColumnHeader
+    Friend WithEvents clmMax As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lblPasswordFields As System.Windows.Forms.Label
+    Friend WithEvents butApplyPolicy As System.Windows.Forms.Button
+    Friend WithEvents clmPolicy As System.Windows.Forms.ColumnHeader
+    Friend WithEvents pbButtonRow As System.Windows.Forms.PictureBox
+
+    Friend WithEvents pbTab4ButtonRow As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTab3ButtonRow As System.Windows.Forms.PictureBox
+    Friend WithEvents pbTab5ButtonRow As System.Windows.Forms.PictureBox
+    Friend WithEvents butTest As System.Windows.Forms.Button
+    Friend WithEvents lblDesigner As System.Windows.Forms.Label
+    Friend WithEvents txtFile As System.Windows.Forms.TextBox
+    Friend WithEvents lblFilename As System.Windows.Forms.Label
+    Friend WithEvents clmFieldType As System.Windows.Forms.ColumnHeader
+    Friend WithEvents cboFieldType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents butClear As System.Windows.Forms.Button
+    Friend WithEvents cboLanguage As System.Windows.Forms.ComboBox
+    Friend WithEvents lblLanguage As System.Windows.Forms.Label
+    Friend WithEvents lblFill As System.Windows.Forms.Label
+    Friend WithEvents pbTab1ButtonRow As System.Windows.Forms.PictureBox
+    Friend WithEvents butApplyNameDesc As System.Windows.Forms.Button
+    Friend WithEvents PasswordControlDesigner As Dorvator.UI.Dialog.Register.PasswordControl
+    Friend WithEvents butDynamicPassword As System.Windows.Forms.Button
+    Friend WithEvents txtLinkMacro As System.Windows.Forms.TextBox
+    Friend WithEvents lblLinkMacro As System.Windows.Forms.Label
+End Class
