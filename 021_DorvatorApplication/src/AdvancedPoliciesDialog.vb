@@ -241,11 +241,11 @@ Partial Public Class AdvancedPolicies
 
         ' The entry is moved to the new character index first. The type and characters that follow
         ' are addressed by that new index.
-        Fields.AlterCharacterIndex(TemplateGUID, SelectedIndex, i, cboChar.SelectedValue)
-        Fields.AlterCharacterPolicyType(TemplateGUID, SelectedIndex, cboChar.SelectedValue, iPolicyType)
+        DataStorage.Fields.AlterCharacterIndex(TemplateGUID, SelectedIndex, i, cboChar.SelectedValue)
+        DataStorage.Fields.AlterCharacterPolicyType(TemplateGUID, SelectedIndex, cboChar.SelectedValue, iPolicyType)
 
-        If (iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersAllow) Or (iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersDeny) Then
-            Fields.AlterCharacterPolicySpecifiedCharacters(TemplateGUID, SelectedIndex, cboChar.SelectedValue, txtCharacters.Text)
+        If (iPolicyType = Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters) Or (iPolicyType = Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters) Then
+            DataStorage.Fields.AlterCharacterPolicySpecifiedCharacters(TemplateGUID, SelectedIndex, cboChar.SelectedValue, txtCharacters.Text)
         End If
 
         RefreshTab1()
@@ -258,10 +258,10 @@ Partial Public Class AdvancedPolicies
 
         iPolicyType = cboPolicyType.SelectedValue
 
-        If (iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersAllow) Or (iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersDeny) Then
-            Fields.AddPolicy(TemplateGUID, SelectedIndex, iPolicyType, cboChar.SelectedValue, txtCharacters.Text)
+        If (iPolicyType = Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters) Or (iPolicyType = Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters) Then
+            DataStorage.Fields.AddPolicy(TemplateGUID, SelectedIndex, iPolicyType, cboChar.SelectedValue, txtCharacters.Text)
         Else
-            Fields.AddPolicy(TemplateGUID, SelectedIndex, iPolicyType, cboChar.SelectedValue)
+            DataStorage.Fields.AddPolicy(TemplateGUID, SelectedIndex, iPolicyType, cboChar.SelectedValue)
         End If
 
         RefreshTab1()
@@ -283,10 +283,10 @@ Partial Public Class AdvancedPolicies
         x = DeletaAllPoliciesDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
 
         If x = Windows.Forms.DialogResult.Yes Then
-            Fields.DeleteAllPolicies(TemplateGUID, SelectedIndex)
+            DataStorage.Fields.DeleteAllPolicies(TemplateGUID, SelectedIndex)
             ' After clearing, the -1 catch-all is reset to NotSpecified. RefreshTab1 then
             ' recreates its entry because the count is zero.
-            Fields.SetCharacterPolicyType(TemplateGUID, SelectedIndex, -1, Field.CharacterPolicyType.NotSpecified)
+            DataStorage.Fields.SetCharacterPolicyType(TemplateGUID, SelectedIndex, -1, Field.CharacterPolicyType.CharacterCanBeAnything)
             RefreshTab1()
         End If
 
@@ -323,17 +323,17 @@ Partial Public Class AdvancedPolicies
         End If
 
         ' Temp Policy Type
-        iPolicyType = Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iCharacter)
+        iPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iCharacter)
 
         ' This relies on the items of cboPolicyType being in the same order as the
         ' CharacterPolicyType values. The same holds where EnableControlsTab1 reads SelectedIndex
         ' as a policy type.
         cboPolicyType.SelectedIndex = iPolicyType
 
-        If iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersAllow Or _
-            iPolicyType = Field.CharacterPolicyType.SpecifiedCharactersDeny Then
+        If iPolicyType = Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters Or _
+            iPolicyType = Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters Then
 
-            txtCharacters.Text = Fields.GetSpecifiedCharactersByCharacterIndex(TemplateGUID, SelectedIndex, iCharacter)
+            txtCharacters.Text = DataStorage.Fields.GetSpecifiedCharactersByCharacterIndex(TemplateGUID, SelectedIndex, iCharacter)
 
         Else
             txtCharacters.Text = ""
@@ -372,7 +372,7 @@ Partial Public Class AdvancedPolicies
                 ' RefreshTab1 rebuilds the list.
                 If intCharacter = -1 Then
                 Else
-                    Fields.DeleteCharacterPolicyByCharacterIndex(TemplateGUID, SelectedIndex, intCharacter)
+                    DataStorage.Fields.DeleteCharacterPolicyByCharacterIndex(TemplateGUID, SelectedIndex, intCharacter)
                 End If
 
             Next
@@ -410,7 +410,7 @@ Partial Public Class AdvancedPolicies
             ' loop.
             For i = 0 To lstWords.SelectedIndices.Count - 1
                 s = lstWords.Items(lstWords.SelectedIndices(i))
-                Fields.DeleteIllegalWord(TemplateGUID, SelectedIndex, s)
+                DataStorage.Fields.DeleteIllegalWord(TemplateGUID, SelectedIndex, s)
             Next
 
             RefreshTab2()
@@ -426,7 +426,7 @@ Partial Public Class AdvancedPolicies
         x = DeletaAllWordsDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
 
         If x = Windows.Forms.DialogResult.Yes Then
-            Fields.DeleteAllIllegalWords(TemplateGUID, SelectedIndex)
+            DataStorage.Fields.DeleteAllIllegalWords(TemplateGUID, SelectedIndex)
             RefreshTab2()
         End If
 
@@ -581,7 +581,7 @@ Partial Public Class AdvancedPolicies
                 ' Nothing edited for the selected entry: Apply is then only useful when the chosen
                 ' character differs from every listed one, which moves the policy to a new
                 ' character.
-                If CInt(cboPolicyType.SelectedValue) = Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iSelected) And txtCharacters.Text = lstPolicies.SelectedItems(0).SubItems(2).Text Then
+                If CInt(cboPolicyType.SelectedValue) = DataStorage.Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iSelected) And txtCharacters.Text = lstPolicies.SelectedItems(0).SubItems(2).Text Then
 
                     Dim bInList As Boolean
                     bInList = False
@@ -623,7 +623,7 @@ Partial Public Class AdvancedPolicies
 
             ' Enable Specified Characters
             Select Case iCharacterPolicyType
-                Case Field.CharacterPolicyType.SpecifiedCharactersAllow, Field.CharacterPolicyType.SpecifiedCharactersDeny
+                Case Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters, Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
                     txtCharacters.Enabled = True
                 Case Else
                     txtCharacters.Enabled = False
@@ -665,17 +665,17 @@ Partial Public Class AdvancedPolicies
         Try
 
             ' Make sure there are no policies deleted on last item
-            If Fields.CountPasswordPolicies(TemplateGUID, SelectedIndex) = 0 Then
+            If DataStorage.Fields.CountPasswordPolicies(TemplateGUID, SelectedIndex) = 0 Then
                 ' Keeps at least one entry, the NotSpecified catch-all with character index -1.
                 ' This lets the list never be empty and lets Items(0) be selected below.
-                Fields.AddPolicy(TemplateGUID, SelectedIndex, Field.CharacterPolicyType.NotSpecified, -1)
+                DataStorage.Fields.AddPolicy(TemplateGUID, SelectedIndex, Field.CharacterPolicyType.CharacterCanBeAnything, -1)
             End If
 
             With lstPolicies
                 .Items.Clear()
-                For Cnt = 0 To Fields.CountPasswordPolicies(TemplateGUID, SelectedIndex) - 1
+                For Cnt = 0 To DataStorage.Fields.CountPasswordPolicies(TemplateGUID, SelectedIndex) - 1
 
-                    iCharacter = Fields.GetCharacterIndexByPolicyIndex(TemplateGUID, SelectedIndex, Cnt)
+                    iCharacter = DataStorage.Fields.GetCharacterIndexByPolicyIndex(TemplateGUID, SelectedIndex, Cnt)
 
                     If iCharacter = -1 Then
                         TmpCharacter = Res.GetString("Unspecified")
@@ -688,14 +688,14 @@ Partial Public Class AdvancedPolicies
                     TmpLvItem.Tag = iCharacter
 
                     ' Display Policy Type
-                    TmpPolicy = Fields.GetCharacterPolicyTypeString(TemplateGUID, SelectedIndex, Cnt)
+                    TmpPolicy = DataStorage.Fields.GetCharacterPolicyTypeString(TemplateGUID, SelectedIndex, Cnt)
                     TmpLvItem.SubItems.Add(TmpPolicy)
 
                     ' Display Specified Characters
-                    x = Fields.GetCharacterPolicyTypeByPolicyIndex(TemplateGUID, SelectedIndex, Cnt)
+                    x = DataStorage.Fields.GetCharacterPolicyTypeByPolicyIndex(TemplateGUID, SelectedIndex, Cnt)
 
-                    If x = Field.CharacterPolicyType.SpecifiedCharactersAllow Or x = Field.CharacterPolicyType.SpecifiedCharactersDeny Then
-                        TmpLvItem.SubItems.Add(Fields.GetSpecifiedCharactersByPolicyIndex(TemplateGUID, SelectedIndex, Cnt))
+                    If x = Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters Or x = Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters Then
+                        TmpLvItem.SubItems.Add(DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateGUID, SelectedIndex, Cnt))
                     Else
                         TmpLvItem.SubItems.Add("")
                     End If
@@ -742,8 +742,8 @@ Partial Public Class AdvancedPolicies
 
         ' Move word table into listbox
         lstWords.SuspendLayout()
-        For Cnt = 0 To Fields.CountIllegalWords(TemplateGUID, SelectedIndex) - 1
-            TmpWord = Fields.GetIllegalWord(TemplateGUID, SelectedIndex, Cnt)
+        For Cnt = 0 To DataStorage.Fields.CountIllegalWords(TemplateGUID, SelectedIndex) - 1
+            TmpWord = DataStorage.Fields.GetIllegalWord(TemplateGUID, SelectedIndex, Cnt)
             lstWords.Items.Add(TmpWord)
         Next
         lstWords.ResumeLayout(False)
@@ -789,13 +789,13 @@ Partial Public Class AdvancedPolicies
                     Exit Sub
                 End If
 
-                If Fields.IllegalWordExists(TemplateGUID, SelectedIndex, TmpWord) = True Then
+                If DataStorage.Fields.IllegalWordExists(TemplateGUID, SelectedIndex, TmpWord) = True Then
                     WordExistsDialog.DisplayDialog()
                     Exit Sub
                 End If
             End If
 
-            Fields.AddIllegalWord(TemplateGUID, SelectedIndex, TmpWord)
+            DataStorage.Fields.AddIllegalWord(TemplateGUID, SelectedIndex, TmpWord)
 
             ' Adds the word to the list right away. The callers also call RefreshTab2, which
             ' rebuilds the list from the stored words.

@@ -25,7 +25,7 @@ Partial Public Class DecryptingProgress
         Dim Encrypted As String = ""
 
         Dim File1 As New System.IO.FileStream(File, System.IO.FileMode.Open, System.IO.FileAccess.Read)
-        Dim provider As New AesLib.AesProvider(AesLib.AesProvider.KeySize.Bit256, keyAsByteArr)
+        Dim provider As New AesLib.AesProvider(AesLib.AesProvider.KeySize.Aes256bit, keyAsByteArr)
         Dim DataLength As Integer = File1.Length
         CurrentDecryptProgress.DecryptChunkNumber = 0
         CurrentDecryptProgress.DecryptChunks = DataLength

@@ -230,7 +230,7 @@ Partial Public Class MainForm
 				NewRowParent = WindowsData(ActiveWindow).DataStorage.GetRowNode(TVobj.selectedNode)
 				' A data sheet cannot hold children, so a sheet selected in the tree places the
 				' new one beside it, under the same parent.
-				If WindowsData(ActiveWindow).DataStorage.GetRowType(TVobj.selectedNode) = PasswordStorage.RowType.PasswordRow Then
+				If WindowsData(ActiveWindow).DataStorage.GetRowType(TVobj.selectedNode) = PasswordStorage.RowType.DataSheet Then
 					NewRowParent = NewRowParent.ParentNode
 				End If
 

@@ -387,7 +387,7 @@ Partial Public Class MainForm
 
         If TVobj Is Nothing Then Exit Sub
 
-        If TVobj.Type <> RowType.LoginSource Then
+        If TVobj.Type <> RowType.DataSheet Then
             Exit Sub
         End If
 
@@ -442,7 +442,7 @@ Partial Public Class MainForm
                                 Dim fieldValue As String = WindowsData(ActiveWindow).DataStorage.Name(CurrentCultureName,
                                                                                                       currentFieldGuid)
                                 If WindowsData(ActiveWindow).DataStorage.Fields.GetFieldType(templateFieldGuid) =
-                                    FieldType.RTFField Then
+                                    Dorvator.Data.DataStorage.PasswordStorage.FieldType.TextBox Then
                                     ' RTF fields hold RTF markup; loading it into the hidden
                                     ' RichTextBox and reading Text yields the plain text that goes
                                     ' into the command.
@@ -589,7 +589,7 @@ Partial Public Class MainForm
 
 
         'Only entries can be printed
-        If TVobj.Type <> RowType.LoginSource Then
+        If TVobj.Type <> RowType.DataSheet Then
 
             Exit Sub
         End If
@@ -645,7 +645,7 @@ Partial Public Class MainForm
                 Case RowType.Folder
                     TVobj.RenameFolder()
                     result = DialogResult.OK
-                Case RowType.LoginSource
+                Case RowType.DataSheet
                     Dim pw As New PasswordForm(AppInfo, WindowsData(ActiveWindow).DataStorage, InGUID, False)
                     result = pw.ShowDialog()
 
@@ -849,7 +849,7 @@ Partial Public Class MainForm
                 Handles treeViewGfx.DoubleClick
         If Not TVobj Is Nothing Then
             If TVobj.ReallySuspendLayout Then Exit Sub
-            If TVobj.Type = RowType.LoginSource Then
+            If TVobj.Type = RowType.DataSheet Then
                 EditCurrent(TVobj.selectedNode)
             End If
         End If
@@ -927,7 +927,7 @@ Partial Public Class MainForm
 
                 'Items in the recycle bin can't be moved
                 If WindowsData(ActiveWindow).DataStorage.GetRowType(WindowsData(ActiveWindow).DataStorage.Parent(rowGuid)) _
-                    <> RowType.RecycleBin Then
+                    <> RowType.Trashcan Then
 
                     If rowGuid.Equals(clickedNode.Tag) Then
                     Else
@@ -982,7 +982,7 @@ Partial Public Class MainForm
         If TVobj Is Nothing Then Exit Sub
         If TVobj.ReallySuspendLayout Then Exit Sub
         'Select the double clicked item
-        If TVobj.Type = RowType.LoginSource Then
+        If TVobj.Type = RowType.DataSheet Then
             ' An entry opens for editing only when a list item is selected; any other row type is
             ' selected in the tree and both views refresh.
             If ListView.SelectedItems.Count > 0 Then EditCurrent(TVobj.selectedNode)
@@ -1056,7 +1056,7 @@ Partial Public Class MainForm
 
                 'Items in the recycle bin can't be moved
                 If WindowsData(ActiveWindow).DataStorage.GetRowType(WindowsData(ActiveWindow).DataStorage.Parent(rowGuid)) _
-                    <> RowType.RecycleBin Then
+                    <> RowType.Trashcan Then
 
                     If rowGuid.Equals(lViewItem.Tag) Then
                     Else

@@ -71,7 +71,7 @@ Partial Public Class MainForm
         ' in their constructors.
         AppInfo = New Information("Password Manager", Dorvator.Utilities.Assembly.Version(System.Reflection.Assembly.GetExecutingAssembly()))
         AppInfo.ExecutablePath = System.Windows.Forms.Application.ExecutablePath
-        AppInfo.CurrentDevelopmentStage = Information.ApplicationDevelopmentStage.Release
+        AppInfo.CurrentDevelopmentStage = Information.ApplicationDevelopmentStage.General_Availability_Release
         FileSystem = New Dorvator.Data.File(AppInfo)
         Res = New Dorvator.Globalization.Language.Resource(oConsts.RootNamespace, "MainFormCustom")
         ' This runs before the OptionHandler is given a path under FileSystem.UserOptionsPath,

@@ -52,7 +52,7 @@ Partial Public Class PasswordControl
         If PasswordLength > 0 Then
             For N = 0 To PasswordLength - 1 Step 1
                 Select Case PolicyType
-                Case PasswordStorage.Field.PolicyType.OnlySpecifiedCharacters
+                Case PasswordStorage.Field.PolicyType.AdvancedPolicies
                     ' 10000 tries for this position. Dim with an initializer runs again on each
                     ' pass of the For loop, so the count restarts for every character.
                     Dim Tries As Integer = &H2710 'Try this many times to generate a word not included in the word list
@@ -65,7 +65,7 @@ Partial Public Class PasswordControl
                         ' Each retry rebuilds only the current position on top of the accepted
                         ' prefix. Characters placed earlier are never drawn again.
                         P = PassCode
-                        CharacterPolicyTypeByCharacterIndex = PasswordStorage.Field.CharacterPolicyType.Any
+                        CharacterPolicyTypeByCharacterIndex = PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined 'First try to get a policy that applies on a specific character
                         ' The scan order matters. A general policy (index -1) seen later replaces
                         ' an earlier one. The first position-specific policy whose 1-based index
@@ -94,13 +94,13 @@ Partial Public Class PasswordControl
                         ' index of the matching policy. The lookups below rely on that, so nothing
                         ' may reuse this variable before them.
                         Select Case CharacterPolicyTypeByPolicyIndex
-                        Case PasswordStorage.Field.CharacterPolicyType.Any
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                             ' SecureRnd is below 1, so the product stays below 92.999 and Fix
                             ' gives 0 to 92. Adding 33 gives 33 to 125.
                             Dim I As Integer = CInt(Fix(SecureRnd() * 92.999) + 33) 'ASCII 33-125
                             Character = Chr(I)
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.SpecifiedCharacters
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
                             If Quit Then 'General policy, has no conditions
                                 ' For a general policy, the characters are read from policy index
                                 ' 0.
@@ -122,17 +122,17 @@ Partial Public Class PasswordControl
                                 End If
                             Loop While InStr(SpecifiedCharacters, Character) > 0
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.Upper
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeCapitalLetter
                             ' Fix(SecureRnd * 25.999) gives 0 to 25, which maps to A to Z.
                             Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("A"))
                             Character = Chr(I)
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.Number
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeDigit
                             ' Fix(SecureRnd * 9.999) gives 0 to 9, which maps to 0 to 9.
                             Dim I As Integer = CInt(Fix(SecureRnd() * 9.999) + Asc("0"))
                             Character = Chr(I)
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.LetterOrNumber
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeEitherDigitOrLetter
                             ' Letters and digits each get half the draws. That makes each digit
                             ' (1/20) more likely than each letter in either case (1/104).
                             If SecureRnd() >= 0.5 Then
@@ -145,16 +145,16 @@ Partial Public Class PasswordControl
                                 Character = Chr(I)
                                 P = P & Character
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.Letter
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLetter
                             Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("A"))
                             Character = Chr(I)
                             If SecureRnd() >= 0.5 Then Character = LCase(Character)
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.Lower
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLowercaseLetter
                             Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("a"))
                             Character = Chr(I)
                             P = P & Character
-                        Case PasswordStorage.Field.CharacterPolicyType.SpecifiedCharactersOnly
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters
                             If Quit Then 'General policy, has no conditions
                                 SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, 0)
                             Else 'Character specific policy, may have condition
@@ -174,15 +174,15 @@ Partial Public Class PasswordControl
                         If Tries = 0 Then Throw New Exception("List of illegal words is too strict")
                     Loop Until DataStorage.Fields.ContainsIllegalWord(FieldID, P) = False
                     PassCode = P
-                Case PasswordStorage.Field.PolicyType.AllKeys
+                Case PasswordStorage.Field.PolicyType.NoCharacterRestrictions
                     Dim I As Integer = CInt(Fix(SecureRnd() * 92.999) + 33) 'ASCII 33-125
                     Character = Chr(I)
                     PassCode = PassCode & Character
-                Case PasswordStorage.Field.PolicyType.OnlyUpperCase
+                Case PasswordStorage.Field.PolicyType.OnlyCapitalLetters
                     Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("A"))
                     Character = Chr(I)
                     PassCode = PassCode & Character
-                Case PasswordStorage.Field.PolicyType.Digits
+                Case PasswordStorage.Field.PolicyType.OnlyDigits
                     Dim I As Integer = CInt(Fix(SecureRnd() * 9.999) + Asc("0"))
                     Character = Chr(I)
                     PassCode = PassCode & Character
@@ -191,7 +191,7 @@ Partial Public Class PasswordControl
                     Character = Chr(I)
                     If SecureRnd() >= 0.5 Then Character = LCase(Character)
                     PassCode = PassCode & Character
-                Case PasswordStorage.Field.PolicyType.MixOfLetterOrDigit
+                Case PasswordStorage.Field.PolicyType.OnlyLettersAndDigits
                     If SecureRnd() >= 0.5 Then
                         Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("A"))
                         Character = Chr(I)
@@ -202,7 +202,7 @@ Partial Public Class PasswordControl
                         Character = Chr(I)
                         PassCode = PassCode & Character
                     End If
-                Case PasswordStorage.Field.PolicyType.OnlyLowerCase
+                Case PasswordStorage.Field.PolicyType.OnlyLowercaseLetters
                     Dim I As Integer = CInt(Fix(SecureRnd() * 25.999) + Asc("a"))
                     Character = Chr(I)
                     PassCode = PassCode & Character
@@ -270,11 +270,11 @@ Partial Public Class PasswordControl
                 For [Each] = 0 To CurrentValueLength - 1
                     Dim CurrentCharacter As Char = CurrentValue.Substring([Each], 1)
                     Select Case PolicyType
-                    Case PasswordStorage.Field.PolicyType.OnlySpecifiedCharacters
+                    Case PasswordStorage.Field.PolicyType.AdvancedPolicies
                         Dim GetCharacterPolicyTypeByPolicyIndex, GetCharacterIndexByPolicyIndex As Integer
                         Dim CharacterPolicyTypeByCharacterIndex, CharacterPolicyTypeByPolicyIndex, IndexedCharacterPolicyType As PasswordStorage.Field.CharacterPolicyType
                         Dim SpecifiedCharacters As String
-                        CharacterPolicyTypeByCharacterIndex = PasswordStorage.Field.CharacterPolicyType.Any
+                        CharacterPolicyTypeByCharacterIndex = PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined 'First try to get a policy that applies on a specific character
                         ' This must pick policies the same way as the generator. Otherwise
                         ' generated passwords could be rejected here.
@@ -294,8 +294,8 @@ Partial Public Class PasswordControl
                         ' policy, or Any if there was none.
                         If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex
                         Select Case CharacterPolicyTypeByPolicyIndex
-                        Case PasswordStorage.Field.CharacterPolicyType.Any
-                        Case PasswordStorage.Field.CharacterPolicyType.SpecifiedCharacters
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
                             SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
                             ' For this policy type the list holds forbidden characters, so finding
                             ' the character is the failure.
@@ -307,14 +307,14 @@ Partial Public Class PasswordControl
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.Upper
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeCapitalLetter
                             If (Char.IsUpper(CurrentCharacter) = False) Then
                                 MsgBox(Res.GetString("NotUppercaseAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.Number
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeDigit
                             ' Char.IsNumber accepts any Unicode numeric character, not only 0 to
                             ' 9. Char.IsUpper, IsLower and IsLetter are Unicode-wide as well.
                             If (Char.IsNumber(CurrentCharacter) = False) Then
@@ -323,28 +323,28 @@ Partial Public Class PasswordControl
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.LetterOrNumber
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeEitherDigitOrLetter
                             If (Char.IsLetterOrDigit(CurrentCharacter) = False) Then
                                 MsgBox(Res.GetString("NotLetterOrDigitAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.Letter
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLetter
                             If (Char.IsLetter(CurrentCharacter) = False) Then
                                 MsgBox(Res.GetString("NotLetterAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.Lower
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLowercaseLetter
                             If (Char.IsLower(CurrentCharacter) = False) Then
                                 MsgBox(Res.GetString("NotLowercaseAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
                                 CurrentControl.Select([Each], 1)
                                 Return False
                             End If
-                        Case PasswordStorage.Field.CharacterPolicyType.SpecifiedCharactersOnly
+                        Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters
                             SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
                             ' For this policy type the list holds the only allowed characters, so
                             ' absence is the failure.
@@ -356,8 +356,8 @@ Partial Public Class PasswordControl
                             End If
                         End Select
                     ' Any character is accepted.
-                    Case PasswordStorage.Field.PolicyType.AllKeys
-                    Case PasswordStorage.Field.PolicyType.OnlyUpperCase
+                    Case PasswordStorage.Field.PolicyType.NoCharacterRestrictions
+                    Case PasswordStorage.Field.PolicyType.OnlyCapitalLetters
                         If (Char.IsUpper(CurrentCharacter) = False) Then
                             MsgBox(Res.GetString("NotUpper"), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                             CurrentControl.Focus()
@@ -365,7 +365,7 @@ Partial Public Class PasswordControl
                             CurrentControl.SelectAll()
                             Return False
                         End If
-                    Case PasswordStorage.Field.PolicyType.Digits
+                    Case PasswordStorage.Field.PolicyType.OnlyDigits
                         If (Char.IsNumber(CurrentCharacter) = False) Then
                             MsgBox(Res.GetString("NotNumber"), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                             CurrentControl.Focus()
@@ -379,14 +379,14 @@ Partial Public Class PasswordControl
                             CurrentControl.SelectAll()
                             Return False
                         End If
-                    Case PasswordStorage.Field.PolicyType.MixOfLetterOrDigit
+                    Case PasswordStorage.Field.PolicyType.OnlyLettersAndDigits
                         If (Char.IsLetterOrDigit(CurrentCharacter) = False) Then
                             MsgBox(Res.GetString("NotLetterOrDigit"), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                             CurrentControl.Focus()
                             CurrentControl.SelectAll()
                             Return False
                         End If
-                    Case PasswordStorage.Field.PolicyType.OnlyLowerCase
+                    Case PasswordStorage.Field.PolicyType.OnlyLowercaseLetters
                         If (Char.IsLower(CurrentCharacter) = False) Then
                             MsgBox(Res.GetString("NotLower"), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                             CurrentControl.Focus()

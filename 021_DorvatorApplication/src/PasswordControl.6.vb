@@ -161,13 +161,13 @@ Partial Public Class PasswordControl
                     Dim TemplateGuid As Guid = New Guid(Temp(2))
                     Dim FieldInstanceGuid As Guid = New Guid(Temp(3))
                     Select Case DataStorage.Fields.GetFieldType(TemplateGuid)
-                        Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tString, _
-                        Dorvator.Data.DataStorage.PasswordStorage.FieldType.tDate, _
-                        Dorvator.Data.DataStorage.PasswordStorage.FieldType.tCheckBox
+                        Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.Password, _
+                        Dorvator.Data.DataStorage.PasswordStorage.FieldType.DateField, _
+                        Dorvator.Data.DataStorage.PasswordStorage.FieldType.Checkbox
                             ' These field types are stored as plain text with an empty culture
                             ' name.
                             DataStorage.Name("", FieldInstanceGuid) = TextBox.Text
-                        Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tNotes
+                        Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.TextBox
                             If TextBox.Text.Length > 0 Then
                                 ' Notes keep their formatting, so RTF is stored under the
                                 ' current culture. An empty box is saved as "" because Rtf
@@ -296,13 +296,13 @@ Partial Public Class PasswordControl
                 End With
                 ' Component Control Array (Textbox or Checkbox)
                 Select Case DataStorage.Fields.GetFieldType(ParentGUID, i)
-                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tCheckBox
+                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.Checkbox
                         CreateCheckBox(x, i, TemplateFieldGuid, FieldInstanceGuid)
-                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tDate
+                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.DateField
                         CreateDateTextBox(x, i, TemplateFieldGuid, FieldInstanceGuid)
-                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tString
+                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.Password
                         CreatePasswordInput(x, i, TemplateFieldGuid, FieldInstanceGuid)
-                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.tNotes
+                    Case Dorvator.Data.DataStorage.PasswordStorage.FieldType.TextBox
                         CreateInput(x, i, TemplateFieldGuid, FieldInstanceGuid)
                 End Select
 

@@ -33,6 +33,17 @@ Public Class TVClass
         Lockdown
     End Enum
 
+    ''' <summary>
+    ''' The views of the View menu, in the order that the ViewMode option stores them.
+    ''' </summary>
+    Public Enum ViewMode
+        TreeViewMode
+        ListViewMode
+        IconViewMode
+        LargeIconMode
+        DetailViewMode
+    End Enum
+
 
 #Region " Variables "
     Public WithEvents TVGfx As Windows.Forms.TreeView
@@ -48,7 +59,7 @@ Public Class TVClass
     ''' only folders and the trash, and the list shows the rows.
     ''' </summary>
     Private FolderButtonPressedVar As Boolean = True
-    Private MiscUtils As New Dorvator.Utilities.Utils
+    Private MiscUtils As New Dorvator.Application.Utils
     Private DeleteFolderPrompt As QuestionDialog
     Private DeleteElementPrompt As QuestionDialog
     Private MoveFolderToTrashPrompt As QuestionDialog
@@ -185,7 +196,7 @@ Public Class TVClass
         Dim FoundNode As Xml.XmlNode
         Dim AddCounter As Guid
         'loop through nodes
-        LocalNodeList = oNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.IsPasswordData & "' or @RowType='" & PasswordStorage.RowType.IsFolder & "' or @RowType='" & PasswordStorage.RowType.IsTrash & "']")
+        LocalNodeList = oNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.DataSheet & "' or @RowType='" & PasswordStorage.RowType.Folder & "' or @RowType='" & PasswordStorage.RowType.Trashcan & "']")
         For I = 0 To LocalNodeList.Count - 1 'loop through the childnodes
             ' The attribute string is converted to the enum implicitly, so a non-numeric value
             ' throws.
@@ -195,16 +206,16 @@ Public Class TVClass
             AddCounter = New Guid(LocalNodeList.Item(I).Attributes.GetNamedItem("GUID").Value)
             CurrentNodeGUID = AddCounter
             NodeName = DataStorage.Name(CurrentCultureName, CurrentNodeGUID)
-            If NodeRowType <> PasswordStorage.RowType.IsPasswordData Then '<test is for the data node so we do not add that node to the treeview
+            If NodeRowType <> PasswordStorage.RowType.DataSheet Then '<test is for the data node so we do not add that node to the treeview
                 If Not (TVParentNode Is Nothing) Then
                     TreeViewNode = TVParentNode.Nodes.Add(NodeName)
                 Else
                     TreeViewNode = TVGfx.Nodes.Add(NodeName)
                 End If
                 TreeViewNode.Tag = CurrentNodeGUID
-                FoundNode = oNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.IsPasswordData & "' or @RowType='" & PasswordStorage.RowType.IsFolder & "' or @RowType='" & PasswordStorage.RowType.IsTrash & "']").Item(I)
+                FoundNode = oNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.DataSheet & "' or @RowType='" & PasswordStorage.RowType.Folder & "' or @RowType='" & PasswordStorage.RowType.Trashcan & "']").Item(I)
                 Draw(FoundNode, TreeViewNode)
-                If NodeRowType = PasswordStorage.RowType.IsTrash Then
+                If NodeRowType = PasswordStorage.RowType.Trashcan Then
                     ' The trash takes its icons from its own Icon1 and Icon2 attributes, while
                     ' folders use their template icons. The last trash row drawn becomes
                     ' TrashTreeviewNode.
@@ -311,7 +322,7 @@ Public Class TVClass
         ListView.SuspendLayout()
         ListView.Items.Clear()
         If selectedNode <> Nothing Then
-            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsPasswordData Then
+            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.DataSheet Then
                 XMLRootNode = DataStorage.GetRowNode(selectedNode)
                 If Not XMLRootNode Is Nothing Then
                     XMLRootNode = XMLRootNode.ParentNode
@@ -322,7 +333,7 @@ Public Class TVClass
         End If
         ' GetRowNode can return Nothing for a stale GUID. The root is then listed instead.
         If XMLRootNode Is Nothing Then XMLRootNode = DataStorage.Root
-        LocalNodeList = XMLRootNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.IsPasswordData & "' or @RowType='" & PasswordStorage.RowType.IsFolder & "' or @RowType='" & PasswordStorage.RowType.IsTrash & "']")
+        LocalNodeList = XMLRootNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.DataSheet & "' or @RowType='" & PasswordStorage.RowType.Folder & "' or @RowType='" & PasswordStorage.RowType.Trashcan & "']")
         For I = 0 To LocalNodeList.Count - 1 'loop through the childnodes
             CurrentNodeGUID = New Guid(LocalNodeList.Item(I).Attributes.GetNamedItem("GUID").Value)
             NodeName = DataStorage.Name(CurrentCultureName, CurrentNodeGUID)
@@ -331,7 +342,7 @@ Public Class TVClass
             ' Password rows fill four columns in order: template name, description, created
             ' and modified. The list's column headers must follow the same order. Folders and
             ' the trash fill only the name column.
-            If DataStorage.GetRowType(CurrentNodeGUID) = PasswordStorage.RowType.IsPasswordData Then
+            If DataStorage.GetRowType(CurrentNodeGUID) = PasswordStorage.RowType.DataSheet Then
                 ' The TemplateGUID attribute is read directly and must be present on every
                 ' password data row.
                 TreeviewNodeGUID = New Guid(LocalNodeList.Item(I).Attributes.GetNamedItem("TemplateGUID").Value)
@@ -376,7 +387,7 @@ Public Class TVClass
     ''' marks it as collapsed.
     ''' </summary>
     Public Sub RefreshActions()
-        If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsPasswordData Then
+        If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.DataSheet Then
             If Details.Visible Then
                 Actions.Top = Details.Height + 24
             Else
@@ -413,7 +424,7 @@ Public Class TVClass
     ''' </summary>
     Public Sub SelectParentInTreeView()
         If TVGfx.SelectedNode Is Nothing Then
-            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsPasswordData Then
+            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.DataSheet Then
                 Dim ParentGUID As Guid
                 Dim FoundNode As Windows.Forms.TreeNode
 
@@ -436,10 +447,10 @@ Public Class TVClass
             Select Case DataStorage.GetRowType(SelectedGUID)
                 ' For an unused row type the selection is cleared, and the method returns
                 ' before the path, details and toolbar are refreshed.
-                Case PasswordStorage.RowType.NotUsed
+                Case PasswordStorage.RowType.Unknown
                     selectedNode = Nothing
                     Exit Sub
-                Case PasswordStorage.RowType.IsPasswordField
+                Case PasswordStorage.RowType.FieldData
                     selectedNode = DataStorage.Parent(SelectedGUID)
                 Case Else
                     selectedNode = SelectedGUID
@@ -608,7 +619,7 @@ Public Class TVClass
             Dim SelectedListViewnode As Guid
             If ListView.SelectedItems.Count = 1 Then 'if one item selected call Sub for selected item
                 SelectedListViewnode = ListView.SelectedItems.Item(0).Tag
-                If DataStorage.GetRowType(SelectedListViewnode) = PasswordStorage.RowType.IsFolder Then
+                If DataStorage.GetRowType(SelectedListViewnode) = PasswordStorage.RowType.Folder Then
                     If Not LocateParentNode(TVGfx.SelectedNode, DataStorage.TrashcanGUID) Is Nothing Then
                         If DeleteFolderPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
                     Else 'move to trash
@@ -633,7 +644,7 @@ Public Class TVClass
         Else
             'focus is on the treeview and the selected item is not a root node
             If TVGfx.SelectedNode.Parent Is Nothing Then Exit Sub 'just in case if root node somehow is selected and not treeview focus
-            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsFolder Then
+            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Folder Then
                 If DeleteFolderPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
             Else
                 If MoveFolderToTrashPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
@@ -736,7 +747,7 @@ Public Class TVClass
             End Try
             ' selectedNode is set directly here without SelectNode, so the stored Selected
             ' flags are left unchanged.
-            If DataStorage.GetRowType(selectedNode) <> PasswordStorage.RowType.IsPasswordData Then selectedNode = TVGfx.SelectedNode.Tag
+            If DataStorage.GetRowType(selectedNode) <> PasswordStorage.RowType.DataSheet Then selectedNode = TVGfx.SelectedNode.Tag
             RefreshListView()
         Else
             'treeview has focus
@@ -797,7 +808,7 @@ Public Class TVClass
         Dim NewGuid As Guid
 
         NewGuid = selectedNode
-        If DataStorage.GetRowType(NewGuid) = PasswordStorage.RowType.IsPasswordData Then NewGuid = DataStorage.Parent(NewGuid)
+        If DataStorage.GetRowType(NewGuid) = PasswordStorage.RowType.DataSheet Then NewGuid = DataStorage.Parent(NewGuid)
         NewGuid = DataStorage.AddFolderRow(NewGuid, True, False, 0, 1)
         ' The name is written under both culture keys this class reads names from.
         DataStorage.Name("", NewGuid) = FolderName
@@ -879,8 +890,8 @@ Public Class TVClass
 
     Public Sub ShowDetailsForm()
         Select Case DataStorage.GetRowType(selectedNode)
-            Case PasswordStorage.RowType.IsPasswordData
-            Case PasswordStorage.RowType.IsFolder
+            Case PasswordStorage.RowType.DataSheet
+            Case PasswordStorage.RowType.Folder
         End Select
     End Sub
 
@@ -991,7 +1002,7 @@ Public Class TVClass
             RefreshActions()
             Exit Sub
         End If
-        If DataStorage.GetRowType(CurrentGUID) = PasswordStorage.RowType.IsTrash Then 'if trash?
+        If DataStorage.GetRowType(CurrentGUID) = PasswordStorage.RowType.Trashcan Then 'if trash?
             Details.Visible = False
             RefreshActions()
             Exit Sub
@@ -1069,7 +1080,7 @@ Public Class TVClass
         TopRowHeight = TopRowHeight + txtCollection(0).Height + 8
 
         Select Case DataStorage.GetRowType(CurrentGUID)
-            Case PasswordStorage.RowType.IsPasswordData
+            Case PasswordStorage.RowType.DataSheet
                 Details.Visible = True
                 TemplateGuid = DataStorage.TemplateGUID(CurrentGUID)
                 ' The upper bound is set to the old length, so the array grows from one
@@ -1129,7 +1140,7 @@ Public Class TVClass
                     lblCollection(IconCounter).Visible = True
                     FieldType = DataStorage.Type(TemplateFieldGUID)
                     Select Case FieldType
-                        Case PasswordStorage.FieldType.PasswordText, PasswordStorage.FieldType.NormalText
+                        Case PasswordStorage.FieldType.Password, PasswordStorage.FieldType.TextBox
                             TopRowHeight = TopRowHeight + lblCollection(IconCounter).Height
 
                             ReDim Preserve txtCollection(txtCollection.Length - 1)
@@ -1139,7 +1150,7 @@ Public Class TVClass
                             txtCollection(IconCounter).Parent = Details
                             txtCollection(IconCounter).Left = 8
                             txtCollection(IconCounter).Top = TopRowHeight
-                            If FieldType = PasswordStorage.FieldType.NormalText Then
+                            If FieldType = PasswordStorage.FieldType.TextBox Then
                                 CopyButton = ShortcutCPIButton
                                 CurrentText = DataStorage.Name(CurrentCultureName, CurrentRowGuid)
                                 If CurrentText.Length > 0 Then
@@ -1237,7 +1248,7 @@ Public Class TVClass
                             chkCollection(IconCounter).Visible = True
                             TopRowHeight = TopRowHeight + chkCollection(IconCounter).Height + 8
 
-                        Case PasswordStorage.FieldType.DateTime
+                        Case PasswordStorage.FieldType.DateField
                             TopRowHeight = TopRowHeight + lblCollection(IconCounter).Height
 
                             ReDim Preserve txtCollection(txtCollection.Length - 1)
@@ -1266,9 +1277,9 @@ Public Class TVClass
                             TopRowHeight = TopRowHeight + txtCollection(IconCounter).Height + 8
                     End Select
                 Next
-            Case PasswordStorage.RowType.IsFolder
+            Case PasswordStorage.RowType.Folder
                 Details.Visible = True
-            Case PasswordStorage.RowType.IsTrash
+            Case PasswordStorage.RowType.Trashcan
                 Details.Visible = False
         End Select
         ' The shortcut buttons go below the last field, and the panel ends 8 pixels under
@@ -1306,7 +1317,7 @@ Public Class TVClass
                 .Item(ToolbarEnum.Lockdown).Enabled = True
             Else
                 Select Case DataStorage.GetRowType(selectedNode)
-                    Case PasswordStorage.RowType.IsPasswordData
+                    Case PasswordStorage.RowType.DataSheet
                         .Item(ToolbarEnum.Up).Enabled = True
                         .Item(ToolbarEnum.NewDataSheet).Enabled = False
                         .Item(ToolbarEnum.NewFolder).Enabled = False
@@ -1316,7 +1327,7 @@ Public Class TVClass
                         .Item(ToolbarEnum.Views).Enabled = True
                         .Item(ToolbarEnum.Lockdown).Enabled = True
 
-                    Case PasswordStorage.RowType.IsFolder
+                    Case PasswordStorage.RowType.Folder
                         .Item(ToolbarEnum.Up).Enabled = True
                         .Item(ToolbarEnum.NewDataSheet).Enabled = True
                         .Item(ToolbarEnum.NewFolder).Enabled = True
@@ -1342,7 +1353,7 @@ Public Class TVClass
 
                     ' New items cannot be created in the trash, and the trash itself cannot be
                     ' deleted.
-                    Case PasswordStorage.RowType.IsTrash
+                    Case PasswordStorage.RowType.Trashcan
                         .Item(ToolbarEnum.Up).Enabled = True
                         .Item(ToolbarEnum.NewDataSheet).Enabled = False
                         .Item(ToolbarEnum.NewFolder).Enabled = False
@@ -1485,7 +1496,7 @@ Public Class TVClass
             If ReallySuspendLayout Or e.Label Is Nothing Then Exit Sub
             If selectedNode.Equals(Nothing) Then Exit Sub
             ' The trash cannot be renamed. The edit is undone with a beep.
-            If Not DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsTrash Then
+            If Not DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Trashcan Then
                 DataStorage.Name(CurrentCultureName, selectedNode) = e.Label
                 RefreshTreeview()
                 DataChanged()
@@ -1503,7 +1514,7 @@ Public Class TVClass
         Try
             If ReallySuspendLayout Then Exit Sub
             CurrentNode = e.Node
-            If DataStorage.GetRowType(CurrentNode.Tag) = PasswordStorage.RowType.NotUsed Then
+            If DataStorage.GetRowType(CurrentNode.Tag) = PasswordStorage.RowType.Unknown Then
                 Exit Sub
             Else
                 ' Both image indexes switch to Icon2 so the node keeps the same icon whether
@@ -1523,7 +1534,7 @@ Public Class TVClass
         If ReallySuspendLayout Then Exit Sub
         Try
             CurrentNode = e.Node
-            If Not DataStorage.GetRowType(CurrentNode.Tag) = PasswordStorage.RowType.NotUsed Then
+            If Not DataStorage.GetRowType(CurrentNode.Tag) = PasswordStorage.RowType.Unknown Then
                 ' The icon and flag revert only when the row is stored as expanded.
                 If DataStorage.Expanded(CurrentNode.Tag) Then
                     CurrentNode.ImageIndex = DataStorage.Icon1(CurrentNode.Tag)
@@ -1553,7 +1564,7 @@ Public Class TVClass
         Try
             If ReallySuspendLayout Or e.Label Is Nothing Then Exit Sub
             'if the row is not the trash
-            If Not DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.IsTrash Then
+            If Not DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Trashcan Then
                 'set the name and DataChanged
                 DataStorage.Name(CurrentCultureName, selectedNode) = e.Label
                 RefreshListView()

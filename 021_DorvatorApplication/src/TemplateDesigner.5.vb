@@ -727,13 +727,13 @@ Partial Public Class TemplateDesigner
         ' validation Function(IsExisitingPasswordComplex())
         Select Case Me.cboFieldType.SelectedIndex
             Case 1
-                tmpFieldType = PasswordStorage.FieldType.Normal
+                tmpFieldType = PasswordStorage.FieldType.Password
             Case 0
-                tmpFieldType = PasswordStorage.FieldType.Complex
+                tmpFieldType = PasswordStorage.FieldType.TextBox
             Case 2
-                tmpFieldType = PasswordStorage.FieldType.Key
+                tmpFieldType = PasswordStorage.FieldType.DateField
             Case 3
-                tmpFieldType = PasswordStorage.FieldType.MACRO
+                tmpFieldType = PasswordStorage.FieldType.Checkbox
         End Select
 
         ' Store data in storage object

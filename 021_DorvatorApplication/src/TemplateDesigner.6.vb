@@ -74,15 +74,15 @@ Partial Public Class TemplateDesigner
                 If i = lstCreated.SelectedItems(0).Index Then
                     txtFieldName.Text = DataStorage.Fields.GetFieldName(TemplateGUID, i, CStr(cboLanguage.SelectedValue))
                     txtFieldDescription.Text = DataStorage.Fields.GetFieldDescription(TemplateGUID, i, CStr(cboLanguage.SelectedValue))
-                    ' The combo order is Comment 0, Password 1, EmailAddress 2, HyperLink 3. The
+                    ' The combo order is TextBox 0, Password 1, DateField 2, Checkbox 3. The
                     ' same mapping appears in butApply_Click and RefreshFieldList and must change
                     ' in all three places together.
                     Select Case DataStorage.Fields.GetFieldType(TemplateGUID, i)
                         Case PasswordStorage.FieldType.Password
                             cboFieldType.SelectedIndex = 1
-                        Case PasswordStorage.FieldType.Comment
+                        Case PasswordStorage.FieldType.TextBox
                             cboFieldType.SelectedIndex = 0
-                        Case PasswordStorage.FieldType.EmailAddress
+                        Case PasswordStorage.FieldType.DateField
                             cboFieldType.SelectedIndex = 2
                         Case Else
                             cboFieldType.SelectedIndex = 3
@@ -139,11 +139,11 @@ Partial Public Class TemplateDesigner
                 Case 1
                     DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.Password)
                 Case 0
-                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.Comment)
+                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.TextBox)
                 Case 2
-                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.EmailAddress)
+                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.DateField)
                 Case 3
-                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.HyperLink)
+                    DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.Checkbox)
             End Select
 
         Catch ex As Exception
@@ -194,11 +194,11 @@ Partial Public Class TemplateDesigner
             End Try
             Select Case (CType(cboPolicyType.SelectedIndex, PasswordStorage.Field.PolicyType))
 
-                Case PasswordStorage.Field.PolicyType.ThreeWordPassword
+                Case PasswordStorage.Field.PolicyType.AdvancedPolicies
                     butAdvanced.Enabled = True
                     butDynamicPassword.Enabled = False
 
-                Case PasswordStorage.Field.PolicyType.Dynamic
+                Case PasswordStorage.Field.PolicyType.DynamicPassword
                     butAdvanced.Enabled = False
                     butDynamicPassword.Enabled = True
 
@@ -293,10 +293,10 @@ Partial Public Class TemplateDesigner
                     txtMinimumChars.Text = CStr(DataStorage.Fields.GetMinimumNumberOfCharacters(TemplateGUID, i))
                     txtMaximumChars.Text = CStr(DataStorage.Fields.GetMaximumNumberOfCharacters(TemplateGUID, i))
                     Select Case DataStorage.Fields.GetPolicyType(TemplateGUID, i)
-                        Case PasswordStorage.Field.PolicyType.ThreeWordPassword
+                        Case PasswordStorage.Field.PolicyType.AdvancedPolicies
                             butAdvanced.Enabled = True
                             butDynamicPassword.Enabled = False
-                        Case PasswordStorage.Field.PolicyType.Dynamic
+                        Case PasswordStorage.Field.PolicyType.DynamicPassword
                             butAdvanced.Enabled = False
                             butDynamicPassword.Enabled = True
                         Case Else
@@ -600,11 +600,11 @@ Partial Public Class TemplateDesigner
                 Select Case DataStorage.Fields.GetFieldType(TemplateGUID, i)
                     Case PasswordStorage.FieldType.Password
                         DisplayValue = CStr(cboFieldType.Items.Item(1))
-                    Case PasswordStorage.FieldType.Comment
+                    Case PasswordStorage.FieldType.TextBox
                         DisplayValue = CStr(cboFieldType.Items.Item(0))
-                    Case PasswordStorage.FieldType.EmailAddress
+                    Case PasswordStorage.FieldType.DateField
                         DisplayValue = CStr(cboFieldType.Items.Item(2))
-                    Case PasswordStorage.FieldType.HyperLink
+                    Case PasswordStorage.FieldType.Checkbox
                         DisplayValue = CStr(cboFieldType.Items.Item(3))
                 End Select
 

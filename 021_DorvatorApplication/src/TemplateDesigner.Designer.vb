@@ -57,7 +57,7 @@ Partial Public Class TemplateDesigner
     Friend WithEvents lblFill As System.Windows.Forms.Label
     Friend WithEvents pbTab1ButtonRow As System.Windows.Forms.PictureBox
     Friend WithEvents butApplyNameDesc As System.Windows.Forms.Button
-    Friend WithEvents PasswordControlDesigner As Dorvator.UI.Dialog.Register.PasswordControl
+    Friend WithEvents PasswordControlDesigner As PasswordControl
     Friend WithEvents butDynamicPassword As System.Windows.Forms.Button
     Friend WithEvents txtLinkMacro As System.Windows.Forms.TextBox
     Friend WithEvents lblLinkMacro As System.Windows.Forms.Label

@@ -251,7 +251,7 @@ Public Class WindowData
         Dim CharsSend As Integer = 0
         Try
             Dim fs As FileStream = New FileStream(File, FileMode, FileAccess.Write)
-            Dim MyAesProvider As New AesProvider(AesProvider.KeySize.Bits256, keyAsByteArr)
+            Dim MyAesProvider As New AesProvider(AesProvider.KeySize.Aes256bit, keyAsByteArr)
             Dim MyData() As Byte = ByteConverter.GetBytes(DataStorage.XML)
             Dim MyDataLength As Integer = MyData.Length
 
