@@ -151,7 +151,7 @@ Public Class TVClass
     ''' </summary>
     Public Sub GetOptions()
         Try
-            ClassOptions = New [Option].OptionHandler(AppInfo, FileSystem.UserOptionsPath & "\Treeview.xml")
+            ClassOptions = New [Option].OptionHandler(AppInfo, FileSystem.UserOptionsPath & "\TreeView.xml")
         Catch ex As Exception
             ShowDialog()
         End Try
