@@ -1,5 +1,6 @@
 #!/bin/sh
-# Builds the program, installs it (once) through the installer stand-in, and starts it under Mono.
+# Builds the program, installs it (once) through the installer stand-in, starts the shop server
+# stand-in and points the program at it, then starts the program under Mono.
 # Needs a display; without one, run it as: xvfb-run -a ./start.sh
 set -e
 cd "$(dirname "$0")"
@@ -7,4 +8,8 @@ dotnet build Dorvator.slnx -nologo -v q
 BIN=021_DorvatorApplication/src/bin/Debug/net48
 export MONO_IOMAP=all
 mono stubs/Installer/bin/Debug/net48/Installer.exe 021_DorvatorApplication/install "$BIN"
-exec mono "$BIN/DorvatorApplication.exe"
+grep -q '"ShopServer"' "$BIN/DorvatorApplication.exe.config" ||
+    sed -i 's#<appSettings>#<appSettings>\n    <add key="ShopServer" value="http://127.0.0.1:8088" />#' "$BIN/DorvatorApplication.exe.config"
+mono stubs/ShopServer/bin/Debug/net48/ShopServer.exe 8088 > shop.log 2>&1 &
+trap 'kill $! 2>/dev/null' EXIT
+mono "$BIN/DorvatorApplication.exe"

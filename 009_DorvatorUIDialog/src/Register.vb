@@ -79,7 +79,7 @@ Public Class Register
 
 
         Try
-            WebReq = HttpWebRequest.Create("https://www.shopvendor.example/shop/activatelicense.asp?licensekey=" + txtLicenseKey.Text + "&product=" + License.UpgradeCode)
+            WebReq = HttpWebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.shopvendor.example") & "/shop/activatelicense.asp?licensekey=" + txtLicenseKey.Text + "&product=" + License.UpgradeCode)
             WebReq.KeepAlive = False
             WebResp = WebReq.GetResponse
 

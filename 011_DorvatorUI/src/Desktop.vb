@@ -21,7 +21,7 @@ Public Class Desktop
     Public Sub RefreshList()
         ' Get the support tickets for this computer
         Try
-            Dim GetTicketsReq As HttpWebRequest = HttpWebRequest.Create("https://www.support-portal.example/shop/getsupporttickets.asp?guid=" + License.LicenseKey + "&Culture=" + Threading.Thread.CurrentThread.CurrentCulture.ToString)
+            Dim GetTicketsReq As HttpWebRequest = HttpWebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.support-portal.example") & "/shop/getsupporttickets.asp?guid=" + License.LicenseKey + "&Culture=" + Threading.Thread.CurrentThread.CurrentCulture.ToString)
             GetTicketsReq.KeepAlive = False
             Dim GetTicketsResp As HttpWebResponse = GetTicketsReq.GetResponse()
             ' Error statuses that GetResponse throws on land in the Catch. Only non-200 responses
@@ -152,7 +152,7 @@ Public Class Desktop
             Try
                 ' Unlike RefreshList, this adds Product and Version. Only spaces in the name are
                 ' encoded.
-                Dim GetTicketsReq As HttpWebRequest = HttpWebRequest.Create("https://www.support-portal.example/shop/getsupporttickets.asp?guid=" + License.LicenseKey + "&Culture=" + Threading.Thread.CurrentThread.CurrentCulture.ToString + "&Product=" + AppInfo.Name.Replace(" ", "%20") + "&Version=" + AppInfo.Version)
+                Dim GetTicketsReq As HttpWebRequest = HttpWebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.support-portal.example") & "/shop/getsupporttickets.asp?guid=" + License.LicenseKey + "&Culture=" + Threading.Thread.CurrentThread.CurrentCulture.ToString + "&Product=" + AppInfo.Name.Replace(" ", "%20") + "&Version=" + AppInfo.Version)
                 GetTicketsReq.KeepAlive = False
                 Dim GetTicketsResp As HttpWebResponse = GetTicketsReq.GetResponse()
                 If GetTicketsResp.StatusCode <> 200 Then

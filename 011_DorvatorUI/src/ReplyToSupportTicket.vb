@@ -56,7 +56,7 @@ Public Class ReplyToSupportTicket
             Me.Cursor = Cursors.WaitCursor
             Dim strDescr As String
             Dim objRequest As HttpWebRequest
-            objRequest = WebRequest.Create("https://www.vendor.example/shop/sendsupportticket.asp")
+            objRequest = WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.vendor.example") & "/shop/sendsupportticket.asp")
             objRequest.KeepAlive = False
             objRequest.Method = "POST"
 
@@ -140,7 +140,7 @@ Public Class ReplyToSupportTicket
             Dim objRequest As HttpWebRequest
             ' Only spaces in the product name are escaped; the guid, culture and version are
             ' inserted as they are.
-            objRequest = WebRequest.Create("https://www.vendor.example/shop/getsupportticket.asp?guid=" & ticketGuid & _
+            objRequest = WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.vendor.example") & "/shop/getsupportticket.asp?guid=" & ticketGuid & _
                 "&Culture=" & System.Threading.Thread.CurrentThread.CurrentCulture.ToString & _
                 "&Product=" & AppInfo.Name.Replace(" ", "%20") & _
                 "&Version=" & License.Version)

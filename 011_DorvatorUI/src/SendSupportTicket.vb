@@ -71,7 +71,7 @@ Partial Public Class SendSupportTicket
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim strParam As String
-            Dim Req As HttpWebRequest = WebRequest.Create("https://support.vendor.example/shop/sendsupportticket.asp")
+            Dim Req As HttpWebRequest = WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://support.vendor.example") & "/shop/sendsupportticket.asp")
             Req.KeepAlive = False
             Req.Method = "POST"
 
@@ -99,7 +99,7 @@ Partial Public Class SendSupportTicket
                         "&Version=" & License.Version & _
                         "&new=1" & "&guid=" & License.LicenseKey & "&dialog=" & Replace
 
-            Req.ContentLength = strParam.Length
+            Req.ContentLength = System.Text.Encoding.UTF8.GetByteCount(strParam)
             Req.ContentType = "application/x-www-form-urlencoded"
 
             Dim Vrit As New StreamWriter(Req.GetRequestStream())

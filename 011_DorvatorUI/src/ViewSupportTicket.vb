@@ -54,7 +54,7 @@ Public Class ViewSupportTicket
     Public Sub ViewTicket(ByVal ticketGuid As String)
         Dim xml As New XmlDocument
         Try
-            Dim request As HttpWebRequest = CType(WebRequest.Create("https://www.support-shop.example/shop/getsupportticket.asp?guid=" & ticketGuid & "&Culture=" & Threading.Thread.CurrentThread.CurrentCulture.ToString() & "&Product=" & AppInfo.Name.Replace(" ", "%20") & "&Version=" & License.Version), HttpWebRequest)
+            Dim request As HttpWebRequest = CType(WebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.support-shop.example") & "/shop/getsupportticket.asp?guid=" & ticketGuid & "&Culture=" & Threading.Thread.CurrentThread.CurrentCulture.ToString() & "&Product=" & AppInfo.Name.Replace(" ", "%20") & "&Version=" & License.Version), HttpWebRequest)
             request.KeepAlive = False
             Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
             ' GetResponse throws for error statuses, so this branch only sees other non-200
