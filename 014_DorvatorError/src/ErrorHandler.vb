@@ -52,7 +52,7 @@ Public Class ErrorHandler
             Dim ST As Diagnostics.StackTrace = New Diagnostics.StackTrace(True)
             ' Frame 0 is this method, and the last frame is the outermost one on the stack.
             Dim SF As Diagnostics.StackFrame = ST.GetFrame(ST.FrameCount - 1)
-            Dim FileInfo As String = ", File=" & Dorvator.Utilities.File.GetFilenameFromPath(SF.GetFileName()) & ", Method=" & SF.GetMethod.Name & ", Line=" & SF.GetFileLineNumber & ", Column=" & SF.GetFileColumnNumber()
+            Dim FileInfo As String = ", File=" & Dorvator.Utilities.File.GetFilenameFromPath(If(SF.GetFileName(), "")) & ", Method=" & SF.GetMethod.Name & ", Line=" & SF.GetFileLineNumber & ", Column=" & SF.GetFileColumnNumber()
             Err.Raise(Number, Assembly.FullName & FileInfo, ProcessVariables(Resource.GetString(CStr(Number)), Variables))
         Else
             Err.Raise(Number, Resource.GetString("SystemError"))
