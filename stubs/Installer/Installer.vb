@@ -9,7 +9,7 @@ Imports System.IO
 Imports System.Security.Cryptography
 Imports Microsoft.Win32
 
-Module Installer
+Public Module Installer
     Private Const TrialKey As String = "00000000-0000-0000-0000-000000000000"
 
     Sub Main(ByVal Args As String())
