@@ -30,6 +30,8 @@ Public Class EncryptingProgress : Inherits Windows.Forms.Form
         PercentText = lblPercent.Text
 
         ProgressTimer = New System.Timers.Timer
+        ' Ticks run on this dialog's own thread, which owns its controls.
+        ProgressTimer.SynchronizingObject = Me
         AddHandler ProgressTimer.Elapsed, AddressOf OnTimerProgress
         ProgressTimer.Interval = 1000
         ProgressTimer.Enabled = True

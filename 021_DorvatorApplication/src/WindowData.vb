@@ -294,7 +294,8 @@ Public Class WindowData
             End While
 
             fs.Close()
-            thrEncryptProgress.Abort()
+            ' The progress dialog closes itself once every chunk is written.
+            thrEncryptProgress.Join()
         Catch
             MsgBox(Err.Description, MsgBoxStyle.Exclamation Or MsgBoxStyle.OKOnly, Err.Source)
             Return False

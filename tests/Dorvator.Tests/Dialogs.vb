@@ -9,7 +9,10 @@ Friend Class Dialogs
 
     Private ReadOnly Answers As New Queue(Of KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form)))
     Private ReadOnly Seen As New HashSet(Of Form)
-    Private WithEvents Clock As New Timer With {.Interval = 20}
+    Private ReadOnly Waiting As New Dictionary(Of Form, Date)
+    ''' <summary>Dialogs that opened with no answer for them, which were cancelled.</summary>
+    Friend ReadOnly Unexpected As New List(Of String)
+    Private WithEvents Clock As New Timer With {.Interval = 20, .Enabled = True}
     ''' <summary>The texts of the message boxes answered, in order.</summary>
     Friend ReadOnly Messages As New List(Of String)
 
@@ -39,7 +42,6 @@ Friend Class Dialogs
 
     Private Function Enqueue(ByVal Match As Func(Of Form, Boolean), ByVal Act As Action(Of Form)) As Dialogs
         Answers.Enqueue(New KeyValuePair(Of Func(Of Form, Boolean), Action(Of Form))(Match, Act))
-        Clock.Start()
         Return Me
     End Function
 
@@ -53,22 +55,27 @@ Friend Class Dialogs
     End Function
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
-        If Answers.Count = 0 Then Clock.Stop() : Return
-        Dim Next1 = Answers.Peek()
         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
-            If f.Visible AndAlso f.Modal AndAlso Not Seen.Contains(f) AndAlso Next1.Key.Invoke(f) Then
+            If Not f.Visible OrElse Not f.Modal OrElse Seen.Contains(f) Then Continue For
+            If Answers.Count > 0 AndAlso Answers.Peek().Key.Invoke(f) Then
                 Seen.Add(f)
-                Answers.Dequeue()
-                Next1.Value.Invoke(f)
+                Answers.Dequeue().Value.Invoke(f)
                 Return
+            End If
+            ' A dialog nobody expects is noted and cancelled after a while, so a job can't hang.
+            If Not Waiting.ContainsKey(f) Then Waiting(f) = Date.Now
+            If Date.Now - Waiting(f) > TimeSpan.FromSeconds(5) Then
+                Seen.Add(f)
+                Unexpected.Add(f.GetType().Name & ": " & f.Text)
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
 
-    ''' <summary>True when every answer was used.</summary>
+    ''' <summary>True when every answer was used and no other dialog opened.</summary>
     Friend ReadOnly Property Done As Boolean
         Get
-            Return Answers.Count = 0
+            Return Answers.Count = 0 AndAlso Unexpected.Count = 0
         End Get
     End Property
 

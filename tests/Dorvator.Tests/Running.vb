@@ -1,0 +1,38 @@
+Imports Dorvator.Application
+
+''' <summary>
+''' The program started as a user starts it: MainForm is made and shown, its Load shows the
+''' trial's Register dialog (answered with Continue) and the start page (closed); the splash is
+''' switched off in the user's options, as the Options dialog does. Dialogs answers the rest.
+''' </summary>
+Friend Class Running
+    Implements IDisposable
+
+    Friend ReadOnly Main As MainForm
+    Friend ReadOnly Dialogs As New Dialogs
+
+    Friend Sub New()
+        Install()
+        Main = New MainForm()
+        Dim Intro As New Dorvator.Data.Option.OptionHandler(Sheets.AppInfo, IO.Path.Combine(ProductFolder, "Options", "Intro.xml"))
+        Intro.SetOption("ShowDialog", "0")
+        Intro.Save()
+        Dialogs.Answer(Of Dorvator.UI.Dialog.Register)(Sub(d) d.butContinueTrial.PerformClick()) _
+               .Answer(Of StartPage)(Sub(d) d.butCancel.PerformClick())
+        Main.Show()
+        Assert.True(Dialogs.Done)
+    End Sub
+
+    ''' <summary>Folder for the databases a test saves.</summary>
+    Friend Shared Function NewFolder() As String
+        Dim Folder As String = IO.Path.Combine(Root, "files", Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Folder)
+        Return Folder
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        ' Closing asks about each open database: the tests answer No to those questions.
+        Main.Dispose()
+        Dialogs.Dispose()
+    End Sub
+End Class
