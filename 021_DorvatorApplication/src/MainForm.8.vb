@@ -133,7 +133,6 @@ Partial Public Class MainForm
 
         ' Forces one full layout now, since the resize events raised during startup were ignored.
         MainForm_Resize(Nothing, Nothing)
-        mnuStartPage_Click(Nothing, Nothing)
 
         'Start timer that will remember to backup
         BackupReminderTimer = New System.Timers.Timer
@@ -146,6 +145,11 @@ Partial Public Class MainForm
         StatusBar1.Text = Res.GetString("Welcome")
     End Sub
 #End Region
+
+    ' The start page opens over the main window once the window is on screen.
+    Private Sub MainForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        mnuStartPage_Click(Nothing, Nothing)
+    End Sub
 
 
 #Region " Procedure Handlers "

@@ -20,6 +20,11 @@ Friend Class Running
         Dialogs.Answer(Of Dorvator.UI.Dialog.Register)(Sub(d) d.butContinueTrial.PerformClick()) _
                .Answer(Of StartPage)(Sub(d) d.butCancel.PerformClick())
         Main.Show()
+        ' The start page opens once the main window is on screen.
+        Dim Limit As Date = Date.Now.AddSeconds(30)
+        While Not Dialogs.Done AndAlso Date.Now < Limit
+            System.Windows.Forms.Application.DoEvents()
+        End While
         Assert.True(Dialogs.Done)
     End Sub
 
