@@ -164,9 +164,10 @@ Partial Public Class MainForm
 			Text = Res.GetString("ReallyExit").Replace("%1", WindowsData(Index).File)
 		End If
 		Dim Result As DialogResult
-		Result = _
-			New QuestionDialog(AppInfo, "MainForm.xml", "ShowExitDialog", Text). _
-			DisplayDialog(DialogResult.Yes)
+		Dim Question As New QuestionDialog(AppInfo, "MainForm.xml", "ShowExitDialog", Text)
+		' "Do not show again" goes into this form's handler of MainForm.xml, which exit writes.
+		Question.ClassOptions = ClassOptions
+		Result = Question.DisplayDialog(DialogResult.Yes)
 		If DialogResult.Yes = Result Then
 			WindowsData(Index).Save()
 		End If

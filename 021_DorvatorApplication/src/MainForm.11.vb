@@ -70,6 +70,8 @@ Partial Public Class MainForm
             ' *** Errorhandler ***
             If WindowsData(NewWindow).HasFailed And Not WindowsData(NewWindow).HasAborted Then
                 Dim LoginFailedDialog As QuestionDialog = New QuestionDialog(AppInfo, "MainForm.xml", "ShowLoginFailed", Res.GetString("LoginFailed"))
+                ' "Do not show again" goes into this form's handler of MainForm.xml, which exit writes.
+                LoginFailedDialog.ClassOptions = ClassOptions
 
                 Select Case LoginFailedDialog.DisplayDialog(DialogResult.Yes)
                     Case DialogResult.Yes
@@ -131,6 +133,7 @@ Partial Public Class MainForm
 
         If SupportCenter.IsUnread = True Then
             Dim DataAvailbleDialog As QuestionDialog = New QuestionDialog(AppInfo, "MainForm.xml", "ShowSupportCenterDialog", Res.GetString("SupportCenterDialog"))
+            DataAvailbleDialog.ClassOptions = ClassOptions
             If DataAvailbleDialog.DisplayDialog(DialogResult.Yes) = DialogResult.Yes Then
                 SupportCenter.RefreshList()
                 SupportCenter.ShowDialog()
