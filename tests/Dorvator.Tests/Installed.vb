@@ -19,6 +19,8 @@ Friend Module Installed
     Friend Sub Install()
         If IsInstalled Then Return
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "user"))
+        ' The first start's desktop links go here, not onto the desktop of whoever runs the tests.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.Combine(Root, "user", "Desktop"))
         Installer.Installer.Main({Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "install"), Path.Combine(Root, "install")})
         IsInstalled = True
     End Sub

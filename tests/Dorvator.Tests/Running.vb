@@ -11,14 +11,17 @@ Friend Class Running
     Friend ReadOnly Main As MainForm
     Friend ReadOnly Dialogs As New Dialogs
 
-    Friend Sub New()
+    ''' <summary>BeforeShow may set stored options and add answers for the dialogs that the start
+    ''' shows after the Register dialog and before the start page.</summary>
+    Friend Sub New(Optional ByVal BeforeShow As Action(Of Running) = Nothing)
         Install()
         Main = New MainForm()
         Dim Intro As New Dorvator.Data.Option.OptionHandler(Sheets.AppInfo, IO.Path.Combine(ProductFolder, "Options", "Intro.xml"))
         Intro.SetOption("ShowDialog", "0")
         Intro.Save()
-        Dialogs.Answer(Of Dorvator.UI.Dialog.Register)(Sub(d) d.butContinueTrial.PerformClick()) _
-               .Answer(Of StartPage)(Sub(d) d.butCancel.PerformClick())
+        Dialogs.Answer(Of Dorvator.UI.Dialog.Register)(Sub(d) d.butContinueTrial.PerformClick())
+        If BeforeShow IsNot Nothing Then BeforeShow(Me)
+        Dialogs.Answer(Of StartPage)(Sub(d) d.butCancel.PerformClick())
         Main.Show()
         ' The start page opens once the main window is on screen.
         Dim Limit As Date = Date.Now.AddSeconds(30)
