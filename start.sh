@@ -4,7 +4,7 @@
 # Needs a display; without one, run it as: xvfb-run -a ./start.sh
 set -e
 cd "$(dirname "$0")"
-dotnet build Dorvator.slnx -nologo -v q
+dotnet build Dorvator.slnx -nologo -v q -clp:ErrorsOnly
 BIN=021_DorvatorApplication/src/bin/Debug/net48
 export MONO_IOMAP=all
 mono stubs/Installer/bin/Debug/net48/Installer.exe 021_DorvatorApplication/install "$BIN"

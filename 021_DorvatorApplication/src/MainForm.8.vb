@@ -86,6 +86,8 @@ Partial Public Class MainForm
             If ClassOptions.GetOption("AutomaticConnection") = "1" Then
                 'Timer that will handle the support center calls
                 SupportCenterTimer = New System.Timers.Timer
+                ' Ticks run on the form's own thread, which owns the controls they touch.
+                SupportCenterTimer.SynchronizingObject = Me
                 ' With no SynchronizingObject set, System.Timers.Timer raises Elapsed on a
                 ' thread-pool thread, not the UI thread.
                 AddHandler SupportCenterTimer.Elapsed, AddressOf CallSupportCenter
@@ -115,6 +117,8 @@ Partial Public Class MainForm
         Try
             If ClassOptions.GetOption("UseAutomaticLockdown") = "1" Then
                 AutomaticLockdownTimer = New System.Timers.Timer
+                ' Ticks run on the form's own thread, which owns the controls they touch.
+                AutomaticLockdownTimer.SynchronizingObject = Me
                 AddHandler AutomaticLockdownTimer.Elapsed, AddressOf AutomaticLockdown
                 ' AutomaticLockdown runs once a second while the option is on.
                 AutomaticLockdownTimer.Interval = 1000
@@ -136,6 +140,8 @@ Partial Public Class MainForm
 
         'Start timer that will remember to backup
         BackupReminderTimer = New System.Timers.Timer
+        ' Ticks run on the form's own thread, which owns the controls they touch.
+        BackupReminderTimer.SynchronizingObject = Me
         AddHandler BackupReminderTimer.Elapsed, AddressOf OnTimerBackReminder
         BackupReminderTimer.Interval = 60000
         BackupReminderTimer.Enabled = True

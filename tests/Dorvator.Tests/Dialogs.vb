@@ -59,7 +59,10 @@ Friend Class Dialogs
             If Not f.Visible OrElse Not f.Modal OrElse Seen.Contains(f) Then Continue For
             If Answers.Count > 0 AndAlso Answers.Peek().Key.Invoke(f) Then
                 Seen.Add(f)
-                Answers.Dequeue().Value.Invoke(f)
+                ' Acted on from the dialog's own message loop, not inside this tick, so dialogs
+                ' that the answer opens in turn are answered too.
+                Dim Act As Action(Of Form) = Answers.Dequeue().Value
+                f.BeginInvoke(New MethodInvoker(Sub() Act.Invoke(f)))
                 Return
             End If
             ' A dialog nobody expects is noted and cancelled after a while, so a job can't hang.
