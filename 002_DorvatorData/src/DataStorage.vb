@@ -263,7 +263,7 @@ Partial Public Class DataStorage
 
             Public Sub OverwritePasswordField(ByVal TargetParentGUID As Guid, ByVal TargetIndex As Integer, ByVal SourceIndex As Integer, ByRef SourcePasswordStorage As PasswordStorage)
                 ' Copies password field from specified source password storage
-                Dim SourceNode As XmlNode = SourcePasswordStorage.Fields.PasswordItem(TargetParentGUID, TargetIndex)
+                Dim SourceNode As XmlNode = SourcePasswordStorage.Fields.PasswordItem(TargetParentGUID, SourceIndex)
                 Dim attrNode As XmlNode
                 Dim i As Integer
                 For i = 0 To SourceNode.Attributes.Count - 1

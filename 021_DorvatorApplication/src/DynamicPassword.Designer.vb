@@ -57,6 +57,7 @@ Partial Class DynamicPassword
         Me.butOk.AccessibleName = resources.GetString("butOk.AccessibleName")
         Me.butOk.Anchor = CType(resources.GetObject("butOk.Anchor"), System.Windows.Forms.AnchorStyles)
         Me.butOk.BackgroundImage = CType(resources.GetObject("butOk.BackgroundImage"), System.Drawing.Image)
+        Me.butOk.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.butOk.Dock = CType(resources.GetObject("butOk.Dock"), System.Windows.Forms.DockStyle)
         Me.butOk.Enabled = CType(resources.GetObject("butOk.Enabled"), Boolean)
         Me.butOk.FlatStyle = CType(resources.GetObject("butOk.FlatStyle"), System.Windows.Forms.FlatStyle)

@@ -292,7 +292,7 @@ Partial Public Class PasswordControl
                         Next
                         ' With no position-specific match this falls back to the last general
                         ' policy, or Any if there was none.
-                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex
+                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex : GetCharacterPolicyTypeByPolicyIndex = 0
                         Select Case CharacterPolicyTypeByPolicyIndex
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters

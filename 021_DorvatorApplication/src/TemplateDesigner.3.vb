@@ -62,7 +62,7 @@ Partial Public Class TemplateDesigner
         Me.cboPolicyType.ImeMode = CType(resources.GetObject("cboPolicyType.ImeMode"), System.Windows.Forms.ImeMode)
         Me.cboPolicyType.IntegralHeight = CType(resources.GetObject("cboPolicyType.IntegralHeight"), Boolean)
         Me.cboPolicyType.ItemHeight = CType(resources.GetObject("cboPolicyType.ItemHeight"), Integer)
-        Me.cboPolicyType.Items.AddRange(New Object() {resources.GetString("cboPolicyType.Items"), resources.GetString("cboPolicyType.Items1"), resources.GetString("cboPolicyType.Items2"), resources.GetString("cboPolicyType.Items3"), resources.GetString("cboPolicyType.Items4"), resources.GetString("cboPolicyType.Items5"), resources.GetString("cboPolicyType.Items6")})
+        Me.cboPolicyType.Items.AddRange(New Object() {resources.GetString("cboPolicyType.Items"), resources.GetString("cboPolicyType.Items1"), resources.GetString("cboPolicyType.Items2"), resources.GetString("cboPolicyType.Items3"), resources.GetString("cboPolicyType.Items4"), resources.GetString("cboPolicyType.Items5"), resources.GetString("cboPolicyType.Items6"), resources.GetString("cboPolicyType.Items7")})
         Me.cboPolicyType.Location = CType(resources.GetObject("cboPolicyType.Location"), System.Drawing.Point)
         Me.cboPolicyType.MaxDropDownItems = CType(resources.GetObject("cboPolicyType.MaxDropDownItems"), Integer)
         Me.cboPolicyType.MaxLength = CType(resources.GetObject("cboPolicyType.MaxLength"), Integer)

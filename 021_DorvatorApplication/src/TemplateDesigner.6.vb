@@ -248,8 +248,8 @@ Partial Public Class TemplateDesigner
         ' The Advanced dialog edits this separate PasswordStorage instance and not DataStorage, so
         ' nothing is stored until Apply Policy.
         TmpPasswordStorage.XML = DataStorage.XML
-        TmpPasswordStorage.Fields.SetMinimumNumberOfCharacters(TemplateGUID, 0, txtMinimumChars.Text)
-        TmpPasswordStorage.Fields.SetMinimumNumberOfCharacters(TemplateGUID, 0, txtMinimumChars.Text)
+        TmpPasswordStorage.Fields.SetMinimumNumberOfCharacters(TemplateGUID, fieldindex, txtMinimumChars.Text)
+        TmpPasswordStorage.Fields.SetMaximumNumberOfCharacters(TemplateGUID, fieldindex, txtMaximumChars.Text)
 
 
         Dim frmAdvancedPolicies As AdvancedPolicies = New AdvancedPolicies(AppInfo, TmpPasswordStorage, fieldindex)
@@ -262,6 +262,11 @@ Partial Public Class TemplateDesigner
         End If
 
         butApplyPolicy.Enabled = True
+    End Sub
+
+    Private Sub butDynamicPassword_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butDynamicPassword.Click
+        Dim frmDynamicPassword As New DynamicPassword
+        frmDynamicPassword.ShowDialog()
     End Sub
 
     Private Sub lstPasswordFields_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPasswordFields.SelectedIndexChanged
@@ -334,7 +339,7 @@ Partial Public Class TemplateDesigner
             If Not TmpPasswordStorage Is Nothing Then
                 ' A copy edited in the Advanced dialog takes priority over the min/max boxes. It
                 ' is cleared afterwards so the next apply reads the boxes again.
-                DataStorage.Fields.OverwritePasswordField(TemplateGUID, FieldIndex, 0, TmpPasswordStorage)
+                DataStorage.Fields.OverwritePasswordField(TemplateGUID, FieldIndex, FieldIndex, TmpPasswordStorage)
                 TmpPasswordStorage = Nothing
             Else
                 If ValidateMinMaxCharacters() = True Then
