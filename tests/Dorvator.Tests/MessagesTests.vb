@@ -53,11 +53,8 @@ Public Class MessagesTests
 
             App.Dialogs.Answer(Of BackupReminderDialog)(Sub(d)
                                                             d.txtNumberOfDays.Text = "7"
-                                                            ' The calendar opens from a click, not inside this answer.
-                                                            d.BeginInvoke(New MethodInvoker(Sub()
-                                                                                                d.butChangeDate.PerformClick()
-                                                                                                d.butOk.PerformClick()
-                                                                                            End Sub))
+                                                            d.butChangeDate.PerformClick()
+                                                            d.butOk.PerformClick()
                                                         End Sub) _
                        .Answer(Of CalendarDialog)(Sub(d)
                                                       d.Calendar.SetDate(Chosen)
@@ -95,9 +92,11 @@ Public Class MessagesTests
             App.Main.mnuClose.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.True(File.Exists(Saved))
-            App.Main.ClassOptions.SetOption("ShowExitDialog", "1")
-            App.Main.mnuExit.PerformClick()
         End Using
+        ' Asked again in the tests that follow.
+        Dim Options As New Dorvator.Data.Option.OptionHandler(AppInfo, Path.Combine(ProductFolder, "Options", "MainForm.xml"))
+        Options.SetOption("ShowExitDialog", "1")
+        Options.Save()
     End Sub
 
     <Fact>
@@ -110,10 +109,8 @@ Public Class MessagesTests
                                      r.Main.ClassOptions.SetOption("ViewMode", "9")
                                      r.Dialogs.Answer(Of ErrorDialog)(Sub(d)
                                                                           Shown = d.lblErrNumber.Text & " " & d.txtErrDescription.Text
-                                                                          d.BeginInvoke(New MethodInvoker(Sub()
-                                                                                                              d.mnuSaveAs.PerformClick()
-                                                                                                              d.butClose.PerformClick()
-                                                                                                          End Sub))
+                                                                          d.mnuSaveAs.PerformClick()
+                                                                          d.butClose.PerformClick()
                                                                       End Sub).File(Saved)
                                  End Sub)
             App.Main.ClassOptions.SetOption("ViewMode", "4")
