@@ -240,7 +240,8 @@ Public Class WindowData
 
     Private Sub EncryptProgressBarThreadWrapper()
         Dim EncryptDialog As New EncryptingProgress(CurrentEncryptProgress)
-        EncryptDialog.ShowDialog()
+        ' Its own message loop, not a modal one, which would leave the main window disabled.
+        System.Windows.Forms.Application.Run(EncryptDialog)
     End Sub
 
     Private Function SaveEncryptedDataStorage(ByVal FileMode As FileMode, ByRef keyAsByteArr() As Byte) As Boolean

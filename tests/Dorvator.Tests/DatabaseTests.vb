@@ -61,6 +61,8 @@ Public Class DatabaseTests
             Assert.True(App.Dialogs.Done)
             Assert.Single(App.Dialogs.Messages)
             Assert.True(File.Exists(File1))
+            ' The progress dialog shown while saving leaves the window usable.
+            Assert.True(App.Main.Enabled)
             App.Main.mnuClose.PerformClick()
             Assert.Empty(App.Main.treeViewGfx.Nodes)
 
