@@ -1023,8 +1023,9 @@ Partial Public Class MainForm
          Handles ListView.DragDrop
 
         'Obtain target node
+        Dim pnt As System.Drawing.Point = ListView.PointToClient(New Drawing.Point(e.X, e.Y))
         Dim lViewItem As System.Windows.Forms.ListViewItem =
-                ListView.GetItemAt(e.X, e.Y)
+                ListView.GetItemAt(pnt.X, pnt.Y)
 
         'Item not found, exit
         If lViewItem Is Nothing Then Exit Sub
@@ -1035,11 +1036,12 @@ Partial Public Class MainForm
             Dim draggedNode As TreeNode =
                     CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
 
-            lViewItem = ListView.GetItemAt(e.X, e.Y)
-
             'Move only if draggednode and targetnode are not equal
-            If lViewItem.Equals(draggedNode) Then
+            If lViewItem.Tag.Equals(draggedNode.Tag) Then
             Else
+                'Move the node in the database, under the folder's tree node
+                TVobj.MoveXMLNode(draggedNode, TVobj.LocateNodeByGUID(Nothing, CType(lViewItem.Tag, Guid)))
+
                 'Remove the proposed node from it's old location
                 draggedNode.Remove()
             End If
@@ -1066,8 +1068,12 @@ Partial Public Class MainForm
             Next draggedItem
         Else
             'Do nothing
-
+            Exit Sub
         End If
+
+        TVobj.DataChanged()
+        TVobj.RefreshTreeview()
+        TVobj.RefreshListView()
     End Sub
 #End Region
 

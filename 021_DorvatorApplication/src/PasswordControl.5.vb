@@ -291,8 +291,9 @@ Partial Public Class PasswordControl
                             End If
                         Next
                         ' With no position-specific match this falls back to the last general
-                        ' policy, or Any if there was none.
-                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex
+                        ' policy, or Any if there was none. Its characters are read from policy
+                        ' index 0, as the generator reads them.
+                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex : GetCharacterPolicyTypeByPolicyIndex = 0
                         Select Case CharacterPolicyTypeByPolicyIndex
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters

@@ -65,7 +65,6 @@ Partial Public Class PasswordForm
         '
         'PasswordForm
         '
-        Me.AcceptButton = Me.butOk
         Me.CancelButton = Me.butCancel
         Me.ClientSize = New System.Drawing.Size(480, 440)
         Me.Controls.Add(Me.PasswordControl1)

@@ -460,7 +460,7 @@ Public Class TVClass
                 ' A row that is not drawn in the tree, such as a password row in folder mode,
                 ' shows its parent folder's path.
                 If TVNode Is Nothing Then
-                    TreeviewNodeGUID = DataStorage.Parent(SelectedGUID)
+                    TreeviewNodeGUID = DataStorage.Parent(selectedNode)
                     TVNode = LocateNodeByGUID(Nothing, TreeviewNodeGUID)
                 End If
                 If Not TVNode Is Nothing Then
@@ -644,10 +644,16 @@ Public Class TVClass
         Else
             'focus is on the treeview and the selected item is not a root node
             If TVGfx.SelectedNode.Parent Is Nothing Then Exit Sub 'just in case if root node somehow is selected and not treeview focus
-            If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Folder Then
-                If DeleteFolderPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
-            Else
+            If Not LocateParentNode(TVGfx.SelectedNode, DataStorage.TrashcanGUID) Is Nothing Then
+                If DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Folder Then
+                    If DeleteFolderPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
+                Else
+                    If DeleteElementPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
+                End If
+            ElseIf DataStorage.GetRowType(selectedNode) = PasswordStorage.RowType.Folder Then
                 If MoveFolderToTrashPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
+            Else
+                If MoveElementToTrashPrompt.DisplayDialog(Windows.Forms.DialogResult.Yes) = Windows.Forms.DialogResult.No Then Exit Sub
             End If
             DeleteSelectedTreeviewNode()
             DataChanged()
@@ -681,7 +687,7 @@ Public Class TVClass
                     ClipboardXMLNode = SourceXMLNode.Clone
                     'add the XMLnode to a collection which will be used for pasting
                     ClipboardXMLNodes.Add(ClipboardXMLNode)
-                    selectedNode = TVGfx.SelectedNode.Parent.Tag
+                    selectedNode = TVGfx.SelectedNode.Tag
                     'set selected to true on the selected node
                     DataStorage.Selected(selectedNode) = True
                     'delete the RowNode
