@@ -1036,6 +1036,8 @@ Partial Public Class MainForm
             Dim draggedNode As TreeNode =
                     CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
 
+            lViewItem = ListView.GetItemAt(pnt.X, pnt.Y)
+
             'Move only if draggednode and targetnode are not equal
             If lViewItem.Tag.Equals(draggedNode.Tag) Then
             Else
@@ -1049,7 +1051,7 @@ Partial Public Class MainForm
             'Handle dropping items to the listview
             '-------------------
         ElseIf e.Data.GetDataPresent("System.Windows.Forms.ListViewItem", True) Then
-            lViewItem = ListView.GetItemAt(e.X, e.Y)
+            lViewItem = ListView.GetItemAt(pnt.X, pnt.Y)
 
             ' Same rule as the tree drop: every selected item moves onto the row under the
             ' pointer, except items in the recycle bin and the target row itself.

@@ -119,6 +119,7 @@ Public Class TreeTests
             Dim Tree As TreeView = App.Main.treeViewGfx
             NewFolder(App, "Web")
             NewFolder(App, "Mail")
+            NewFolder(App, "Bank")
             NewEntry(App, Sub(d) Boxes(d.PasswordControl1)(0).Text = "alice")
             ' The entry from the list onto the Web folder in the tree.
             Dim Entry As ListViewItem = Item(App.Main.ListView, "New entry")
@@ -129,11 +130,14 @@ Public Class TreeTests
             Reselect(App, Tree.Nodes(1))
             Dim Mail As TreeNode = Tree.Nodes(1).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Mail")
             Raise(App.Main.ListView, "OnDragDrop", Drop(App.Main.ListView, Item(App.Main.ListView, "Web").Bounds, Mail))
+            ' The Bank folder from the list onto the Web folder in the list.
+            Item(App.Main.ListView, "Bank").Selected = True
+            Raise(App.Main.ListView, "OnDragDrop", Drop(App.Main.ListView, Item(App.Main.ListView, "Web").Bounds, Item(App.Main.ListView, "Bank")))
             SaveAndReopen(App)
             Assert.True(App.Dialogs.Done)
             Assert.Equal({"Web"}, Names(Tree.Nodes(1).Nodes))
             Reselect(App, Tree.Nodes(1).Nodes(0))
-            Assert.Equal({"Mail", "New entry"}, Items(App.Main.ListView))
+            Assert.Equal({"Bank", "Mail", "New entry"}, Items(App.Main.ListView))
         End Using
     End Sub
 
