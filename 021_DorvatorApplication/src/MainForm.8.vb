@@ -1033,8 +1033,9 @@ Partial Public Class MainForm
          Handles ListView.DragDrop
 
         'Obtain target node
+        Dim pnt As System.Drawing.Point = ListView.PointToClient(New Drawing.Point(e.X, e.Y))
         Dim lViewItem As System.Windows.Forms.ListViewItem =
-                ListView.GetItemAt(e.X, e.Y)
+                ListView.GetItemAt(pnt.X, pnt.Y)
 
         'Item not found, exit
         If lViewItem Is Nothing Then Exit Sub
@@ -1045,11 +1046,14 @@ Partial Public Class MainForm
             Dim draggedNode As TreeNode =
                     CType(e.Data.GetData("System.Windows.Forms.TreeNode"), TreeNode)
 
-            lViewItem = ListView.GetItemAt(e.X, e.Y)
+            lViewItem = ListView.GetItemAt(pnt.X, pnt.Y)
 
             'Move only if draggednode and targetnode are not equal
-            If lViewItem.Equals(draggedNode) Then
+            If lViewItem.Tag.Equals(draggedNode.Tag) Then
             Else
+                'Move the node in the database, under the folder's tree node
+                TVobj.MoveXMLNode(draggedNode, TVobj.LocateNodeByGUID(Nothing, CType(lViewItem.Tag, Guid)))
+
                 'Remove the proposed node from it's old location
                 draggedNode.Remove()
             End If
@@ -1057,7 +1061,7 @@ Partial Public Class MainForm
             'Handle dropping items to the listview
             '-------------------
         ElseIf e.Data.GetDataPresent("System.Windows.Forms.ListViewItem", True) Then
-            lViewItem = ListView.GetItemAt(e.X, e.Y)
+            lViewItem = ListView.GetItemAt(pnt.X, pnt.Y)
 
             ' Same rule as the tree drop: every selected item moves onto the row under the
             ' pointer, except items in the recycle bin and the target row itself.
@@ -1076,8 +1080,12 @@ Partial Public Class MainForm
             Next draggedItem
         Else
             'Do nothing
-
+            Exit Sub
         End If
+
+        TVobj.DataChanged()
+        TVobj.RefreshTreeview()
+        TVobj.RefreshListView()
     End Sub
 #End Region
 
