@@ -8,7 +8,7 @@ dotnet build Dorvator.slnx -nologo -v q
 BIN=021_DorvatorApplication/src/bin/Debug/net48
 export MONO_IOMAP=all
 mono stubs/Installer/bin/Debug/net48/Installer.exe 021_DorvatorApplication/install "$BIN"
-grep -q '"ShopServer"' "$BIN/DorvatorApplication.exe.config" ||
+grep -q '^ *<add key="ShopServer"' "$BIN/DorvatorApplication.exe.config" ||
     sed -i 's#<appSettings>#<appSettings>\n    <add key="ShopServer" value="http://127.0.0.1:8088" />#' "$BIN/DorvatorApplication.exe.config"
 mono stubs/ShopServer/bin/Debug/net48/ShopServer.exe 8088 > shop.log 2>&1 &
 trap 'kill $! 2>/dev/null' EXIT

@@ -133,7 +133,7 @@ Partial Public Class MainForm
             Dim DataAvailbleDialog As QuestionDialog = New QuestionDialog(AppInfo, "MainForm.xml", "ShowSupportCenterDialog", Res.GetString("SupportCenterDialog"))
             If DataAvailbleDialog.DisplayDialog(DialogResult.Yes) = DialogResult.Yes Then
                 SupportCenter.RefreshList()
-                SupportCenter.ShowDialog()
+                If Not SupportCenter.IsDisposed Then SupportCenter.ShowDialog()
             End If
         End If
 

@@ -116,8 +116,8 @@ Public Module ShopServer
         Return Result.ToString()
     End Function
 
-    ' The program escapes %, &, # and the characters 0-32 and 127-255 as %XX of their code, and
-    ' sends any other character as it is (UTF-8).
+    ' The program escapes %, &, # and the characters 0-32 and 127-255 as %XX of their code (VB's
+    ' Chr, the ANSI code page: %80 is the euro sign), and sends any other character as it is (UTF-8).
     Private Function Form(ByVal Text As String) As Dictionary(Of String, String)
         Dim Result As New Dictionary(Of String, String)
         For Each Pair As String In Text.Split("&"c)
@@ -135,7 +135,7 @@ Public Module ShopServer
         While i < Text.Length
             Dim Code As Integer
             If Text(i) = "%"c AndAlso i + 2 < Text.Length AndAlso Integer.TryParse(Text.Substring(i + 1, 2), Globalization.NumberStyles.HexNumber, Nothing, Code) Then
-                Result.Append(ChrW(Code))
+                Result.Append(Chr(Code))
                 i += 3
             Else
                 Result.Append(Text(i))
