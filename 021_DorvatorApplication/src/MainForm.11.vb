@@ -136,7 +136,7 @@ Partial Public Class MainForm
             DataAvailbleDialog.ClassOptions = ClassOptions
             If DataAvailbleDialog.DisplayDialog(DialogResult.Yes) = DialogResult.Yes Then
                 SupportCenter.RefreshList()
-                SupportCenter.ShowDialog()
+                If Not SupportCenter.IsDisposed Then SupportCenter.ShowDialog()
             End If
         End If
 
