@@ -155,7 +155,7 @@ Public Class Register
     End Sub
 
     Private Sub butBuyNow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butBuyNow.Click
-        System.Diagnostics.Process.Start("https://www.shopvendor.example/Shop/?guid=" + License.UpgradeCode)
+        System.Diagnostics.Process.Start("xdg-open", "https://www.shopvendor.example/Shop/?guid=" + License.UpgradeCode)
     End Sub
 
     Private Sub Register_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed

@@ -81,7 +81,7 @@ Public Class ViewSupportTicket
                 ' shows the connection error instead.
                 If System.Uri.TryCreate(txt.Substring(tmp.Length), System.UriKind.Absolute, target) AndAlso _
                    (target.Scheme = System.Uri.UriSchemeHttp OrElse target.Scheme = System.Uri.UriSchemeHttps) Then
-                    System.Diagnostics.Process.Start(target.AbsoluteUri)
+                    System.Diagnostics.Process.Start("xdg-open", target.AbsoluteUri)
                 Else
                     MsgBox(Res.GetString("UnableToConnect"), MsgBoxStyle.Exclamation, Res.GetString("UnableToConnectTitle"))
                 End If

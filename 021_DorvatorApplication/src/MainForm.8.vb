@@ -566,7 +566,7 @@ Partial Public Class MainForm
         If TVobj Is Nothing = False Then
 
             'Start email application
-            System.Diagnostics.Process.Start(
+            System.Diagnostics.Process.Start("xdg-open",
                     "mailto:?body=" &
                     Replace(
                             Replace(

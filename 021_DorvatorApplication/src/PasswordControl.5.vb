@@ -422,9 +422,9 @@ Try_again:
     End Sub
     Private Sub PasswordControls_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
         Try
-            ' Hands the link text to the shell, which opens it with the registered handler. Any
+            ' Hands the link text to xdg-open, which opens it with the registered handler. Any
             ' failure is shown through ErrorHandler instead of being raised.
-            Process.Start(e.LinkText)
+            Process.Start("xdg-open", e.LinkText)
         Catch ex As Exception
             ErrorHandler.ShowDialog()
         End Try

@@ -964,11 +964,12 @@ Public Class TVClass
     End Function
 
     ''' <summary>
-    ''' Process.Start opens the link with the shell's default handler for it.
+    ''' xdg-open opens the link with the desktop's default handler for it (Mono's Process.Start
+    ''' does not hand a link on).
     ''' </summary>
     Private Sub RichTextBoxControl_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs)
         Try
-            System.Diagnostics.Process.Start(e.LinkText) 'throws an exception if the string is invalid
+            System.Diagnostics.Process.Start("xdg-open", e.LinkText)
         Catch ex As Exception
             ShowDialog()
         End Try

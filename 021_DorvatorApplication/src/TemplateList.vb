@@ -304,7 +304,7 @@ Public Class TemplateList
 
     Private Sub txtDescription_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles txtDescription.LinkClicked
         Try
-            Diagnostics.Process.Start(e.LinkText)
+            Diagnostics.Process.Start("xdg-open", e.LinkText)
         Catch x As Exception
             ErrorHandler.ShowDialog()
         End Try

@@ -106,6 +106,18 @@ Public Class EntryTests
     End Sub
 
     <Fact>
+    Public Sub EmailHandsTheEntryToTheMailProgram()
+        Using App As Running = NewDatabase()
+            NewEntry(App, Sub(d) Boxes(d.PasswordControl1)(0).Text = "alice")
+            Item(App.Main.ListView, "New entry").Selected = True
+            Opener.Clear()
+            Raise(App.Main.butEmail, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(App.Main.butEmail.Links(0)))
+            Assert.StartsWith("mailto:?body=", Opener.Opened())
+            Assert.Contains("alice", Opener.Opened())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub LaunchRunsTheTemplatesMacroWithTheEntrysValues()
         Dim Folder As String = Running.NewFolder()
         Using App As Running = NewDatabase()

@@ -121,4 +121,12 @@ Public Class MessagesTests
         Assert.Contains("The view mode stored in the options is not valid, so it was not applied.", Text)
         Assert.Contains("-2147221499", Text)
     End Sub
+    <Fact>
+    Public Sub HelpOpensTheInstalledHelpFile()
+        Using App As New Running()
+            Opener.Clear()
+            App.Main.mnuHelp.PerformClick()
+            Assert.Equal(IO.Path.Combine(Root, "install", "PasswordManager.chm"), Opener.Opened().Trim())
+        End Using
+    End Sub
 End Class
