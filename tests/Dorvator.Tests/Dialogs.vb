@@ -56,9 +56,19 @@ Friend Class Dialogs
 
     Private Sub Clock_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Clock.Tick
         For Each f As Form In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
-            If Not f.Visible OrElse Not f.Modal OrElse Seen.Contains(f) Then Continue For
+            If Not f.Visible OrElse Not f.Modal Then Continue For
+            If Not Waiting.ContainsKey(f) Then Waiting(f) = Date.Now
+            If Seen.Contains(f) Then
+                ' An answered dialog that stays open would hang the job: it is closed and noted.
+                If Date.Now - Waiting(f) > TimeSpan.FromSeconds(20) AndAlso Not Unexpected.Contains("Still open: " & f.GetType().Name) Then
+                    Unexpected.Add("Still open: " & f.GetType().Name)
+                    f.DialogResult = DialogResult.Cancel
+                End If
+                Continue For
+            End If
             If Answers.Count > 0 AndAlso Answers.Peek().Key.Invoke(f) Then
                 Seen.Add(f)
+                Waiting(f) = Date.Now
                 ' Acted on from the dialog's own message loop, not inside this tick, so dialogs
                 ' that the answer opens in turn are answered too.
                 Dim Act As Action(Of Form) = Answers.Dequeue().Value
@@ -66,7 +76,6 @@ Friend Class Dialogs
                 Return
             End If
             ' A dialog nobody expects is noted and cancelled after a while, so a job can't hang.
-            If Not Waiting.ContainsKey(f) Then Waiting(f) = Date.Now
             If Date.Now - Waiting(f) > TimeSpan.FromSeconds(5) Then
                 Seen.Add(f)
                 Unexpected.Add(f.GetType().Name & ": " & f.Text)

@@ -12,7 +12,7 @@ Public Class EntryTests
         Dim Notes As String = ""
         Using App As Running = NewDatabase()
             App.Dialogs.Answer(Of TemplateList)(Sub(d)
-                                                     d.lstTemplates.Items(0).Selected = True
+                                                     d.lstTemplates.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Login").Selected = True
                                                      d.butOk.PerformClick()
                                                  End Sub) _
                        .Answer(Of PasswordForm)(Sub(d)
@@ -56,7 +56,7 @@ Public Class EntryTests
     Public Sub CancellingTheSheetOfANewEntryLeavesNoEntry()
         Using App As Running = NewDatabase()
             App.Dialogs.Answer(Of TemplateList)(Sub(d)
-                                                     d.lstTemplates.Items(0).Selected = True
+                                                     d.lstTemplates.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = "Login").Selected = True
                                                      d.butOk.PerformClick()
                                                  End Sub) _
                        .Answer(Of PasswordForm)(Sub(d) d.butCancel.PerformClick())

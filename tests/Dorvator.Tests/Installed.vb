@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' The program as the tests find it installed: the installer stand-in puts the default data into
-''' a fresh install folder and writes the registry (with the trial licence), and the user's own
+''' a fresh install folder and writes the registry (with the trial licence), and each user's own
 ''' folder starts empty, as on a first start.
 ''' </summary>
 Friend Module Installed
@@ -12,16 +12,22 @@ Friend Module Installed
     ''' <summary>The user's product folder, where the program keeps its options and files.</summary>
     Friend ReadOnly Property ProductFolder As String
         Get
-            Return Path.Combine(Root, "user", "Dorvator", "Password Manager")
+            Return Path.Combine(Environment.GetEnvironmentVariable("XDG_DATA_HOME"), "Dorvator", "Password Manager")
         End Get
     End Property
 
     Friend Sub Install()
         If IsInstalled Then Return
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Path.Combine(Root, "user"))
-        ' The first start's desktop links go here, not onto the desktop of whoever runs the tests.
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.Combine(Root, "user", "Desktop"))
+        NewUser()
         Installer.Installer.Main({Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "install"), Path.Combine(Root, "install")})
         IsInstalled = True
+    End Sub
+
+    ''' <summary>A new user, whose first start finds no options or files of earlier tests.</summary>
+    Friend Sub NewUser()
+        Dim User As String = Path.Combine(Root, "users", Guid.NewGuid().ToString("N"))
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", User)
+        ' The first start's desktop links go here, not onto the desktop of whoever runs the tests.
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Path.Combine(User, "Desktop"))
     End Sub
 End Module

@@ -81,7 +81,7 @@ Public Class MessagesTests
             App.Main.mnuExit.PerformClick()
         End Using
         Dim Saved As String = Path.Combine(Running.NewFolder(), "Kept.pdb")
-        Using App As New Running()
+        Using App As New Running(SameUser:=True)
             App.Main.mnuNewDatabase.PerformClick()
             ' Not asked again: the question's own answer, Yes, saves the new database.
             App.Dialogs.Answer(Of NewPasswordDialog)(Sub(d)
@@ -93,10 +93,6 @@ Public Class MessagesTests
             Assert.True(App.Dialogs.Done)
             Assert.True(File.Exists(Saved))
         End Using
-        ' Asked again in the tests that follow.
-        Dim Options As New Dorvator.Data.Option.OptionHandler(AppInfo, Path.Combine(ProductFolder, "Options", "MainForm.xml"))
-        Options.SetOption("ShowExitDialog", "1")
-        Options.Save()
     End Sub
 
     <Fact>

@@ -12,9 +12,11 @@ Friend Class Running
     Friend ReadOnly Dialogs As New Dialogs
 
     ''' <summary>BeforeShow may set stored options and add answers for the dialogs that the start
-    ''' shows after the Register dialog and before the start page.</summary>
-    Friend Sub New(Optional ByVal BeforeShow As Action(Of Running) = Nothing)
+    ''' shows after the Register dialog and before the start page. Each start is a new user's,
+    ''' unless SameUser.</summary>
+    Friend Sub New(Optional ByVal BeforeShow As Action(Of Running) = Nothing, Optional ByVal SameUser As Boolean = False)
         Install()
+        If Not SameUser Then NewUser()
         Main = New MainForm()
         Dim Intro As New Dorvator.Data.Option.OptionHandler(Sheets.AppInfo, IO.Path.Combine(ProductFolder, "Options", "Intro.xml"))
         Intro.SetOption("ShowDialog", "0")

@@ -206,29 +206,24 @@ Public Class SupportCentreTests
         ' The first start puts the option files in the user's folder; then automatic connection is
         ' switched on, as in Tools > Options.
         Install()
+        NewUser()
         Call New Dorvator.Application.MainForm().Dispose()
         Dim MainOptions As String = IO.Path.Combine(ProductFolder, "Options", "MainForm.xml")
         Dim Options As New OptionHandler(Sheets.AppInfo, MainOptions)
         Options.SetOption("AutomaticConnection", "1")
         Options.Save()
-        Try
-            Using Server As New Shop()
-                Server.Answer(Server.Ticket("Help"), "Answer")
-                Server.Requests.Clear()
-                Using App As New Running()
-                    ' The check runs on its own thread, started with the program.
-                    Dim Until As Date = Date.Now.AddSeconds(2)
-                    While Date.Now < Until
-                        System.Windows.Forms.Application.DoEvents()
-                    End While
-                    Assert.Empty(Server.Requests)
-                    Assert.True(App.Dialogs.Done)
-                End Using
+        Using Server As New Shop()
+            Server.Answer(Server.Ticket("Help"), "Answer")
+            Server.Requests.Clear()
+            Using App As New Running(SameUser:=True)
+                ' The check runs on its own thread, started with the program.
+                Dim Until As Date = Date.Now.AddSeconds(2)
+                While Date.Now < Until
+                    System.Windows.Forms.Application.DoEvents()
+                End While
+                Assert.Empty(Server.Requests)
+                Assert.True(App.Dialogs.Done)
             End Using
-        Finally
-            Options = New OptionHandler(Sheets.AppInfo, MainOptions)
-            Options.SetOption("AutomaticConnection", "0")
-            Options.Save()
-        End Try
+        End Using
     End Sub
 End Class
