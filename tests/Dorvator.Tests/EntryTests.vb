@@ -26,12 +26,8 @@ Public Class EntryTests
                                                      Box(3).Select(6, 4)
                                                      All(Of Button)(Sheet).Single(Function(b) b.Text = "B").PerformClick()
                                                      Notes = Box(3).Rtf
-                                                     ' The calendar opens from the sheet's own message loop (Mono fails on a
-                                                     ' dialog opened inside the answering timer's tick).
-                                                     d.BeginInvoke(New MethodInvoker(Sub()
-                                                                                         Box(2).Parent.Controls.OfType(Of Button)().Single().PerformClick()
-                                                                                         d.butOk.PerformClick()
-                                                                                     End Sub))
+                                                     Box(2).Parent.Controls.OfType(Of Button)().Single().PerformClick()
+                                                     d.butOk.PerformClick()
                                                  End Sub) _
                        .Answer(Of Dorvator.UI.Dialog.CalendarDialog)(Sub(d)
                                                                          d.Calendar.SetDate(New Date(2027, 1, 2))

@@ -50,25 +50,49 @@ Friend Module Jobs
                                                                  End Sub)
     End Sub
 
-    ''' <summary>File, Save with a password, Close, then File, Open again.</summary>
-    Friend Sub SaveAndReopen(ByVal App As Running)
+    ''' <summary>File, New database, then File, Save under Password; returns the file.</summary>
+    Friend Function SaveNew(ByVal App As Running, ByVal Password As String) As String
+        App.Main.mnuNewDatabase.PerformClick()
+        Return Save(App, Password)
+    End Function
+
+    ''' <summary>File, Save of the open new database under Password; returns the file.</summary>
+    Friend Function Save(ByVal App As Running, ByVal Password As String) As String
+        Dim Database As String = AnswerSave(App, Password)
+        App.Main.mnuSave.PerformClick()
+        Return Database
+    End Function
+
+    ''' <summary>Answers what a new database's first save asks: the password, then the file name,
+    ''' which is returned.</summary>
+    Friend Function AnswerSave(ByVal App As Running, ByVal Password As String) As String
         Dim Database As String = Path.Combine(Running.NewFolder(), "Safe.pdb")
         App.Dialogs.Answer(Of NewPasswordDialog)(Sub(d)
-                                                      d.txtNew.Text = "pw"
-                                                      d.txtConfirm.Text = "pw"
+                                                      d.txtNew.Text = Password
+                                                      d.txtConfirm.Text = Password
                                                       d.butOk.PerformClick()
                                                   End Sub).File(Database)
-        App.Main.mnuSave.PerformClick()
+        Return Database
+    End Function
+
+    ''' <summary>Answers the Login dialog with Password.</summary>
+    Friend Function Login(ByVal Password As String) As Action(Of Login)
+        Return Sub(d)
+                   d.txtPassword.Text = Password
+                   d.butOk.PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>File, Save with a password, Close, then File, Open again.</summary>
+    Friend Sub SaveAndReopen(ByVal App As Running)
+        Dim Database As String = Save(App, "pw")
         App.Main.mnuClose.PerformClick()
-        App.Dialogs.File(Database).Answer(Of Login)(Sub(d)
-                                                        d.txtPassword.Text = "pw"
-                                                        d.butOk.PerformClick()
-                                                    End Sub)
+        App.Dialogs.File(Database).Answer(Of Login)(Login("pw"))
         App.Main.mnuOpenDatabase.PerformClick()
     End Sub
 
-    ''' <summary>Raises a control's event as Mono does, through its protected On... method.</summary>
-    Friend Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal Args As EventArgs)
+    ''' <summary>Raises a control's or a menu's event as Mono does, through its protected On... method.</summary>
+    Friend Sub Raise(ByVal Target As Object, ByVal Name As String, ByVal Args As EventArgs)
         Target.GetType().GetMethod(Name, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
     End Sub
 

@@ -80,15 +80,10 @@ Public Class MessagesTests
             Assert.True(App.Dialogs.Done)
             App.Main.mnuExit.PerformClick()
         End Using
-        Dim Saved As String = Path.Combine(Running.NewFolder(), "Kept.pdb")
         Using App As New Running(SameUser:=True)
             App.Main.mnuNewDatabase.PerformClick()
             ' Not asked again: the question's own answer, Yes, saves the new database.
-            App.Dialogs.Answer(Of NewPasswordDialog)(Sub(d)
-                                                         d.txtNew.Text = "Secret1"
-                                                         d.txtConfirm.Text = "Secret1"
-                                                         d.butOk.PerformClick()
-                                                     End Sub).File(Saved)
+            Dim Saved As String = AnswerSave(App, "Secret1")
             App.Main.mnuClose.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.True(File.Exists(Saved))

@@ -7,32 +7,24 @@ Imports Dorvator.Data.Option
 ''' stand-in (Shop.vb).
 ''' </summary>
 Public Class SupportCentreTests
-    ''' <summary>
-    ''' Acts on the dialog after the dialog driver's tick, which does not tick again while it acts,
-    ''' so that the dialogs the action opens are answered in turn.
-    ''' </summary>
-    Private Shared Function Later(Of T As Form)(ByVal Act As Action(Of T)) As Action(Of T)
-        Return Sub(d) d.BeginInvoke(Act, d)
-    End Function
-
     <Fact>
     Public Sub TicketSentFromTheHelpMenuArrivesWhole()
         Using Server As New Shop(), App As New Running()
             Const Text As String = "Sync fails: 5 € & 50% #2" & vbCrLf & "Ümlaut Ω"
-            App.Dialogs.Answer(Later(Of SendSupportTicket)(Sub(d)
+            App.Dialogs.Answer(Of SendSupportTicket)(Sub(d)
                                                                d.txtDescription.Text = Text
                                                                d.butOk.PerformClick()
-                                                           End Sub)).Message(DialogResult.OK)
+                                                           End Sub).Message(DialogResult.OK)
             App.Main.mnuSendSupportTicket.PerformClick()
             Assert.StartsWith("Your support ticket has been received.", App.Dialogs.Messages(0))
 
             Dim Icon As Integer, Shown As String = Nothing, Title As String = Nothing
-            App.Dialogs.Answer(Later(Of Desktop)(Sub(d)
+            App.Dialogs.Answer(Of Desktop)(Sub(d)
                                                      Icon = d.lstTickets.Items(0).ImageIndex
                                                      d.lstTickets.Items(0).Selected = True
                                                      d.butViewTicket.PerformClick()
                                                      d.butClose.PerformClick()
-                                                 End Sub)) _
+                                                 End Sub) _
                        .Answer(Of ViewSupportTicket)(Sub(d)
                                                          Shown = d.txtDescription.Text
                                                          Title = d.Text
@@ -51,13 +43,13 @@ Public Class SupportCentreTests
         Using Server As New Shop(), App As New Running()
             Server.Answer(Server.Ticket("Help"), "Answer")
             Dim Before As Integer, After As Integer, Shown As String = Nothing, Title As String = Nothing
-            App.Dialogs.Answer(Later(Of Desktop)(Sub(d)
+            App.Dialogs.Answer(Of Desktop)(Sub(d)
                                                      Before = d.lstTickets.Items(0).ImageIndex
                                                      d.lstTickets.Items(0).Selected = True
                                                      d.butViewTicket.PerformClick()
                                                      After = d.lstTickets.Items(0).ImageIndex
                                                      d.butClose.PerformClick()
-                                                 End Sub)) _
+                                                 End Sub) _
                        .Answer(Of ViewSupportTicket)(Sub(d)
                                                          Shown = d.txtDescription.Text
                                                          Title = d.Text
@@ -84,7 +76,7 @@ Public Class SupportCentreTests
         Using Server As New Shop(), App As New Running()
             Dim Id As String = Server.Ticket("Help")
             Dim CanSend As Boolean, Quoted As String = Nothing, Count As Integer
-            App.Dialogs.Answer(Later(Of Desktop)(Sub(d)
+            App.Dialogs.Answer(Of Desktop)(Sub(d)
                                                      d.lstTickets.Items(0).Selected = True
                                                      d.butReply.PerformClick()
                                                      Server.Answer(Id, "Answer")
@@ -92,16 +84,16 @@ Public Class SupportCentreTests
                                                      d.butReply.PerformClick()
                                                      Count = d.lstTickets.Items.Count
                                                      d.butClose.PerformClick()
-                                                 End Sub)) _
+                                                 End Sub) _
                        .Answer(Of ReplyToSupportTicket)(Sub(d)
                                                             CanSend = d.butOk.Enabled
                                                             d.butCancel.PerformClick()
                                                         End Sub) _
-                       .Answer(Later(Of ReplyToSupportTicket)(Sub(d)
+                       .Answer(Of ReplyToSupportTicket)(Sub(d)
                                                                   Quoted = d.txtDescription.Text
                                                                   d.txtDescription.Text &= vbCrLf & "Thanks + bye"
                                                                   d.butOk.PerformClick()
-                                                              End Sub)).Message(DialogResult.OK)
+                                                              End Sub).Message(DialogResult.OK)
             App.Main.mnuViewSupportTickets.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.False(CanSend)
@@ -115,12 +107,12 @@ Public Class SupportCentreTests
     Public Sub RegistrationIsRefusedAndTheProgramStaysATrial()
         Using Server As New Shop(), App As New Running()
             Dim StaysOpen As Boolean
-            App.Dialogs.Answer(Later(Of Register)(Sub(d)
+            App.Dialogs.Answer(Of Register)(Sub(d)
                                                       d.txtLicenseKey.Text = Guid.NewGuid().ToString()
                                                       d.butRegister.PerformClick()
                                                       StaysOpen = d.Visible
                                                       d.butContinueTrial.PerformClick()
-                                                  End Sub)).Message(DialogResult.OK)
+                                                  End Sub).Message(DialogResult.OK)
             App.Main.mnuRegisterSoftware.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.StartsWith("This licence key is already in use", App.Dialogs.Messages(0))
@@ -135,11 +127,11 @@ Public Class SupportCentreTests
     <Fact>
     Public Sub KeyThatIsNotAGuidIsRefusedWithoutAskingTheServer()
         Using Server As New Shop(), App As New Running()
-            App.Dialogs.Answer(Later(Of Register)(Sub(d)
+            App.Dialogs.Answer(Of Register)(Sub(d)
                                                       d.txtLicenseKey.Text = "ABCD-1234"
                                                       d.butRegister.PerformClick()
                                                       d.butContinueTrial.PerformClick()
-                                                  End Sub)).Message(DialogResult.OK)
+                                                  End Sub).Message(DialogResult.OK)
             App.Main.mnuRegisterSoftware.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.StartsWith("This is not a valid licence key.", App.Dialogs.Messages(0))
@@ -155,19 +147,19 @@ Public Class SupportCentreTests
             App.Main.mnuViewSupportTickets.PerformClick()
 
             Dim Kept As String = Nothing
-            App.Dialogs.Answer(Later(Of SendSupportTicket)(Sub(d)
+            App.Dialogs.Answer(Of SendSupportTicket)(Sub(d)
                                                                d.txtDescription.Text = "Help"
                                                                d.butOk.PerformClick()
                                                                Kept = d.txtDescription.Text
                                                                d.butCancel.PerformClick()
-                                                           End Sub)).Message(DialogResult.OK)
+                                                           End Sub).Message(DialogResult.OK)
             App.Main.mnuSendSupportTicket.PerformClick()
 
-            App.Dialogs.Answer(Later(Of Register)(Sub(d)
+            App.Dialogs.Answer(Of Register)(Sub(d)
                                                       d.txtLicenseKey.Text = Guid.NewGuid().ToString()
                                                       d.butRegister.PerformClick()
                                                       d.butContinueTrial.PerformClick()
-                                                  End Sub)).Message(DialogResult.OK)
+                                                  End Sub).Message(DialogResult.OK)
             App.Main.mnuRegisterSoftware.PerformClick()
 
             Assert.True(App.Dialogs.Done)
@@ -183,7 +175,7 @@ Public Class SupportCentreTests
     Public Sub TicketTheServerAnswersNotFoundIsReportedNotShown()
         Using First As New Shop(), App As New Running()
             First.Ticket("Help")
-            App.Dialogs.Answer(Later(Of Desktop)(Sub(d)
+            App.Dialogs.Answer(Of Desktop)(Sub(d)
                                                      ' The server restarts, forgetting the listed ticket: it answers 404.
                                                      First.Dispose()
                                                      Using Restarted As New Shop()
@@ -193,7 +185,7 @@ Public Class SupportCentreTests
                                                          d.butReply.PerformClick()
                                                      End Using
                                                      d.butClose.PerformClick()
-                                                 End Sub)).Message(DialogResult.OK).Message(DialogResult.OK)
+                                                 End Sub).Message(DialogResult.OK).Message(DialogResult.OK)
             App.Main.mnuViewSupportTickets.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.Equal({"The support centre could not be reached. Please check your Internet connection and try again.",

@@ -38,7 +38,7 @@ Public Class TemplateTests
     ''' sees the last key (Backspace for an emptied box).</summary>
     Private Shared Sub Typed(ByVal Box As TextBox, ByVal Text As String)
         Box.Text = Text
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyPressEventArgs(If(Text = "", ChrW(8), Text.Last()))})
+        Raise(Box, "OnKeyPress", New KeyPressEventArgs(If(Text = "", ChrW(8), Text.Last())))
     End Sub
 
     Private Shared Function Texts(ByVal Items As IEnumerable) As String()
