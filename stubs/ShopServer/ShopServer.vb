@@ -52,10 +52,11 @@ Public Module ShopServer
                 Next
             End Using
         End If
+        Dim Page As String = Request.Url.AbsolutePath.ToLowerInvariant()
         Dim Status As Integer = 200
         Dim Body As String
         SyncLock Tickets
-            Select Case Request.Url.AbsolutePath.ToLowerInvariant()
+            Select Case Page
                 Case "/shop/getsupporttickets.asp"
                     Body = Rows(Tickets.FindAll(Function(t) t.LicenseKey = Value(Fields, "guid")))
                 Case "/shop/sendsupportticket.asp"
@@ -67,7 +68,7 @@ Public Module ShopServer
                     If Found Is Nothing Then
                         Status = 404
                         Body = "No such ticket"
-                    ElseIf Request.Url.AbsolutePath.ToLowerInvariant() = "/shop/answersupportticket.asp" Then
+                    ElseIf Page = "/shop/answersupportticket.asp" Then
                         Found.Dialog &= vbLf & vbLf & Value(Fields, "dialog")
                         Found.IsClosed = True
                         Found.IsRead = False
