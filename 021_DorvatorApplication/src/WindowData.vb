@@ -240,8 +240,9 @@ Public Class WindowData
 
     Private Sub EncryptProgressBarThreadWrapper()
         Dim EncryptDialog As New EncryptingProgress(CurrentEncryptProgress)
-        ' Its own message loop, not a modal one, which would leave the main window disabled.
-        System.Windows.Forms.Application.Run(EncryptDialog)
+        ' Its own message loop, not a modal one, which would leave the main window disabled. A save
+        ' that ends before the dialog is shown has closed (and so disposed) it already.
+        If Not EncryptDialog.IsDisposed Then System.Windows.Forms.Application.Run(EncryptDialog)
     End Sub
 
     Private Function SaveEncryptedDataStorage(ByVal FileMode As FileMode, ByRef keyAsByteArr() As Byte) As Boolean

@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Reflection
 Imports System.Xml
 Imports Dorvator.Application
 Imports Dorvator.UI.Dialog
@@ -31,6 +32,10 @@ Public Class DatabaseTests
             Assert.True(File.Exists(File1))
             ' The progress dialog shown while saving leaves the window usable.
             Assert.True(App.Main.Enabled)
+            ' The progress dialog's thread, run as after a save that ends before the dialog is shown,
+            ' may not fail: that ends the program, though this test host goes on.
+            Dim Slot As WindowData = CType(GetType(MainForm).GetField("WindowsData", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(App.Main), WindowData())(0)
+            GetType(WindowData).GetMethod("EncryptProgressBarThreadWrapper", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Slot, Nothing)
             App.Main.mnuClose.PerformClick()
             Assert.Empty(App.Main.treeViewGfx.Nodes)
 
