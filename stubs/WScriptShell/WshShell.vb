@@ -12,9 +12,10 @@ Imports System.Runtime.InteropServices
 
 <ProgId("WScript.Shell")>
 Public Class WshShell
-    ''' <summary>The folder of that name; only "Desktop" is asked for (XDG_DESKTOP_DIR, else ~/Desktop).</summary>
+    ''' <summary>The folder of that name, which exists, as the user's desktop always does on Windows;
+    ''' only "Desktop" is asked for (XDG_DESKTOP_DIR, else ~/Desktop), made when it is missing.</summary>
     Public Function SpecialFolders(ByVal Name As String) As String
-        If Name = "Desktop" Then Return Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
+        If Name = "Desktop" Then Return Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)).FullName
         Return ""
     End Function
 
