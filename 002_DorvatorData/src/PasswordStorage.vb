@@ -111,6 +111,7 @@ Partial Public Class DataStorage
         ' to that specified string
         Public Sub LoadXML(ByRef InXML As String)
             XMLdoc.LoadXml(EncryptXML(InXML))
+            RootNode = XMLdoc.SelectSingleNode("/Root")
         End Sub
 
         ' EncryptXML encrypts the names of the field data rows in the passed XML.
@@ -404,6 +405,7 @@ Partial Public Class DataStorage
                             aRichTextBox = New System.Windows.Forms.RichTextBox
                             aRichTextBox.Rtf = DataText
                             GetFormattedDataSheet = GetFormattedDataSheet & aRichTextBox.Text
+                            aRichTextBox.Dispose()
                         Else
                             GetFormattedDataSheet = GetFormattedDataSheet & "<" & Res.GetString("Empty") & ">"
                         End If
@@ -512,7 +514,7 @@ Partial Public Class DataStorage
             Do
                 bFinished = True
                 For i = 0 To InsertCollection.Count - 1
-                    If InsertCollection.Item(i).Attributes.GetNamedItem("Name").Value = NewName Then
+                    If InsertCollection.Item(i).Attributes.GetNamedItem("Name") IsNot Nothing AndAlso InsertCollection.Item(i).Attributes.GetNamedItem("Name").Value = NewName Then
                         bFinished = False
                         If CopyNumber = 1 Then
                             NewName = Res.GetString("CopyOf") & " " & BaseName
@@ -548,6 +550,7 @@ Partial Public Class DataStorage
             Else
                 DestinationRowNode.ParentNode.AppendChild(RootNode)
             End If
+            OutRootXMLNode.AppendChild(RootNode.Clone())
 
         End Sub
         ' Deletes a row node
@@ -605,9 +608,9 @@ Partial Public Class DataStorage
             Dim storagedoc As New XmlDocument
             storagedoc.XmlResolver = Nothing
             storagedoc.LoadXml(DecryptXML(XMLdoc.OuterXml))
-            Dim collection As XmlNodeList = storagedoc.SelectNodes("//Row[((contains(@Name,'" & SearchText & _
-                                                            "') or contains(@Name_" & Culturename & ",'" & _
-                                                            SearchText & "')) and (@RowType='" & _
+            Dim collection As XmlNodeList = storagedoc.SelectNodes("//Row[((contains(@Name," & XPathLiteral(SearchText) & _
+                                                            ") or contains(@Name_" & Culturename & "," & _
+                                                            XPathLiteral(SearchText) & ")) and (@RowType='" & _
                                                             CInt(DataStorage.PasswordStorage.RowType.Folder) _
                                                             & "' or @RowType='" & _
                                                             CInt(DataStorage.PasswordStorage.RowType.FieldData) & _
@@ -652,6 +655,13 @@ Partial Public Class DataStorage
             End If
         End Function
 
+
+        ' Builds an XPath string literal for the passed text
+        Private Function XPathLiteral(ByVal Value As String) As String
+            If Not Value.Contains("'") Then Return "'" & Value & "'"
+            If Not Value.Contains("""") Then Return """" & Value & """"
+            Return "concat('" & Value.Replace("'", "', ""'"", '") & "')"
+        End Function
 
         Public Function GetRowNode(ByVal RowGUID As Guid) As XmlNode
             Return XMLdoc.SelectSingleNode("//Row[@GUID='" & RowGUID.ToString & "']")

@@ -258,6 +258,14 @@ Public Class TreeTests
             App.Main.mnuEditFindNext.PerformClick()
             Assert.True(App.Dialogs.Done)
             Assert.Equal({"No entry matching ""alice"" was found."}, App.Dialogs.Messages)
+
+            ' An apostrophe is searched for like any other character.
+            Reselect(App, Tree.Nodes(1).Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "Mail"))
+            NewEntry(App, Sub(d) Boxes(d.PasswordControl1)(0).Text = "o'neil")
+            Reselect(App, Tree.Nodes(1))
+            App.Main.txtSearch.Text = "o'neil"
+            App.Main.butSearch.PerformClick()
+            Assert.Equal("My database/Mail", App.Main.cboFullPath.Text)
         End Using
     End Sub
 End Class
