@@ -11,12 +11,13 @@ Private XMLdoc As XmlDocument
     End Property
 
     Public Sub LoadNew(ByRef Tag As String)
-        XMLdoc = New XmlDocument
+        Dim newDoc As New XmlDocument
         ' Clearing the resolver stops LoadXml fetching external DTDs or entities named in the
         ' text.
-        XMLdoc.XmlResolver = Nothing
+        newDoc.XmlResolver = Nothing
         ' Malformed text throws XmlException here, before loaded is set.
-        XMLdoc.LoadXml(Tag)
+        newDoc.LoadXml(Tag)
+        XMLdoc = newDoc
         loaded = True
     End Sub
     Default Public Property Attribute(ByVal attributeName As String) As String
