@@ -56,7 +56,9 @@ Public Class File
         Get
             ' Fully qualified because this class has a field named Registry. Reads
             ' HKEY_LOCAL_MACHINE, so the folder is machine-wide rather than per user.
-            Return CType(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(Registry.ApplicationKey).GetValue("TargetDir"), String)
+            Using AppKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(Registry.ApplicationKey)
+                Return CType(AppKey.GetValue("TargetDir"), String)
+            End Using
         End Get
     End Property
     Public Class Shortcut
@@ -69,11 +71,18 @@ Public Class File
             oShell = CreateObject("WScript.Shell")
             sLinkFile = CType(oShell.SpecialFolders("Desktop"), String)
             ' The .url extension makes WScript save an Internet shortcut, which keeps only
-            ' TargetPath. The URL text itself becomes the file name.
-            oShellLink = oShell.CreateShortcut(sLinkFile & "\" & URL & ".url")
+            ' TargetPath. The URL text, with characters invalid in file names replaced, becomes
+            ' the file name.
+            oShellLink = oShell.CreateShortcut(sLinkFile & "\" & SafeFileName(URL) & ".url")
             oShellLink.TargetPath = URL
             oShellLink.Save()
         End Sub
+        Private Shared Function SafeFileName(ByVal Name As String) As String
+            For Each C As Char In System.IO.Path.GetInvalidFileNameChars()
+                Name = Name.Replace(C, "_"c)
+            Next
+            Return Name
+        End Function
         Public Shared Sub CreateWebLink(ByVal URL As String, ByVal Description As String)
             Dim oShellLink As Object
             Dim oShell As Object
