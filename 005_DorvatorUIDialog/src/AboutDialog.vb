@@ -47,7 +47,7 @@ Public Class AboutDialog
         ' Appends to the designer text, e.g. version 2.1 in stage Beta adds " 2.1 (Beta)".
         lblVersion.Text = lblVersion.Text & " " & AppInfo.Version & DevStageName
         'Set Focus
-        butOk.Focus()
+        butOk.Select()
     End Sub
 
     Private Sub butOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOk.Click
