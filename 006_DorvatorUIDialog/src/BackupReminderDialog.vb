@@ -41,7 +41,7 @@ Public Class BackupReminderDialog
             e.Handled = True
             Beep()
         ElseIf txtNumberOfDays.Text.Length = 0 Then
-            txtNumberOfDays.Enabled = False
+            txtNumberOfDays.Enabled = True
 
         Else
             txtNumberOfDays.Enabled = True
@@ -57,7 +57,8 @@ Public Class BackupReminderDialog
     ''' values, except IsEnabled, which follows every toggle.
     ''' </summary>
     Private Sub butOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOk.Click
-        NumberOfDays = CInt(Me.txtNumberOfDays.Text)
+        Dim days As Integer
+        If Integer.TryParse(Me.txtNumberOfDays.Text, days) Then NumberOfDays = days
         ' The box is read-only, so its text only comes from Date.ToString in the current culture,
         ' which CDate parses back.
         NextBackupDate = CDate(Me.txtNextReminderDate.Text)

@@ -62,6 +62,18 @@ Public Class MessagesTests
                                                   End Sub)
             App.Main.mnuToolsBackupReminder.PerformClick()
             Assert.True(App.Dialogs.Done)
+
+            ' An emptied days box takes a new first digit, and OK while it is empty keeps the number.
+            Dim Typing As Boolean
+            App.Dialogs.Answer(Of BackupReminderDialog)(Sub(d)
+                                                            d.txtNumberOfDays.Text = ""
+                                                            Raise(d.txtNumberOfDays, "OnKeyPress", New KeyPressEventArgs("5"c))
+                                                            Typing = d.txtNumberOfDays.Enabled
+                                                            d.butOk.PerformClick()
+                                                        End Sub)
+            App.Main.mnuToolsBackupReminder.PerformClick()
+            Assert.True(App.Dialogs.Done)
+            Assert.True(Typing)
             App.Main.mnuExit.PerformClick()
         End Using
         Assert.Equal(StandardDate.ConvertToStandard(Chosen), OptionsTests.Stored("MainForm.xml", "NextBackupDate"))
