@@ -103,8 +103,11 @@ Public Class ErrorDialog
                     ' GetBytes writes no byte-order mark. The labels' captions are written into
                     ' the file as shown on screen.
                     Dim FileBytes() As Byte = UniCode.GetBytes(gbErrDescription.Text & ": " & vbCrLf & txtErrDescription.Text & vbCrLf & vbCrLf & lblErrNumber2.Text & " " & lblErrNumber.Text & vbCrLf & lblErrSource2.Text & " " & lblErrSource.Text & vbCrLf & lblDate2.Text & " " & lblDate.Text)
-                    FileStream.Write(FileBytes, 0, FileBytes.Length)
-                    FileStream.Close()
+                    Try
+                        FileStream.Write(FileBytes, 0, FileBytes.Length)
+                    Finally
+                        FileStream.Close()
+                    End Try
                 End If
             End If
 
