@@ -278,6 +278,7 @@ Public Class Options
         x = CInt(tagarr(TagData.OptionHandlerIndex))
         name = tagarr(TagData.OptionName)
         Me.OptionHandlers(x).SetOption(name, tempval.ToString)
+        txt.Tag = Me.BuildTagDataString(x, name, tempval.ToString, tagarr(TagData.Register1), tagarr(TagData.Register2))
     End Sub
 
     Private Sub butOk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butOk.Click
@@ -668,8 +669,9 @@ Public Class Options
 
     ''' <summary>
     ''' These are the positions of the fields after splitting a control's tag. Register0 holds the
-    ''' option value at build time, except on folder buttons, where it holds the index of the paired
-    ''' text box. Register1 and Register2 are used only by integer boxes, as min and max.
+    ''' option value at build time (on integer boxes, the last accepted value), except on folder
+    ''' buttons, where it holds the index of the paired text box. Register1 and Register2 are used
+    ''' only by integer boxes, as min and max.
     ''' </summary>
     Private Enum TagData
         OptionHandlerIndex = 0

@@ -73,13 +73,17 @@ Public Class OptionsTests
                                                Shown.Add(Editor(Of TextBox)(d, "NumberOfSec").Text)
                                                TypeInto(d, "NumberOfSec", "0")
                                                Shown.Add(Editor(Of TextBox)(d, "NumberOfSec").Text)
+                                               ' After a number is taken, a rejected one gives that number back.
+                                               TypeInto(d, "NumberOfSec", "7")
+                                               TypeInto(d, "NumberOfSec", "31")
+                                               Shown.Add(Editor(Of TextBox)(d, "NumberOfSec").Text)
                                                d.butOk.PerformClick()
                                            End Sub)
             App.Main.mnuOptions.PerformClick()
             Assert.True(App.Dialogs.Done)
         End Using
-        Assert.Equal({Before, Before}, Shown)
-        Assert.Equal(Before, Stored("Intro.xml", "NumberOfSec"))
+        Assert.Equal({Before, Before, "7"}, Shown)
+        Assert.Equal("7", Stored("Intro.xml", "NumberOfSec"))
     End Sub
 
     ''' <summary>
