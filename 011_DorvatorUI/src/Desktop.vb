@@ -34,10 +34,14 @@ Public Class Desktop
                 Exit Sub
             End If
             ' The body is decoded as ISO-8859-1 whatever the response headers say.
-            Dim GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-            Dim Response As String = GetTicketsReader.ReadToEnd()
-            GetTicketsReader.Close()
-            GetTicketsResp.Close()
+            Dim Response As String = Nothing
+            Try
+                Using GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    Response = GetTicketsReader.ReadToEnd()
+                End Using
+            Finally
+                GetTicketsResp.Close()
+            End Try
             XMLdoc.LoadXml(Response)
             Dim TicketNodes As XmlNodeList = XMLdoc.SelectNodes("//row")
             lstTickets.Items.Clear()
@@ -162,13 +166,16 @@ Public Class Desktop
                     ' False, the same as no unread tickets.
                     Exit Property
                 End If
-                Dim GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                Dim Response As String = GetTicketsReader.ReadToEnd()
-                GetTicketsReader.Close()
-                GetTicketsResp.Close()
+                Dim Response As String = Nothing
+                Try
+                    Using GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                        Response = GetTicketsReader.ReadToEnd()
+                    End Using
+                Finally
+                    GetTicketsResp.Close()
+                End Try
                 XMLdoc.LoadXml(Response)
                 Dim TicketNodes As XmlNodeList = XMLdoc.SelectNodes("//row")
-                lstTickets.Items.Clear()
                 For Each Ticket As XmlNode In TicketNodes
                     Dim SplitDateTime() As String = Microsoft.VisualBasic.Split(Ticket.Attributes.GetNamedItem("created").Value, "T")
                     If Ticket.Attributes.GetNamedItem("isClosed").Value <> "0" Then
