@@ -95,10 +95,10 @@ Public Class ReplyToSupportTicket
             objRequest.ContentType = "application/x-www-form-urlencoded"
 
             'send the data to the asp page
-            Dim oStreamWriter As New StreamWriter(objRequest.GetRequestStream)
-            oStreamWriter.Write(strPOSTString)
-            ' Closing the writer sends the body, and it must happen before GetResponse.
-            oStreamWriter.Close()
+            Using oStreamWriter As New StreamWriter(objRequest.GetRequestStream)
+                oStreamWriter.Write(strPOSTString)
+                ' Closing the writer sends the body, and it must happen before GetResponse.
+            End Using
 
             'get the page response
             Dim objResponse As HttpWebResponse
@@ -110,12 +110,15 @@ Public Class ReplyToSupportTicket
             End If
 
             'read the response
-            Dim oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-            Dim strResult As String
-            strResult = oStreamReader.ReadToEnd()
-            oStreamReader.Close()
+            Dim strResult As String = ""
+            Try
+                Using oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    strResult = oStreamReader.ReadToEnd()
+                End Using
+            Finally
+                objResponse.Close()
+            End Try
             MsgBox(strResult, MsgBoxStyle.Information, "")
-            objResponse.Close()
 
             Me.Close()
 
@@ -156,10 +159,13 @@ Public Class ReplyToSupportTicket
             End If
 
             'read the response
-            Dim oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-            strTicket = oStreamReader.ReadToEnd()
-            oStreamReader.Close()
-            objResponse.Close()
+            Try
+                Using oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    strTicket = oStreamReader.ReadToEnd()
+                End Using
+            Finally
+                objResponse.Close()
+            End Try
 
             xmlDoc.LoadXml(strTicket)
             ' Only the first row is read; a missing row or attribute throws and is reported as a
