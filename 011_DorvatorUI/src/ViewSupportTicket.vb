@@ -64,10 +64,14 @@ Public Class ViewSupportTicket
                 response.Close()
                 Exit Sub
             End If
-            Dim DataReader As New StreamReader(response.GetResponseStream(), System.Text.Encoding.GetEncoding("iso-8859-1"))
-            Dim xmlString As String = DataReader.ReadToEnd
-            DataReader.Close()
-            response.Close()
+            Dim xmlString As String = Nothing
+            Try
+                Using DataReader As New StreamReader(response.GetResponseStream(), System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    xmlString = DataReader.ReadToEnd
+                End Using
+            Finally
+                response.Close()
+            End Try
 
             xml.LoadXml(xmlString)
 
