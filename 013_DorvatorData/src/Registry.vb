@@ -49,30 +49,39 @@ Public Class Registry
     Public Function GetValue(ByVal ValueName As String) As Object
         ' OpenSubKey returns Nothing for a missing key, so this then throws; a missing value
         ' returns Nothing.
-        Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey).GetValue(ValueName)
+        Using key As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey)
+            Return key.GetValue(ValueName)
+        End Using
     End Function
 
     Public Function GetValue(ByVal KeyName As String, ByVal ValueName As String) As Object
-        Return Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyName).GetValue(ValueName)
+        Using key As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyName)
+            Return key.GetValue(ValueName)
+        End Using
     End Function
 
     Public Function SetValue(ByVal ValueName As String, ByVal value As Object)
         ' The key must already exist; OpenSubKey does not create it.
-        Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey, True).SetValue(ValueName, value)
+        Using key As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey, True)
+            key.SetValue(ValueName, value)
+        End Using
     End Function
 
     Public Function DoesValueExist(ByVal ValueName As String) As Boolean
-        Dim appKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey, True)
-        ' A missing application key counts as the value not existing.
-        If appKey Is Nothing Then Return False
-        For Each name As String In appKey.GetValueNames
-            If name = ValueName Then Return True
-        Next
+        Using appKey As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(ApplicationKey)
+            ' A missing application key counts as the value not existing.
+            If appKey Is Nothing Then Return False
+            For Each name As String In appKey.GetValueNames
+                If name = ValueName Then Return True
+            Next
+        End Using
         Return False
     End Function
 
     Public Function SetValue(ByVal KeyName As String, ByVal ValueName As String, ByVal value As Object)
-        Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyName, True).SetValue(ValueName, value)
+        Using key As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(KeyName, True)
+            key.SetValue(ValueName, value)
+        End Using
     End Function
 
 
