@@ -50,8 +50,8 @@ Public Class ErrorHandler
             ' File, line and column are filled only when symbol files are available. Without them
             ' they come out empty or 0.
             Dim ST As Diagnostics.StackTrace = New Diagnostics.StackTrace(True)
-            ' Frame 0 is this method, and the last frame is the outermost one on the stack.
-            Dim SF As Diagnostics.StackFrame = ST.GetFrame(ST.FrameCount - 1)
+            ' Frame 0 is this method, and frame 1 is the method that called it.
+            Dim SF As Diagnostics.StackFrame = ST.GetFrame(1)
             Dim FileInfo As String = ", File=" & Dorvator.Utilities.File.GetFilenameFromPath(If(SF.GetFileName(), "")) & ", Method=" & SF.GetMethod.Name & ", Line=" & SF.GetFileLineNumber & ", Column=" & SF.GetFileColumnNumber()
             Err.Raise(Number, Assembly.FullName & FileInfo, ProcessVariables(Resource.GetString(CStr(Number)), Variables))
         Else
@@ -155,9 +155,9 @@ Public Class ErrorHandler
     Private Shared Function ProcessVariables(ByVal InString As String, ByRef Variables() As Object) As String
         Dim Builder As String = InString
         If Not Variables Is Nothing Then
-            For i As Integer = 0 To UBound(Variables)
-                ' Placeholders are replaced from %0 upward. With ten or more variables, %1 is
-                ' replaced before %10, so "%10" becomes the second value followed by "0".
+            For i As Integer = UBound(Variables) To 0 Step -1
+                ' Placeholders are replaced from the highest index downward, so %10 is
+                ' replaced before %1 and keeps its own value.
                 Builder = Builder.Replace("%" & i, CStr(Variables(i)))
             Next
         End If
