@@ -29,7 +29,7 @@ Public Class Number
             intValue = CInt(Int(fValue))
         End If
 
-        sdec = fValue.ToString
+        sdec = fValue.ToString("0.##")
 
         ' fValue.ToString uses the current culture, so split on its decimal separator to keep
         ' output culture-independent.
