@@ -331,7 +331,8 @@ Public Class Utilities
 
       'Prepares an string for use in HTML
       Public Shared Function PrepareHTMLTextVariable(ByRef Text As String) As String
-         Dim workingText As String = Text.Replace("<", "&lt;")
+         Dim workingText As String = Text.Replace("&", "&amp;")
+         workingText = workingText.Replace("<", "&lt;")
          workingText = workingText.Replace("""", "&#34;")
          workingText = workingText.Replace("'", "&#39;")
          ' "<" is encoded before newlines become "<br/>", so the inserted tag stays intact. Only
@@ -355,8 +356,12 @@ Public Class Utilities
       Public Shared Overloads Function ConvertFromPointsToPixels(ByVal Value As Single, ByRef InControl As Control) As Object
          Dim g As Drawing.Graphics
          g = InControl.CreateGraphics
-         ' One point is 1/72 inch. At 96 dpi, 12 points gives 16 pixels.
-         Return Value / 72 * (g.DpiY)
+         Try
+            ' One point is 1/72 inch. At 96 dpi, 12 points gives 16 pixels.
+            Return Value / 72 * (g.DpiY)
+         Finally
+            g.Dispose()
+         End Try
       End Function
 
       'Simple function to add all the FontFamilies to any Combo
