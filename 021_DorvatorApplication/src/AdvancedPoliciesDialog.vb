@@ -296,6 +296,7 @@ Partial Public Class AdvancedPolicies
     Private Sub lstPolicies_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstPolicies.SelectedIndexChanged
 
         If lstPolicies.SelectedItems.Count = 0 Then
+            butApply.Enabled = False
             Exit Sub
         End If
 
@@ -522,13 +523,14 @@ Partial Public Class AdvancedPolicies
             Next
 
 
-            If Temp <> "" Then
+            If Len(Temp) >= 3 AndAlso Mid(Temp, 1, 1) <> "#" AndAlso NumberOfWords < MaxWords Then
                 AddWord(Temp, True)
             End If
 
         Catch ex As Exception
             Dorvator.Error.ErrorHandler.ShowDialog()
         Finally
+            If aFile IsNot Nothing Then aFile.Close()
             Me.Cursor = Cursors.Default
             RefreshTab2()
         End Try

@@ -312,9 +312,17 @@ Public Class TemplateTests
                 Form.butImportWordlist.PerformClick()
                 Assert.Equal({"qwerty", "pass", "secret", "its", "last"}, Texts(Form.lstWords.Items))
             End Using
+            ' A last line without a line break follows the same rules as the others.
+            File.WriteAllText(List, "more" & vbCrLf & "#end")
+            Using Form As New AdvancedPolicies(AppInfo, DS, 0)
+                Form.Show()
+                Form.tbMain.SelectedIndex = 1
+                Answers.File(List)
+                Form.butImportWordlist.PerformClick()
+            End Using
             Assert.True(Answers.Done)
             Assert.Equal(2, Told.Count)
-            Assert.Equal({"qwerty", "pass", "secret", "its", "last"}, Enumerable.Range(0, DS.Fields.CountIllegalWords(T, 0)).Select(Function(i) DS.Fields.GetIllegalWord(T, 0, i)))
+            Assert.Equal({"qwerty", "pass", "secret", "its", "last", "more"}, Enumerable.Range(0, DS.Fields.CountIllegalWords(T, 0)).Select(Function(i) DS.Fields.GetIllegalWord(T, 0, i)))
         End Using
     End Sub
 
