@@ -51,6 +51,14 @@ Public Class EncryptingProgress : Inherits Windows.Forms.Form
     Private Sub butClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butClose.Click
         Me.Close()
     End Sub
+    Private Sub EncryptingProgress_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+        If Not ProgressTimer Is Nothing Then
+            ProgressTimer.Enabled = False
+            RemoveHandler ProgressTimer.Elapsed, AddressOf OnTimerProgress
+            ProgressTimer.Dispose()
+            ProgressTimer = Nothing
+        End If
+    End Sub
     Private Sub OnTimerProgress(ByVal Source As Object, ByVal e As System.Timers.ElapsedEventArgs)
         'Calculate Percent
         Dim ProgressPercent As Double = CurrentProgress.EncryptChunkNumber / ((CDbl(ProgressBarControl.Maximum) - CDbl(ProgressBarControl.Minimum)) / 100)
