@@ -6,6 +6,7 @@ Public Class Intro
     Private AppInfo As Information
     Private FileSystem As Dorvator.Data.File
     Private FormHasClosed As Boolean
+    Private aTimer As System.Timers.Timer
     Public ClassOptions As Dorvator.Data.Option.OptionHandler
 
     Private Const OnTimerIntervalMS As Integer = 50
@@ -30,7 +31,7 @@ Public Class Intro
 
         lblVersion.Text = lblVersion.Text & " " & AppInfo.Version & versionString
 
-        Dim aTimer As New System.Timers.Timer
+        aTimer = New System.Timers.Timer
 
         'Hook up the element handler for the Elapsed Timer event
         AddHandler aTimer.Elapsed, AddressOf OnTimerOpacity
@@ -38,8 +39,8 @@ Public Class Intro
         'Set the timer interval
         aTimer.Interval = OnTimerIntervalMS
 
-        'Activate the timer
-        aTimer.Enabled = True
+        'Raise the Elapsed event on the form's UI thread
+        aTimer.SynchronizingObject = Me
 
     End Sub
 
@@ -55,6 +56,8 @@ Public Class Intro
     Private Sub OnTimerOpacity(ByVal source As Object, _
                                 ByVal e As System.Timers.ElapsedEventArgs)
         Dim SecondsToDisplay As Integer
+
+        If Me.HasClosed OrElse Me.IsDisposed Then Exit Sub
 
         Try
             ' The option is read on every tick.
@@ -129,10 +132,16 @@ Public Class Intro
 
     Private Sub Intro_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.HasClosed = False
+
+        'Activate the timer
+        aTimer.Enabled = True
     End Sub
 
     Private Sub Intro_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         ' Lets callers of the non-modal Display check whether the splash is gone.
         Me.HasClosed = True
+        aTimer.Stop()
+        RemoveHandler aTimer.Elapsed, AddressOf OnTimerOpacity
+        aTimer.Dispose()
     End Sub
 End Class
