@@ -95,6 +95,7 @@ Partial Public Class MainForm
 			If i = MaxNumberOfDatabases Then Throw New Exception(Res.GetString("OutOfDatabaseStorageSpace"))
 		Catch ex As Exception
 			ErrorHandler.ShowDialog()
+			Exit Sub
 		End Try
 
 		WindowsData(i) = New WindowData(Res.GetString("NewDatabase"), False, _
@@ -370,14 +371,14 @@ Partial Public Class MainForm
 			ScreenState = CInt(ClassOptions.GetOption("WindowState"))
 
 			' The stored position is fitted to the primary screen's working area. For example,
-			' Left 2000 on a 1920-wide area becomes 0. Width 2100 with Left 100 gives 2000, which
+			' Left 2000 on a 1920-wide area becomes 0. Width 2100 with Left 100 gives 2200, which
 			' is more than 1920, so the width becomes 1820.
 			If ScreenLeft >= Screen.PrimaryScreen.WorkingArea.Width Then ScreenLeft = 0
 			If ScreenTop >= Screen.PrimaryScreen.WorkingArea.Height Then ScreenTop = 0
-			If ScreenWidth - ScreenLeft > Screen.PrimaryScreen.WorkingArea.Width Then
+			If ScreenWidth + ScreenLeft > Screen.PrimaryScreen.WorkingArea.Width Then
 				ScreenWidth = Screen.PrimaryScreen.WorkingArea.Width - ScreenLeft
 			End If
-			If ScreenHeight - ScreenTop > Screen.PrimaryScreen.WorkingArea.Height Then
+			If ScreenHeight + ScreenTop > Screen.PrimaryScreen.WorkingArea.Height Then
 				ScreenHeight = Screen.PrimaryScreen.WorkingArea.Height - ScreenTop
 			End If
 

@@ -157,6 +157,19 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub AStoredWindowThatRunsOffTheScreenIsFittedToIt()
+        Dim Area As System.Drawing.Rectangle = Screen.PrimaryScreen.WorkingArea
+        Using App As New Running(Sub(r)
+                                     r.Main.ClassOptions.SetOption("Left", "100")
+                                     r.Main.ClassOptions.SetOption("Top", "50")
+                                     r.Main.ClassOptions.SetOption("Width", CStr(Area.Width))
+                                     r.Main.ClassOptions.SetOption("Height", CStr(Area.Height))
+                                 End Sub)
+            Assert.Equal({Area.Width - 100, Area.Height - 50}, {App.Main.Width, App.Main.Height})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartPageOpensARecentDatabase()
         Using App As New Running()
             Dim File1 As String = SaveNew(App, "Start1")
