@@ -59,6 +59,7 @@ Partial Public Class MainForm
             End If
         Catch Ex As Exception
             ErrorHandler.ShowDialog()
+            Exit Sub
         End Try
 
         ' The loop runs again only when a failed login is answered Yes, reopening the same file
