@@ -232,6 +232,8 @@ Partial Public Class PasswordControl
             RedrawScaleRectangle()
             Me.ResumeLayout(False)
             BringScaleRectangleToFront()
+        Else
+            Me.ResumeLayout(False)
         End If
     End Sub
 
