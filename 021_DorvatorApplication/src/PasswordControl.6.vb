@@ -221,9 +221,9 @@ Partial Public Class PasswordControl
         ' the setup above raised an error.
         RedrawControls()
 
-        ' -1 means no panel is selected. An index whose panel is now Nothing is reset to -1.
+        ' -1 means no panel is selected. An index with no panel now is reset to -1.
         If PasswordPanelControlsIndex > -1 Then
-            If PasswordPanelControls(PasswordPanelControlsIndex) IsNot Nothing Then
+            If PasswordPanelControls IsNot Nothing AndAlso PasswordPanelControlsIndex < PasswordPanelControls.Length AndAlso PasswordPanelControls(PasswordPanelControlsIndex) IsNot Nothing Then
                 PasswordPanelControls(PasswordPanelControlsIndex).BringToFront()
             Else
                 PasswordPanelControlsIndex = -1
@@ -239,10 +239,13 @@ Partial Public Class PasswordControl
             Dim i As Integer
             If Not PasswordPanelControls Is Nothing Then
                 ' Removing a panel also removes the controls parented to it, such as its help
-                ' button. Only the first four arrays are set to Nothing here.
+                ' button. Only the first four arrays and the help button array are set to
+                ' Nothing here.
                 For i = 0 To PasswordPanelControls.Length - 1
                     Me.Controls.Remove(PasswordPanelControls(i))
+                    If PasswordPanelControls(i) IsNot Nothing Then PasswordPanelControls(i).Dispose()
                 Next
+                PasswordHelpControls = Nothing
                 PasswordPanelControls = Nothing
                 PasswordLabelControls = Nothing
                 PasswordTextBoxControls = Nothing
