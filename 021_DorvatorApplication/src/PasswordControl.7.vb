@@ -388,7 +388,7 @@ Partial Public Class PasswordControl
         ' Tag part 0 is the panel index and part 1 is the field index, as set in CreateInput.
         Dim tempClickObjectArray() As String = CStr(clickedsender.Tag).Split(",")
 
-        PasswordTextBoxControls(CInt(tempClickObjectArray(1))).Parent.Focus()
+        clickedsender.Parent.Focus()
 
         ' Nothing is passed as the event args, so the click handler must not read them.
         PasswordControls_Click(PasswordPanelControls(CInt(tempClickObjectArray(0))), Nothing)
