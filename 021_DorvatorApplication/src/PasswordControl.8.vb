@@ -153,9 +153,9 @@ Partial Public Class PasswordControl
             .Tag = panelPos.ToString & "," & i.ToString & "," & currentGUID.ToString & "," & currentFieldGUID.ToString
             .Text = DataStorage.Fields.GetFieldName(ParentGUID, i, "")  ' Set Text
             If LayoutMode Then
-                ' Disabled in layout mode, so the checked state cannot be changed while the field
+                ' AutoCheck is off in layout mode, so the checked state cannot be changed while the field
                 ' is being arranged.
-                .Enabled = False
+                .AutoCheck = False
                 AddHandler PasswordCheckBoxControls(currentpos).Click, AddressOf CheckboxControls_Click
             Else
                 ' Only the exact stored string "1" checks the box. Empty or any other value leaves
@@ -355,6 +355,8 @@ Partial Public Class PasswordControl
             End If
         Catch ex As Exception
             ErrorHandler.ShowDialog()
+        Finally
+            datecalendar.Dispose()
         End Try
     End Sub
 
