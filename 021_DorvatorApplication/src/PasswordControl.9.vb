@@ -37,7 +37,10 @@ Partial Public Class PasswordControl
             Dim nIndex As Integer = CInt(sIndex(PasswordPanelControl.PanelIndex))
             ' Digits, Backspace and the culture's decimal separator skip every branch below and
             ' are typed as usual.
-            If Not (IsNumeric(Chr(e.KeyData)) Or e.KeyData = Keys.Back Or Chr(e.KeyData) = Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator) Then
+            Dim sSeparator As String = Thread.CurrentThread.CurrentCulture.NumberFormat.NumberDecimalSeparator
+            Dim bSeparator As Boolean = e.KeyCode = Keys.Decimal OrElse (e.KeyCode = Keys.OemPeriod AndAlso sSeparator = ".") OrElse (e.KeyCode = Keys.Oemcomma AndAlso sSeparator = ",")
+            Dim bDigit As Boolean = (e.KeyCode >= Keys.D0 AndAlso e.KeyCode <= Keys.D9) OrElse (e.KeyCode >= Keys.NumPad0 AndAlso e.KeyCode <= Keys.NumPad9)
+            If Not ((e.Modifiers = Keys.None AndAlso (bDigit OrElse bSeparator)) Or e.KeyData = Keys.Back) Then
                 If e.KeyData = Keys.Enter Then
                     ' SelectionFont is Nothing when the selection mixes fonts, so Enter then
                     ' changes nothing.
@@ -61,6 +64,7 @@ Partial Public Class PasswordControl
                         Me.Focus()
                     Else
                         e.Handled = True
+                        e.SuppressKeyPress = True
                         Beep()
                     End If
                 End If
