@@ -331,7 +331,7 @@ Partial Public Class PasswordControl
             'set value of Y
             newY = PointToClient(MousePosition).Y - butRightBottom.Height / 2
             ''set value of y
-            If newY >= 0 And newY < butLeftBottom.Top - butLeftBottom.Height / 2 Then
+            If newY >= 0 And newY < butLeftBottom.Top - butLeftBottom.Height Then
                 butCenterTop.Top = newY
                 butRightTop.Top = butCenterTop.Top
                 butLeftTop.Top = butCenterTop.Top
