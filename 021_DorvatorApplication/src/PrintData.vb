@@ -27,6 +27,7 @@ Public Class PrintData
             ' Create an instance of StreamReader to read the text.
             streamToPrint = New StreamReader(ms)
             Try
+                If printFont IsNot Nothing Then printFont.Dispose()
                 printFont = New Font("Arial", 10)
                 Dim printDlg As PrintDialog
                 Dim pd As New PrintDocument()
@@ -85,7 +86,7 @@ Public Class PrintData
             ' starts at 148.
             yPos = topMargin + (count * _
                printFont.GetHeight(ev.Graphics))
-            layoutRect = New RectangleF(leftMargin, yPos, marginWidth, marginHeight - yPos)
+            layoutRect = New RectangleF(leftMargin, yPos, marginWidth, topMargin + marginHeight - yPos)
             ev.Graphics.DrawString(line, printFont, _
                System.Drawing.Brushes.Black, layoutRect, _
                New StringFormat)
@@ -93,7 +94,7 @@ Public Class PrintData
         End While
 
         ' If more lines exist, print another page.
-        If Not (line Is Nothing) Then
+        If Not (line Is Nothing) AndAlso streamToPrint.Peek() >= 0 Then
             ev.HasMorePages = True
         Else
             ev.HasMorePages = False

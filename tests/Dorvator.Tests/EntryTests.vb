@@ -134,14 +134,19 @@ Public Class EntryTests
         Dim Printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim Before As String() = If(Directory.Exists(Printed), Directory.GetFiles(Printed), {})
         Dim Value As String = "print" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        ' Notes that reach the lower part of the page: every line is printed.
+        Dim Lines As String() = Enumerable.Range(1, 24).Select(Function(i) Value & "-" & i.ToString("00")).ToArray()
         Using App As Running = NewDatabase()
-            NewEntry(App, Sub(d) Boxes(d.PasswordControl1)(0).Text = Value)
+            NewEntry(App, Sub(d)
+                              Boxes(d.PasswordControl1)(0).Text = Value
+                              Boxes(d.PasswordControl1)(3).Text = String.Join(vbLf, Lines)
+                          End Sub)
             Item(App.Main.ListView, "New entry").Selected = True
             App.Dialogs.Answer(Of Form)(Sub(d) CType(d.AcceptButton, Button).PerformClick())
             App.Main.mnuPrint.PerformClick()
             Assert.True(App.Dialogs.Done)
         End Using
-        Assert.True(Threading.SpinWait.SpinUntil(Function() Directory.Exists(Printed) AndAlso Directory.GetFiles(Printed).Except(Before).Any(Function(f) Text(f).Contains(Value)), 60000))
+        Assert.True(Threading.SpinWait.SpinUntil(Function() Directory.Exists(Printed) AndAlso Directory.GetFiles(Printed).Except(Before).Select(AddressOf Text).Any(Function(t) Lines.All(Function(l) t.Contains(l))), 60000))
     End Sub
 
     ''' <summary>The text of a PDF, through Ghostscript (which cups-pdf prints with).</summary>
