@@ -174,13 +174,14 @@ Public Class StartPage
 
 
             Case Selected.ExistingDB
-                Dim dlg As RecentList = New RecentList(AppInfo, AllRecent)
-                Dim result As DialogResult = dlg.ShowDialog
-                If result = DialogResult.OK Then
-                    Filename = dlg.Filename
-                    Me.DialogResult = DialogResult.OK
-                    Me.Close()
-                End If
+                Using dlg As RecentList = New RecentList(AppInfo, AllRecent)
+                    Dim result As DialogResult = dlg.ShowDialog
+                    If result = DialogResult.OK Then
+                        Filename = dlg.Filename
+                        Me.DialogResult = DialogResult.OK
+                        Me.Close()
+                    End If
+                End Using
         End Select
     End Sub
 
