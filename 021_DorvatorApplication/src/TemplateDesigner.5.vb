@@ -66,6 +66,7 @@ Partial Public Class TemplateDesigner
         Catch ex As Exception
             ErrorHandler.ShowDialog()
             Me.Close()
+            Exit Sub
         End Try
 
         ' generate random GUID for templates
@@ -293,7 +294,7 @@ Partial Public Class TemplateDesigner
         ' lstIcons control
         Me.lblIcons.Width = tmpW
         Me.lstIcons.Width = tmpW
-        i = tmpH - Me.lstIcons.Top - Me.lstIcons.HeaderStyle - 24
+        i = tmpH - Me.lstIcons.Top - 24
         If i < 16 Then
             i = 16
         End If
@@ -308,7 +309,7 @@ Partial Public Class TemplateDesigner
         i = Me.lstIcons.Left + Me.lstIcons.Width - Me.rdoSmallIcons.Width + 8
         If i < Me.lstIcons.Left + Me.rdoLargeIcons.Width + 8 Then i = Me.lstIcons.Left + Me.rdoLargeIcons.Width + 8
         Me.rdoSmallIcons.Left = i
-        Me.rdoLargeIcons.Left = Me.rdoSmallIcons.Left - Me.rdoSmallIcons.Width - 8
+        Me.rdoLargeIcons.Left = Me.rdoSmallIcons.Left - Me.rdoLargeIcons.Width - 8
 
 
         ' PAGE 3: Add Field
@@ -615,8 +616,8 @@ Partial Public Class TemplateDesigner
 
             ' if other langs create with no name and description add them before overwritten
             If Me.cboLanguage.SelectedValue <> "" And DataStorage.TemplateName("", TemplateGUID) = "" Then
-                DataStorage.TemplateName(Me.cboLanguage.SelectedValue, TemplateGUID) = txtName.Text
-                DataStorage.TemplateDescription(Me.cboLanguage.SelectedValue, TemplateGUID) = txtDesc.Text
+                DataStorage.TemplateName("", TemplateGUID) = txtName.Text
+                DataStorage.TemplateDescription("", TemplateGUID) = txtDesc.Text
             End If
 
             DataStorage.TemplateName(Me.cboLanguage.SelectedValue, TemplateGUID) = txtName.Text
