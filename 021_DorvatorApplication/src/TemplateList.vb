@@ -190,6 +190,7 @@ Public Class TemplateList
             lngID = oDataStorage.AddPasswordRow(Res.GetString("TestDocument"), templateGUID, False, oDataStorage.TrashcanNode)
             oForm = New PasswordForm(AppInfo, oDataStorage, lngID, False)
             oForm.ShowDialog()
+            oForm.Dispose()
 
         Catch x As Exception
             ' Any failure, including an empty or unreadable filename, ends up in this one
@@ -217,7 +218,7 @@ Public Class TemplateList
             'Else populate new form
             Dim Data() As String
             Dim DataStorageIndex As Integer
-            Data = CStr(lstTemplates.SelectedItems(0).Tag).Split(","c)
+            Data = CStr(lstTemplates.SelectedItems(0).Tag).Split(New Char() {","c}, 2)
             ' The Tag holds "index,filename" as written in PopulateTemplateList, so Data(0) is
             ' the DataStorages index and Data(1) is the path.
             DataStorageIndex = CInt(Data(TagData.DataStorageIndex))
