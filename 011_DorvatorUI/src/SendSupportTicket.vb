@@ -102,9 +102,9 @@ Partial Public Class SendSupportTicket
             Req.ContentLength = System.Text.Encoding.UTF8.GetByteCount(strParam)
             Req.ContentType = "application/x-www-form-urlencoded"
 
-            Dim Vrit As New StreamWriter(Req.GetRequestStream())
-            Vrit.Write(strParam)
-            Vrit.Close()
+            Using Vrit As New StreamWriter(Req.GetRequestStream())
+                Vrit.Write(strParam)
+            End Using
 
             Dim Resp As HttpWebResponse = Req.GetResponse()
             ' GetResponse throws on error statuses, which land in Catch. Other non-200 replies are
@@ -115,12 +115,16 @@ Partial Public Class SendSupportTicket
                 Exit Sub
             End If
 
-            Dim str As New StreamReader(Resp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-            Dim ConnectMsg As String = str.ReadToEnd()
-            str.Close()
+            Dim ConnectMsg As String = Nothing
+            Try
+                Using str As New StreamReader(Resp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
+                    ConnectMsg = str.ReadToEnd()
+                End Using
+            Finally
+                Resp.Close()
+            End Try
 
             MsgBox(ConnectMsg, MsgBoxStyle.Information, "")
-            Resp.Close()
 
             Me.Close()
 
