@@ -5,9 +5,9 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build Dorvator.slnx -nologo -v q -clp:ErrorsOnly
-BIN=021_DorvatorApplication/src/bin/Debug/net48
+BIN=Dorvator.Application/bin/Debug/net48
 export MONO_IOMAP=all
-mono stubs/Installer/bin/Debug/net48/Installer.exe 021_DorvatorApplication/install "$BIN"
+mono stubs/Installer/bin/Debug/net48/Installer.exe Dorvator.Application/install "$BIN"
 grep -q '^ *<add key="ShopServer"' "$BIN/DorvatorApplication.exe.config" ||
     sed -i 's#<appSettings>#<appSettings>\n    <add key="ShopServer" value="http://127.0.0.1:8088" />#' "$BIN/DorvatorApplication.exe.config"
 mono stubs/ShopServer/bin/Debug/net48/ShopServer.exe 8088 > shop.log 2>&1 &
