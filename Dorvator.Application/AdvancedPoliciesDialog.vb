@@ -8,7 +8,7 @@ Partial Public Class AdvancedPolicies
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Column order of lstPolicies. The resize code uses indexes 1 and 2 for the last two columns.
+    ''' Column order of lstPolicies.
     ''' </summary>
     Private Enum ListPoliciesColumn
         CharacterNumber
@@ -114,8 +114,8 @@ Partial Public Class AdvancedPolicies
             ' 400-wide list with a 60-wide first column leaves 340, giving 227 and 113.
             nCount = lstPolicies.Width - CInt(.Item(ListPoliciesColumn.CharacterNumber).Width)
             If nCount < 24 Then nCount = 24
-            .Item(1).Width = CInt(nCount / 3 * 2)
-            .Item(2).Width = CInt(nCount / 3)
+            .Item(ListPoliciesColumn.PolicyType).Width = CInt(nCount / 3 * 2)
+            .Item(ListPoliciesColumn.SpecifiedCharacters).Width = CInt(nCount / 3)
         End With
 
         ' Move Buttonrow
@@ -583,7 +583,7 @@ Partial Public Class AdvancedPolicies
                 ' Nothing edited for the selected entry: Apply is then only useful when the chosen
                 ' character differs from every listed one, which moves the policy to a new
                 ' character.
-                If CInt(cboPolicyType.SelectedValue) = DataStorage.Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iSelected) And txtCharacters.Text = lstPolicies.SelectedItems(0).SubItems(2).Text Then
+                If CInt(cboPolicyType.SelectedValue) = DataStorage.Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iSelected) And txtCharacters.Text = lstPolicies.SelectedItems(0).SubItems(ListPoliciesColumn.SpecifiedCharacters).Text Then
 
                     Dim bInList As Boolean
                     bInList = False

@@ -19,8 +19,8 @@ Public Class DynamicPassword
 
     Private Sub txtPort_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPort.KeyPress
 
-        ' ChrW(8) is backspace, allowed so digits can be deleted.
-        If IsNumeric(e.KeyChar) = False And e.KeyChar <> ChrW(8) Then
+        ' Backspace is allowed so digits can be deleted.
+        If IsNumeric(e.KeyChar) = False And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
             Beep()
         End If

@@ -781,7 +781,7 @@ Partial Public Class MainForm
     Private Sub txtSearch_KeyPress(ByVal sender As Object,
                                  ByVal e As Windows.Forms.KeyPressEventArgs) _
                 Handles txtSearch.KeyPress
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             butSearch.PerformClick()
             ' Marking the key handled stops the text box from handling Enter itself.
             e.Handled = True

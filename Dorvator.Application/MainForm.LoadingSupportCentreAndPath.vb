@@ -45,7 +45,7 @@ Partial Public Class MainForm
         Try
 
             NewWindow = 0
-            While NewWindow <= 99
+            While NewWindow < MaxNumberOfDatabases
                 If Not WindowsData(NewWindow) Is Nothing Then
                     NewWindow += 1
                 Else
@@ -203,7 +203,7 @@ Partial Public Class MainForm
 
     Private Sub cboFullPath_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboFullPath.KeyPress
         If Not TVobj Is Nothing Then
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 butGo.PerformClick()
                 ' This stops the Enter character from getting any further default handling once
                 ' the Go button has run.

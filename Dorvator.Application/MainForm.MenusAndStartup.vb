@@ -88,7 +88,7 @@ Partial Public Class MainForm
 	Private Sub NewDatabase()
 		Dim i As Integer
 		Try
-			For i = 0 To 99
+			For i = 0 To MaxNumberOfDatabases - 1
 				' When slots 0 to 99 are all filled, the loop leaves i at 100.
 				If WindowsData(i) Is Nothing Then Exit For
 			Next

@@ -261,7 +261,7 @@ Partial Public Class PasswordControl
             .Top = PasswordLabelControls(panelPos).Top + PasswordLabelControls(currentpos).Height ''' Set Top
             ' Reserves 24 pixels for the button and 24 for margins. On a 300 pixel panel with Left
             ' 8, the box is 252 wide, the button starts at 268 and ends at 292, leaving 8 pixels.
-            .Width = PasswordPanelControls(panelPos).Width - 24 - 24       ' Set Width
+            .Width = PasswordPanelControls(panelPos).Width - DateButtonWidth - 24 ' Set Width
             ' Read-only, so the date can only change through the calendar button.
             .ReadOnly = True
             ' Calculate the height of the label from its text and font using the border and padding
@@ -300,7 +300,7 @@ Partial Public Class PasswordControl
             .Parent = PasswordPanelControls(panelPos)         ' Set Parent will automatically add control to the parent controls list
             .Left = PasswordTextBoxControls(currentpostextbox).Left + PasswordTextBoxControls(currentpostextbox).Width + 8           ' Set Left
             .Top = PasswordTextBoxControls(currentpostextbox).Top ''' Set Top
-            .Width = 24                ' Set Width
+            .Width = DateButtonWidth ' Set Width
             ' Fixed at DateButtonHeight regardless of the field font size.
             .Height = DateButtonHeight ' Set Height
             ' Set visual effects
@@ -381,10 +381,10 @@ Partial Public Class PasswordControl
 
             If PasswordTextBoxControls(i).SelectionFont.Bold() = True Then
                 'remove bold
-                TypeFontStyle -= 1
+                TypeFontStyle -= FontStyle.Bold
             Else
                 'add bold
-                TypeFontStyle += 1
+                TypeFontStyle += FontStyle.Bold
             End If
 
             ' Built from the selection font, so the family and size are kept and only the style
@@ -417,10 +417,10 @@ Partial Public Class PasswordControl
 
             If PasswordTextBoxControls(i).SelectionFont.Italic() = True Then
                 'remove italic
-                TypeFontStyle -= 2
+                TypeFontStyle -= FontStyle.Italic
             Else
                 'add italic
-                TypeFontStyle += 2
+                TypeFontStyle += FontStyle.Italic
             End If
 
             Dim TypeFont As New Font(PasswordTextBoxControls(i).SelectionFont, TypeFontStyle)
@@ -449,10 +449,10 @@ Partial Public Class PasswordControl
 
             If PasswordTextBoxControls(i).SelectionFont.Underline() = True Then
                 'remove underline
-                TypeFontStyle -= 4
+                TypeFontStyle -= FontStyle.Underline
             Else
                 'add underline
-                TypeFontStyle += 4
+                TypeFontStyle += FontStyle.Underline
             End If
 
             Dim TypeFont As New Font(PasswordTextBoxControls(i).SelectionFont, TypeFontStyle)

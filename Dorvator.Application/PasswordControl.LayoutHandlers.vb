@@ -318,8 +318,8 @@ Partial Public Class PasswordControl
         Try
             ' Digits and backspace reach the text box. Enter commits, Escape reverts, and any
             ' other key is suppressed with a beep, so a minus sign can never be typed.
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> Chr(8) Then
-                If e.KeyChar = Chr(13) Then
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
+                If e.KeyChar = ControlChars.Cr Then
                     'Enter key has been pressed
                     PasswordPanelControls(PasswordPanelControlsIndex).Left = CInt(txtLocationX.Text)
                     ' The live control is set before the stored setting, so a failure in
@@ -329,7 +329,7 @@ Partial Public Class PasswordControl
                     ' Moving focus to the user control takes it out of the text box, which
                     ' ends the edit.
                     Me.Focus()
-                ElseIf e.KeyChar = Chr(27) Then
+                ElseIf e.KeyChar = ChrW(Keys.Escape) Then
                     'Escape key has been pressed
                     txtLocationX.Text = PasswordPanelControls(PasswordPanelControlsIndex).Left.ToString
                     Me.Focus()
@@ -347,14 +347,14 @@ Partial Public Class PasswordControl
     Private Sub txtLocationY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtLocationY.KeyPress
         'If number or backspace, accept it
         Try
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> Chr(8) Then
-                If e.KeyChar = Chr(13) Then
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
+                If e.KeyChar = ControlChars.Cr Then
                     'Enter key has been pressed
                     PasswordPanelControls(PasswordPanelControlsIndex).Top = CInt(txtLocationY.Text)
                     DataStorage.Fields.SetFieldTopPos(ParentGUID, GetIndexFromPanel, CInt(txtLocationY.Text))
                     RedrawScaleRectangle()
                     Me.Focus()
-                ElseIf e.KeyChar = Chr(27) Then
+                ElseIf e.KeyChar = ChrW(Keys.Escape) Then
                     'Escape key has been pressed
                     txtLocationY.Text = PasswordPanelControls(PasswordPanelControlsIndex).Top.ToString
                     Me.Focus()
@@ -372,14 +372,14 @@ Partial Public Class PasswordControl
     Private Sub txtSizeX_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSizeX.KeyPress
         'If number or backspace, accept it
         Try
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> Chr(8) Then
-                If e.KeyChar = Chr(13) Then
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
+                If e.KeyChar = ControlChars.Cr Then
                     'Enter key has been pressed
                     PasswordPanelControls(PasswordPanelControlsIndex).Width = CInt(txtSizeX.Text)
                     DataStorage.Fields.SetFieldWidth(ParentGUID, GetIndexFromPanel, CInt(txtSizeX.Text))
                     RedrawScaleRectangle()
                     Me.Focus()
-                ElseIf e.KeyChar = Chr(27) Then
+                ElseIf e.KeyChar = ChrW(Keys.Escape) Then
                     'Escape key has been pressed
                     txtSizeX.Text = PasswordPanelControls(PasswordPanelControlsIndex).Width.ToString
                     Me.Focus()
@@ -397,14 +397,14 @@ Partial Public Class PasswordControl
     Private Sub txtSizeY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtSizeY.KeyPress
         'If number or backspace, accept it
         Try
-            If Not IsNumeric(e.KeyChar) And e.KeyChar <> Chr(8) Then
-                If e.KeyChar = Chr(13) Then
+            If Not IsNumeric(e.KeyChar) And e.KeyChar <> ControlChars.Back Then
+                If e.KeyChar = ControlChars.Cr Then
                     'Enter key has been pressed
                     PasswordPanelControls(PasswordPanelControlsIndex).Height = CInt(txtSizeY.Text)
                     DataStorage.Fields.SetFieldHeight(ParentGUID, GetIndexFromPanel, CInt(txtSizeY.Text))
                     RedrawScaleRectangle()
                     Me.Focus()
-                ElseIf e.KeyChar = Chr(27) Then
+                ElseIf e.KeyChar = ChrW(Keys.Escape) Then
                     'Escape key has been pressed
                     txtSizeY.Text = PasswordPanelControls(PasswordPanelControlsIndex).Height.ToString
                     Me.Focus()

@@ -165,8 +165,8 @@ Partial Public Class PasswordControl
                 .Left = 8
                 Lefte = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
-                .Width = 24
-                .Height = 24
+                .Width = RichTextButtonWidth
+                .Height = RichTextButtonHeight
                 .ForeColor = Color.White
                 .BackgroundImage = ImageList1.Images(0)
                 .TextAlign = ContentAlignment.TopCenter
@@ -200,11 +200,11 @@ Partial Public Class PasswordControl
             With PasswordItalicControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte + 24
+                .Left = Lefte + RichTextButtonWidth
                 Lefte = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
-                .Width = 24
-                .Height = 24
+                .Width = RichTextButtonWidth
+                .Height = RichTextButtonHeight
                 .ForeColor = Color.White
                 .BackgroundImage = ImageList1.Images(0)
                 .TextAlign = ContentAlignment.TopCenter
@@ -234,11 +234,11 @@ Partial Public Class PasswordControl
             With PasswordUnderlineControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte + 24
+                .Left = Lefte + RichTextButtonWidth
                 Lefte = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
-                .Width = 24
-                .Height = 24
+                .Width = RichTextButtonWidth
+                .Height = RichTextButtonHeight
                 .ForeColor = Color.White
                 .BackgroundImage = ImageList1.Images(0)
                 .TextAlign = ContentAlignment.TopCenter

@@ -786,7 +786,7 @@ Public Class TVClass
             For Each SourceXMLNode In ClipboardXMLNodes
                 DataStorage.PasteNode(DestinationXMLNode, SourceXMLNode, AddedXMLNode, CurrentrowType)
                 'if expandable row
-                If CurrentrowType = 5 Or CurrentrowType = 4 Then
+                If CurrentrowType = PasswordStorage.RowType.Folder Or CurrentrowType = PasswordStorage.RowType.Trashcan Then
                     'draw xmlnode in treeview
                     Draw(AddedXMLNode, TVGfx.SelectedNode)
                     'expand xmlnode in treeview

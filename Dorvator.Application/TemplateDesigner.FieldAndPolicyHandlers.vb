@@ -38,7 +38,7 @@ Partial Public Class TemplateDesigner
 
         txtFieldName.Text = ""
         txtFieldDescription.Text = ""
-        cboFieldType.SelectedIndex = 0
+        cboFieldType.SelectedIndex = ComboboxFieldTypes.TextField
 
         ' False, because the selected row no longer exists and there is nothing to reselect.
         RefreshFieldList(False)
@@ -79,13 +79,13 @@ Partial Public Class TemplateDesigner
                     ' in all three places together.
                     Select Case DataStorage.Fields.GetFieldType(TemplateGUID, i)
                         Case PasswordStorage.FieldType.Password
-                            cboFieldType.SelectedIndex = 1
+                            cboFieldType.SelectedIndex = ComboboxFieldTypes.PasswordField
                         Case PasswordStorage.FieldType.TextBox
-                            cboFieldType.SelectedIndex = 0
+                            cboFieldType.SelectedIndex = ComboboxFieldTypes.TextField
                         Case PasswordStorage.FieldType.DateField
-                            cboFieldType.SelectedIndex = 2
+                            cboFieldType.SelectedIndex = ComboboxFieldTypes.DateField
                         Case Else
-                            cboFieldType.SelectedIndex = 3
+                            cboFieldType.SelectedIndex = ComboboxFieldTypes.Checkbox
                     End Select
 
                 End If
@@ -136,13 +136,13 @@ Partial Public Class TemplateDesigner
             DataStorage.Fields.SetFieldDescription(TemplateGUID, i, txtFieldDescription.Text, CStr(cboLanguage.SelectedValue))
 
             Select Case cboFieldType.SelectedIndex
-                Case 1
+                Case ComboboxFieldTypes.PasswordField
                     DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.Password)
-                Case 0
+                Case ComboboxFieldTypes.TextField
                     DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.TextBox)
-                Case 2
+                Case ComboboxFieldTypes.DateField
                     DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.DateField)
-                Case 3
+                Case ComboboxFieldTypes.Checkbox
                     DataStorage.Fields.SetFieldType(TemplateGUID, i, PasswordStorage.FieldType.Checkbox)
             End Select
 
@@ -213,7 +213,7 @@ Partial Public Class TemplateDesigner
 
         ' Only digits and backspace (code 8) are let through. Any other key is swallowed with a
         ' beep and does not enable Apply Policy.
-        If Not (IsNumeric(e.KeyChar)) And Not (AscW(e.KeyChar) = 8) Then
+        If Not (IsNumeric(e.KeyChar)) And Not (e.KeyChar = ControlChars.Back) Then
             e.Handled = True
             Beep()
             Exit Sub
@@ -224,7 +224,7 @@ Partial Public Class TemplateDesigner
     End Sub
     Private Sub txtMaximumChars_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtMaximumChars.KeyPress
 
-        If Not (IsNumeric(e.KeyChar)) And Not (AscW(e.KeyChar) = 8) Then
+        If Not (IsNumeric(e.KeyChar)) And Not (e.KeyChar = ControlChars.Back) Then
             e.Handled = True
             Beep()
             Exit Sub
@@ -604,13 +604,13 @@ Partial Public Class TemplateDesigner
 
                 Select Case DataStorage.Fields.GetFieldType(TemplateGUID, i)
                     Case PasswordStorage.FieldType.Password
-                        DisplayValue = CStr(cboFieldType.Items.Item(1))
+                        DisplayValue = CStr(cboFieldType.Items.Item(ComboboxFieldTypes.PasswordField))
                     Case PasswordStorage.FieldType.TextBox
-                        DisplayValue = CStr(cboFieldType.Items.Item(0))
+                        DisplayValue = CStr(cboFieldType.Items.Item(ComboboxFieldTypes.TextField))
                     Case PasswordStorage.FieldType.DateField
-                        DisplayValue = CStr(cboFieldType.Items.Item(2))
+                        DisplayValue = CStr(cboFieldType.Items.Item(ComboboxFieldTypes.DateField))
                     Case PasswordStorage.FieldType.Checkbox
-                        DisplayValue = CStr(cboFieldType.Items.Item(3))
+                        DisplayValue = CStr(cboFieldType.Items.Item(ComboboxFieldTypes.Checkbox))
                 End Select
 
                 lstCreated.Items(i).SubItems.Add(DisplayValue)

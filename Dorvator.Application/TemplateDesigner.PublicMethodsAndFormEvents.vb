@@ -323,11 +323,11 @@ Partial Public Class TemplateDesigner
         ' pbTab3ButtonRow
         Me.pbTab3ButtonRow.Top = Me.lstCreated.Top + i + 8
         ' change column headers widths
-        i = Me.lstCreated.Width - Me.lstCreated.Columns(2).Width
+        i = Me.lstCreated.Width - Me.lstCreated.Columns(ListCreatedColumn.IsPassword).Width
         If i < 24 Then i = 24
         With lstCreated.Columns
-            .Item(0).Width = i / 3
-            .Item(1).Width = i / 3 * 2
+            .Item(ListCreatedColumn.Name).Width = i / 3
+            .Item(ListCreatedColumn.Description).Width = i / 3 * 2
         End With
         Me.pbTab3ButtonRow.Width = tmpW + 16
         ' butRemove
@@ -371,10 +371,10 @@ Partial Public Class TemplateDesigner
         With Me.lstPasswordFields.Columns
             ' The columns take 2/6, 1/6 and 1/6 of tmpW, and the last takes what remains. With
             ' tmpW of 600 the widths are 200, 100, 100 and 200.
-            .Item(0).Width = tmpW / 6 * 2
-            .Item(1).Width = tmpW / 6
-            .Item(2).Width = tmpW / 6
-            .Item(3).Width = tmpW - ((tmpW / 6) * 4)
+            .Item(ListPasswordFieldsColumn.Name).Width = tmpW / 6 * 2
+            .Item(ListPasswordFieldsColumn.MinimumNumberOfCharacters).Width = tmpW / 6
+            .Item(ListPasswordFieldsColumn.MaximumNumberOfCharacters).Width = tmpW / 6
+            .Item(ListPasswordFieldsColumn.PolicyType).Width = tmpW - ((tmpW / 6) * 4)
         End With
         Me.lblMinNumber.Top = Me.lstPasswordFields.Top + i + 8
         Me.txtMinimumChars.Top = Me.lblMinNumber.Top
@@ -727,13 +727,13 @@ Partial Public Class TemplateDesigner
         ' if you choose to reverse order, make sure that you reverse order of PasswordStorage.FieldType ENumerator and the
         ' validation Function(IsExisitingPasswordComplex())
         Select Case Me.cboFieldType.SelectedIndex
-            Case 1
+            Case ComboboxFieldTypes.PasswordField
                 tmpFieldType = PasswordStorage.FieldType.Password
-            Case 0
+            Case ComboboxFieldTypes.TextField
                 tmpFieldType = PasswordStorage.FieldType.TextBox
-            Case 2
+            Case ComboboxFieldTypes.DateField
                 tmpFieldType = PasswordStorage.FieldType.DateField
-            Case 3
+            Case ComboboxFieldTypes.Checkbox
                 tmpFieldType = PasswordStorage.FieldType.Checkbox
         End Select
 
@@ -758,7 +758,7 @@ Partial Public Class TemplateDesigner
         Me.txtFieldName.Text = ""
         Me.txtFieldDescription.Text = ""
         ' After adding, the type returns to index 0, which is Complex.
-        Me.cboFieldType.SelectedIndex = 0
+        Me.cboFieldType.SelectedIndex = ComboboxFieldTypes.TextField
 
         Me.txtFieldName.Focus()
 

@@ -120,7 +120,7 @@ Partial Public Class TemplateDesigner
         ' selected and the language list is filled.
         GetOptions()
         ' Select the first field type
-        cboFieldType.SelectedIndex = 0
+        cboFieldType.SelectedIndex = ComboboxFieldTypes.TextField
 
         PopulateLanguageList()
 

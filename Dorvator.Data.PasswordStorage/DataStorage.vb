@@ -451,16 +451,16 @@ Partial Public Class DataStorage
                 Dim FontSize As Single
                 Dim FontFlags As Integer
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontBold").Value = "1" Then
-                    FontFlags = FontFlags + 1
+                    FontFlags = FontFlags + Drawing.FontStyle.Bold
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontUnderline").Value = "1" Then
-                    FontFlags = FontFlags + 4
+                    FontFlags = FontFlags + Drawing.FontStyle.Underline
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontItalic").Value = "1" Then
-                    FontFlags = FontFlags + 2
+                    FontFlags = FontFlags + Drawing.FontStyle.Italic
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontStrikeout").Value = "1" Then
-                    FontFlags = FontFlags + 8
+                    FontFlags = FontFlags + Drawing.FontStyle.Strikeout
                 End If
 
                 FontSize = Globalization.Number.FromStandardFormat(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontSize").Value)
@@ -505,16 +505,16 @@ Partial Public Class DataStorage
                 Dim FontSize As Single
                 Dim FontFlags As Integer
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontInputBold").Value = "1" Then
-                    FontFlags = FontFlags + 1
+                    FontFlags = FontFlags + Drawing.FontStyle.Bold
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontInputUnderline").Value = "1" Then
-                    FontFlags = FontFlags + 4
+                    FontFlags = FontFlags + Drawing.FontStyle.Underline
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontInputItalic").Value = "1" Then
-                    FontFlags = FontFlags + 2
+                    FontFlags = FontFlags + Drawing.FontStyle.Italic
                 End If
                 If AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontInputStrikeout").Value = "1" Then
-                    FontFlags = FontFlags + 8
+                    FontFlags = FontFlags + Drawing.FontStyle.Strikeout
                 End If
 
                 FontSize = Globalization.Number.FromStandardFormat(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("FontInputSize").Value)

@@ -36,8 +36,8 @@ Public Class BackupReminderDialog
     End Sub
 
     Private Sub txtNumberOfDays_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtNumberOfDays.KeyPress
-        ' Backspace, Chr(8), is let through so digits can be deleted.
-        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = Chr(8) Then
+        ' Backspace is let through so digits can be deleted.
+        If Not IsNumeric(e.KeyChar) And Not e.KeyChar = ControlChars.Back Then
             e.Handled = True
             Beep()
         ElseIf txtNumberOfDays.Text.Length = 0 Then

@@ -26,8 +26,8 @@ Public Class Desktop
             Dim GetTicketsResp As HttpWebResponse = GetTicketsReq.GetResponse()
             ' Error statuses that GetResponse throws on land in the Catch. Only non-200 responses
             ' that do not throw arrive here.
-            If GetTicketsResp.StatusCode <> 200 Then
-                MsgBox(Me.Res.GetString("GetFailed") & CStr(GetTicketsResp.StatusCode) & "/" & GetTicketsResp.StatusDescription, 48, Me.Res.GetString("GetFailedTitle"))
+            If GetTicketsResp.StatusCode <> HttpStatusCode.OK Then
+                MsgBox(Me.Res.GetString("GetFailed") & CStr(GetTicketsResp.StatusCode) & "/" & GetTicketsResp.StatusDescription, MsgBoxStyle.Exclamation, Me.Res.GetString("GetFailedTitle"))
                 GetTicketsResp.Close()
                 ' A failed fetch closes the whole window, not just the list.
                 Me.Close()
@@ -65,7 +65,7 @@ Public Class Desktop
             Next
             lblNumTickets.Text = Me.Res.GetString("NumTickets").Replace("[NumTickets]", TicketNodes.Count.ToString)
         Catch
-            MsgBox(Me.Res.GetString("GetFailed") & " " & Me.Res.GetString("CheckConnection"), 48, Me.Res.GetString("GetFailedTitle"))
+            MsgBox(Me.Res.GetString("GetFailed") & " " & Me.Res.GetString("CheckConnection"), MsgBoxStyle.Exclamation, Me.Res.GetString("GetFailedTitle"))
             Me.Close()
         End Try
     End Sub
@@ -159,8 +159,8 @@ Public Class Desktop
                 Dim GetTicketsReq As HttpWebRequest = HttpWebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("ShopServer"), "https://www.support-portal.example") & "/shop/getsupporttickets.asp?guid=" + License.LicenseKey + "&Culture=" + Threading.Thread.CurrentThread.CurrentCulture.ToString + "&Product=" + AppInfo.Name.Replace(" ", "%20") + "&Version=" + AppInfo.Version)
                 GetTicketsReq.KeepAlive = False
                 Dim GetTicketsResp As HttpWebResponse = GetTicketsReq.GetResponse()
-                If GetTicketsResp.StatusCode <> 200 Then
-                    MsgBox(Me.Res.GetString("GetFailed") & CStr(GetTicketsResp.StatusCode) & "/" & GetTicketsResp.StatusDescription, 48, Me.Res.GetString("GetFailedTitle"))
+                If GetTicketsResp.StatusCode <> HttpStatusCode.OK Then
+                    MsgBox(Me.Res.GetString("GetFailed") & CStr(GetTicketsResp.StatusCode) & "/" & GetTicketsResp.StatusDescription, MsgBoxStyle.Exclamation, Me.Res.GetString("GetFailedTitle"))
                     GetTicketsResp.Close()
                     ' Exit Property leaves the Boolean at its default, so a failed fetch reports
                     ' False, the same as no unread tickets.
@@ -188,7 +188,7 @@ Public Class Desktop
                 Next
 
             Catch
-                MsgBox(Me.Res.GetString("GetFailed") & " " & Me.Res.GetString("CheckConnection"), 48, Me.Res.GetString("GetFailedTitle"))
+                MsgBox(Me.Res.GetString("GetFailed") & " " & Me.Res.GetString("CheckConnection"), MsgBoxStyle.Exclamation, Me.Res.GetString("GetFailedTitle"))
                 Exit Property
             End Try
             Return False

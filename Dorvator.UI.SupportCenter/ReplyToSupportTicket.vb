@@ -103,7 +103,7 @@ Public Class ReplyToSupportTicket
             'get the page response
             Dim objResponse As HttpWebResponse
             objResponse = objRequest.GetResponse
-            If objResponse.StatusCode <> 200 Then  'OK
+            If objResponse.StatusCode <> HttpStatusCode.OK Then
                 MsgBox(Res.GetString("SendFailed") & objResponse.StatusCode & "/" & objResponse.StatusDescription, vbExclamation, Res.GetString("Failed"))
                 objResponse.Close()
                 Exit Sub
@@ -152,7 +152,7 @@ Public Class ReplyToSupportTicket
             'get the page response
             Dim objResponse As HttpWebResponse
             objResponse = objRequest.GetResponse
-            If objResponse.StatusCode <> 200 Then  'OK
+            If objResponse.StatusCode <> HttpStatusCode.OK Then
                 MsgBox(Res.GetString("RetrieveFailed") & objResponse.StatusCode & "/" & objResponse.StatusDescription, vbExclamation, Res.GetString("RetrieveFailedTitle"))
                 objResponse.Close()
                 Exit Sub

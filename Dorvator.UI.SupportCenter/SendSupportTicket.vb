@@ -109,7 +109,7 @@ Partial Public Class SendSupportTicket
             Dim Resp As HttpWebResponse = Req.GetResponse()
             ' GetResponse throws on error statuses, which land in Catch. Other non-200 replies are
             ' reported here, and the dialog stays open so the text can be sent again.
-            If Not (Resp.StatusCode = 200) Then
+            If Not (Resp.StatusCode = HttpStatusCode.OK) Then
                 MsgBox(Res.GetString("SendFailed") & CStr(CInt(Resp.StatusCode)) & "/" & Resp.StatusDescription, MsgBoxStyle.Exclamation, Res.GetString("Failed"))
                 Resp.Close()
                 Exit Sub

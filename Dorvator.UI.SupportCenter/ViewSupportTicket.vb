@@ -59,7 +59,7 @@ Public Class ViewSupportTicket
             Dim response As HttpWebResponse = CType(request.GetResponse(), HttpWebResponse)
             ' GetResponse throws for error statuses, so this branch only sees other non-200
             ' replies.
-            If Not response.StatusCode = 200 Then
+            If Not response.StatusCode = HttpStatusCode.OK Then
                 MsgBox(Res.GetString("Failed") & CStr(CInt(response.StatusCode)) & "/" & response.StatusDescription, MsgBoxStyle.Exclamation, Res.GetString("UnableToConnectTitle"))
                 response.Close()
                 Exit Sub
