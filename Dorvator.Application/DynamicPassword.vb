@@ -4,7 +4,7 @@ Imports System.Net.Sockets
 
 Imports Dorvator.Data.Registry
 Imports Dorvator.Utilities
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Public Class DynamicPassword
 
     Public Sub New()

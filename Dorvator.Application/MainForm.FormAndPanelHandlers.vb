@@ -5,13 +5,13 @@ Imports Dorvator.Error
 Imports Dorvator.Globalization.Language.Resource
 Imports Dorvator.License
 Imports Dorvator.UI.Dialog
-Imports Dorvator.UI.Dialog.About
-Imports Dorvator.UI.Dialog.Calendar
-Imports Dorvator.UI.Dialog.Information
-Imports Dorvator.UI.Dialog.Question
+Imports Dorvator.UI.Dialog.AboutDialog
+Imports Dorvator.UI.Dialog.CalendarDialog
+Imports Dorvator.UI.Dialog.InformationDialog
+Imports Dorvator.UI.Dialog.QuestionDialog
 Imports Dorvator.UI.Dialog.Register
 Imports Dorvator.UI.Options
-Imports Dorvator.UI.SupportCenter
+Imports Dorvator.UI
 Imports Microsoft.VisualBasic.FileIO
 Imports Main = Dorvator.Data.DataStorage.PasswordStorage.PasswordStorage
 Imports System.ComponentModel

@@ -1,21 +1,20 @@
 Imports Dorvator.UI
 Imports System.Math
 Imports Dorvator.UI.Style
-Imports Dorvator.Application.AppInfo
-Imports Dorvator.Language
-Imports Dorvator.ErrorMessages
+Imports Dorvator.Application.Information
+Imports Dorvator.Globalization.Language
+Imports Dorvator.Error
 Imports Dorvator.Data.DataFiles
 Imports Dorvator.Utilities
-Imports Dorvator.Dialogs.About
-Imports Dorvator.Dialogs.QuestionDialog
-Imports Dorvator.Dialogs.InformationDialog
-Imports Dorvator.Data.Options
-Imports Dorvator.Dialogs.ImprovedAbout.About
-Imports Dorvator.Dialogs.Register
-Imports Dorvator.Licensing
-Imports Dorvator.Data.RegistryData
-Imports Dorvator.Data.DataFiles.DataStorage
-Imports Dorvator.Dialogs.BackupReminderDialog
+Imports Dorvator.UI.Dialog.AboutDialog
+Imports Dorvator.UI.Dialog.QuestionDialog
+Imports Dorvator.UI.Dialog.InformationDialog
+Imports Dorvator.Data.Option
+Imports Dorvator.UI.Dialog.Register
+Imports Dorvator.License
+Imports Dorvator.Data.Registry
+Imports Dorvator.Data.DataStorage
+Imports Dorvator.UI.Dialog.BackupReminderDialog
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 #Region " Windows Form Designer generated code "

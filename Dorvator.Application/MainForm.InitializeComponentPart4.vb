@@ -10,19 +10,19 @@ Imports Dorvator.Globalization
 Imports Dorvator.Data.DataStorage
 Imports Dorvator.Data.Option
 Imports Dorvator.Data.Registry
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports Dorvator.Global.Encoder
 Imports Dorvator.Application.Utilities
 Imports Dorvator.License
 Imports Dorvator.UI.Style
 Imports Dorvator.UI.Options
-Imports Dorvator.UI.Dialog.About
+Imports Dorvator.UI.Dialog.AboutDialog
 Imports Dorvator.UI.Dialog.Register
 Imports Dorvator.UI.Dialog.QuestionDialog
 Imports Dorvator.UI.Dialog.BackupReminderDialog
 Imports Dorvator.UI.Dialog.CalendarDialog
 Imports Dorvator.UI.Dialog.InformationDialog
-Imports Dorvator.UI.SupportCenter
+Imports Dorvator.UI
 Imports Dorvator.UI.Utilities.WinApi
 Imports Dorvator.UI.Utilities.WinApi.Constants.Keyboard
 

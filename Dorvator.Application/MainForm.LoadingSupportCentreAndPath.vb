@@ -15,7 +15,7 @@ Imports Dorvator.Data.File
 Imports Dorvator.Data.Option
 Imports Dorvator.Data.Registry
 Imports Dorvator.License
-Imports Dorvator.Security.Encryption.AesLib
+Imports AesLib
 Imports Dorvator.Globalization.Language.Resource
 
 #End Region

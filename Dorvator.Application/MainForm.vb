@@ -1,6 +1,6 @@
 Imports Dorvator.Utilities
 Imports Dorvator.Data.File
-Imports Dorvator.UI.Dialogs
+Imports Dorvator.UI.Dialog
 Imports Dorvator.Data.DataStorage
 Imports System.Xml
 Imports System.IO
@@ -11,7 +11,7 @@ Imports System.Threading
 Imports System.ComponentModel.ComponentResourceManager
 Imports Dorvator.Data.Option
 Imports Dorvator.Data
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports System.Timers
 
 Partial Public Class MainForm

@@ -3,7 +3,7 @@ Imports System.Text
 Imports Dorvator
 Imports Dorvator.Utilities
 Imports Dorvator.UI.Control
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports Dorvator.Data
 Imports Dorvator.Data.File
 Imports Dorvator.Data.DataStorage

@@ -1,9 +1,9 @@
 Imports Dorvator.Globalization.Language
-Imports Dorvator.ErrorHandler
+Imports Dorvator.Error.ErrorHandler
 Imports Microsoft.Win32
 Imports Dorvator.Utilities
-Imports Dorvator.Security.Encryption
-Imports Dorvator.ApplicationInformation
+Imports AesLib
+Imports Dorvator.Application.Information
 Partial Public Class PasswordControl
     Inherits System.Windows.Forms.UserControl
 

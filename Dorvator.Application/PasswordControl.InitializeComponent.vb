@@ -2,7 +2,7 @@ Imports System.Drawing.Drawing2D
 Imports Microsoft.Win32
 Imports System.Security.Cryptography
 Imports Dorvator.Error
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports Dorvator.Globalization
 Partial Public Class PasswordControl
     Inherits System.Windows.Forms.UserControl

@@ -1,4 +1,4 @@
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports Dorvator.Data.FileIO
 Imports Dorvator.Globalization.Language
 Imports Dorvator.Error

@@ -6,10 +6,10 @@ Imports System.Security
 Imports System.Security.Cryptography
 Imports Dorvator.Error.ErrorHandler
 Imports Dorvator.Data.Option
-Imports Dorvator.Security.Encryption.AesLib
+Imports AesLib
 Imports Dorvator.UI.Style
 Imports Dorvator.Data.DataStorage
-Imports Dorvator.Data.Registry.Registry
+Imports Dorvator.Data.Registry
 Imports Dorvator.Data.File
 Imports Dorvator.UI.Dialog.CalendarDialog
 Imports Dorvator.UI.Dialog.InformationDialog

@@ -1,10 +1,10 @@
 #Region "Imports directives"
 Imports System.Threading
-Imports Dorvator.Application.Dialog.InformationDialog
-Imports Dorvator.Application.Dialog.QuestionDialog
-Imports Dorvator.Graphics
+Imports Dorvator.UI.Dialog.InformationDialog
+Imports Dorvator.UI.Dialog.QuestionDialog
+Imports Dorvator.Utilities.Graphics
 Imports Dorvator.Globalization.Language
-Imports Dorvator.ErrorHandler
+Imports Dorvator.Error.ErrorHandler
 Imports Dorvator.Utilities
 #End Region
 

@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 Imports System.Drawing.Drawing2D
 Imports Dorvator.Security
 Imports System.Security.Cryptography
-Imports Dorvator.Security.Encryption
+Imports AesLib
 
 #End Region
 

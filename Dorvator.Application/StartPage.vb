@@ -1,4 +1,4 @@
-Imports Dorvator.Application.Information, Dorvator.Globalization.Language.Resource, Dorvator.Data.file, Dorvator.Security.Encryption.AesLib, Dorvator.Error.ErrorHandler
+Imports Dorvator.Application.Information, Dorvator.Globalization.Language.Resource, Dorvator.Data.file, AesLib, Dorvator.Error.ErrorHandler
 Public Class StartPage
 
     Public Sub New(ByVal ApplicationInformation As Information, ByVal DefaultDBFolder As String, ByRef AllRecentlyOpened As String())

@@ -8,7 +8,7 @@ Imports Dorvator.License
 Imports Dorvator.UI
 Imports System.Xml
 Imports System.IO
-Imports Dorvator.Security.Encryption
+Imports AesLib
 
 Partial Public Class TemplateDesigner
     Inherits System.Windows.Forms.Form

@@ -12,7 +12,7 @@ Imports Dorvator.Data.Options.FileOptions
 Imports Dorvator.Data.DataStorage
 Imports Dorvator.Utilities.Calendar
 Imports Dorvator.Utilities.Digits
-Imports Dorvator.Security.Encryption
+Imports AesLib
 Imports System.ComponentModel
 Imports System.Xml
 Imports System.Text

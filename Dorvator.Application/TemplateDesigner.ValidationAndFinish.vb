@@ -4,15 +4,15 @@ Imports Dorvator.Data.Registry
 Imports Dorvator.UI.Dialog.Register
 Imports Dorvator.Globalization.Language.Resource
 Imports Dorvator.Error.ErrorHandler
-Imports Dorvator.UI.Dialog.About
+Imports Dorvator.UI.Dialog.AboutDialog
 Imports Dorvator.UI.Dialog.InformationDialog
 Imports Dorvator.Data.Option
 Imports Dorvator.UI.Dialog.QuestionDialog
 Imports Dorvator.UI.Options
-Imports Dorvator.UI.SupportCenter
+Imports Dorvator.UI
 Imports Dorvator.License
 Imports Dorvator.UI.Dialog.CalendarDialog
-Imports Dorvator.Security.Encryption.AesLib
+Imports AesLib
 Imports Dorvator.Data.DataStorage
 Imports Dorvator.UI.Dialog.BackupReminderDialog
 
