@@ -24,10 +24,10 @@ Partial Public Class AdvancedPolicies
     Private FileSystem As Data.File
 
     Private OverwriteCharacterPolicyDialog As QuestionDialog
-    Private DeletaAllPoliciesDialog As QuestionDialog
+    Private DeleteAllPoliciesDialog As QuestionDialog
     Private DeleteSelectedPoliciesDialog As QuestionDialog
     Private DeleteSelectedWordsDialog As QuestionDialog
-    Private DeletaAllWordsDialog As QuestionDialog
+    Private DeleteAllWordsDialog As QuestionDialog
 
     Private MaxWordLimitReachedDialog As InformationDialog
 
@@ -35,7 +35,7 @@ Partial Public Class AdvancedPolicies
     Private ArrayListForCboPolicyType As ArrayList
 
     Private RemovedDuplicateCharactersDialog As InformationDialog
-    Private WordToShortDialog As InformationDialog
+    Private WordTooShortDialog As InformationDialog
     Private WordExistsDialog As InformationDialog
 
     Private TemplateGUID As Guid
@@ -70,16 +70,16 @@ Partial Public Class AdvancedPolicies
             GetOptions()
 
             OverwriteCharacterPolicyDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowOverwriteCharacterPolicyDialog", Res.GetString("OverwriteCharacterPolicyDialog"))
-            DeletaAllPoliciesDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeletaAllPoliciesDialog", Res.GetString("DeletaAllPoliciesDialog"))
+            DeleteAllPoliciesDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeletaAllPoliciesDialog", Res.GetString("DeletaAllPoliciesDialog"))
             DeleteSelectedPoliciesDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeleteSelectedPoliciesDialog", Res.GetString("DeleteSelectedPoliciesDialog"))
             DeleteSelectedWordsDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeleteSelectedWordsDialog", Res.GetString("DeleteSelectedWordsDialog"))
-            DeletaAllWordsDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeletaAllWordsDialog", Res.GetString("DeletaAllWordsDialog"))
+            DeleteAllWordsDialog = New Dorvator.UI.Dialog.QuestionDialog(AppInfo, "AdvancedPolicies.xml", "ShowDeletaAllWordsDialog", Res.GetString("DeletaAllWordsDialog"))
 
             ' Split turns MaxWords into the one-element array {"640000"}, which becomes the first
             ' variable inserted into the localized message.
             MaxWordLimitReachedDialog = New Dorvator.UI.Dialog.InformationDialog(AppInfo, "AdvancedPolicies.xml", "ShowMaxWordLimitReachedDialog", Dorvator.Utilities.String.InsertVariables(Res.GetString("MaxWordLimitReachedDialog"), Split(MaxWords, ",")))
             RemovedDuplicateCharactersDialog = New Dorvator.UI.Dialog.InformationDialog(AppInfo, "AdvancedPolicies.xml", "ShowRemovedDuplicateCharactersDialog", Res.GetString("RemovedDuplicateCharactersDialog"))
-            WordToShortDialog = New Dorvator.UI.Dialog.InformationDialog(AppInfo, "AdvancedPolicies.xml", "ShowWordToShortDialog", Res.GetString("WordToShortDialog"))
+            WordTooShortDialog = New Dorvator.UI.Dialog.InformationDialog(AppInfo, "AdvancedPolicies.xml", "ShowWordToShortDialog", Res.GetString("WordToShortDialog"))
             WordExistsDialog = New Dorvator.UI.Dialog.InformationDialog(AppInfo, "AdvancedPolicies.xml", "ShowWordExistsDialog", Res.GetString("WordExistsDialog"))
 
             DataStorage = DS
@@ -137,8 +137,8 @@ Partial Public Class AdvancedPolicies
 
             ' Both tabs are refreshed last, after the data storage, limits and combo box sources
             ' are in place.
-            RefreshTab1()
-            RefreshTab2()
+            RefreshPolicies()
+            RefreshWords()
 
         Catch ex As Exception
 

@@ -248,7 +248,7 @@ Partial Public Class AdvancedPolicies
             DataStorage.Fields.AlterCharacterPolicySpecifiedCharacters(TemplateGUID, SelectedIndex, cboChar.SelectedValue, txtCharacters.Text)
         End If
 
-        RefreshTab1()
+        RefreshPolicies()
 
     End Sub
 
@@ -264,30 +264,30 @@ Partial Public Class AdvancedPolicies
             DataStorage.Fields.AddPolicy(TemplateGUID, SelectedIndex, iPolicyType, cboChar.SelectedValue)
         End If
 
-        RefreshTab1()
+        RefreshPolicies()
 
     End Sub
 
     Private Sub cboPolicyType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPolicyType.SelectedIndexChanged
-        EnableControlsTab1()
+        EnablePolicyControls()
     End Sub
 
     Private Sub cboChar_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboChar.SelectedIndexChanged
-        EnableControlsTab1()
+        EnablePolicyControls()
     End Sub
 
     Private Sub butClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butClear.Click
 
         Dim x As DialogResult
 
-        x = DeletaAllPoliciesDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
+        x = DeleteAllPoliciesDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
 
         If x = Windows.Forms.DialogResult.Yes Then
             DataStorage.Fields.DeleteAllPolicies(TemplateGUID, SelectedIndex)
-            ' After clearing, the -1 catch-all is reset to NotSpecified. RefreshTab1 then
+            ' After clearing, the -1 catch-all is reset to NotSpecified. RefreshPolicies then
             ' recreates its entry because the count is zero.
             DataStorage.Fields.SetCharacterPolicyType(TemplateGUID, SelectedIndex, -1, Field.CharacterPolicyType.CharacterCanBeAnything)
-            RefreshTab1()
+            RefreshPolicies()
         End If
 
         Exit Sub
@@ -327,7 +327,7 @@ Partial Public Class AdvancedPolicies
         iPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByCharacterIndex(TemplateGUID, SelectedIndex, iCharacter)
 
         ' This relies on the items of cboPolicyType being in the same order as the
-        ' CharacterPolicyType values. The same holds where EnableControlsTab1 reads SelectedIndex
+        ' CharacterPolicyType values. The same holds where EnablePolicyControls reads SelectedIndex
         ' as a policy type.
         cboPolicyType.SelectedIndex = iPolicyType
 
@@ -340,7 +340,7 @@ Partial Public Class AdvancedPolicies
             txtCharacters.Text = ""
         End If
 
-        EnableControlsTab1()
+        EnablePolicyControls()
 
         Me.ResumeLayout(False)
     End Sub
@@ -370,7 +370,7 @@ Partial Public Class AdvancedPolicies
                 intCharacter = lstPolicies.SelectedItems(i).Tag
 
                 ' The catch-all entry (tag -1) is passed over. All tags are read before
-                ' RefreshTab1 rebuilds the list.
+                ' RefreshPolicies rebuilds the list.
                 If intCharacter = -1 Then
                 Else
                     DataStorage.Fields.DeleteCharacterPolicyByCharacterIndex(TemplateGUID, SelectedIndex, intCharacter)
@@ -378,7 +378,7 @@ Partial Public Class AdvancedPolicies
 
             Next
 
-            RefreshTab1()
+            RefreshPolicies()
 
         End If
     End Sub
@@ -394,7 +394,7 @@ Partial Public Class AdvancedPolicies
 
         txtWord.Text = ""
 
-        RefreshTab2()
+        RefreshWords()
     End Sub
 
     Private Sub butDeleteWord_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butDeleteWord.Click
@@ -414,7 +414,7 @@ Partial Public Class AdvancedPolicies
                 DataStorage.Fields.DeleteIllegalWord(TemplateGUID, SelectedIndex, s)
             Next
 
-            RefreshTab2()
+            RefreshWords()
 
         End If
 
@@ -424,11 +424,11 @@ Partial Public Class AdvancedPolicies
 
         Dim x As DialogResult
 
-        x = DeletaAllWordsDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
+        x = DeleteAllWordsDialog.DisplayDialog(Windows.Forms.DialogResult.Yes)
 
         If x = Windows.Forms.DialogResult.Yes Then
             DataStorage.Fields.DeleteAllIllegalWords(TemplateGUID, SelectedIndex)
-            RefreshTab2()
+            RefreshWords()
         End If
 
         Exit Sub
@@ -532,7 +532,7 @@ Partial Public Class AdvancedPolicies
         Finally
             If aFile IsNot Nothing Then aFile.Close()
             Me.Cursor = Cursors.Default
-            RefreshTab2()
+            RefreshWords()
         End Try
 
         Exit Sub
@@ -548,10 +548,10 @@ Partial Public Class AdvancedPolicies
     End Sub
 
     Private Sub txtCharacters_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCharacters.TextChanged
-        EnableControlsTab1()
+        EnablePolicyControls()
     End Sub
 
-    Private Sub EnableControlsTab1()
+    Private Sub EnablePolicyControls()
 
         If cboPolicyType.SelectedIndex <> -1 And cboChar.SelectedIndex <> -1 Then
 
@@ -638,7 +638,7 @@ Partial Public Class AdvancedPolicies
             butApply.Enabled = False
         End If
 
-        ' Clear needs more than one entry, because RefreshTab1 always restores a lone catch-all
+        ' Clear needs more than one entry, because RefreshPolicies always restores a lone catch-all
         ' entry.
         If lstPolicies.Items.Count > 1 Then
             butClear.Enabled = True
@@ -648,7 +648,7 @@ Partial Public Class AdvancedPolicies
 
     End Sub
 
-    Private Sub RefreshTab1()
+    Private Sub RefreshPolicies()
 
         Me.SuspendLayout()
 
@@ -706,7 +706,7 @@ Partial Public Class AdvancedPolicies
 
             End With
 
-            EnableControlsTab1()
+            EnablePolicyControls()
 
         Catch ex As Exception
             Dorvator.Error.ErrorHandler.ShowDialog()
@@ -734,7 +734,7 @@ Partial Public Class AdvancedPolicies
 
     End Sub
 
-    Private Sub RefreshTab2()
+    Private Sub RefreshWords()
 
         Dim Cnt As Integer
         Dim TmpWord As String
@@ -787,7 +787,7 @@ Partial Public Class AdvancedPolicies
 
                 ' The minimum length and duplicate checks apply only to words typed by the user.
                 If Len(TmpWord) < 3 Then
-                    WordToShortDialog.DisplayDialog()
+                    WordTooShortDialog.DisplayDialog()
                     Exit Sub
                 End If
 
@@ -799,7 +799,7 @@ Partial Public Class AdvancedPolicies
 
             DataStorage.Fields.AddIllegalWord(TemplateGUID, SelectedIndex, TmpWord)
 
-            ' Adds the word to the list right away. The callers also call RefreshTab2, which
+            ' Adds the word to the list right away. The callers also call RefreshWords, which
             ' rebuilds the list from the stored words.
             lstWords.Items.Add(TmpWord)
 

@@ -22,7 +22,7 @@ Partial Public Class DecryptingProgress
     Public Function DisplayDialog(ByVal File As String, ByRef keyAsByteArr As Byte()) As String
         PercentText = Me.lblPercent.Text
         Dim enc As New System.Text.UnicodeEncoding
-        Dim Encrypted As String = ""
+        Dim Decrypted As String = ""
 
         Dim File1 As New System.IO.FileStream(File, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Dim provider As New AesLib.AesProvider(AesLib.AesProvider.KeySize.Aes256bit, keyAsByteArr)
@@ -53,11 +53,11 @@ Partial Public Class DecryptingProgress
             Dim dataIn As Byte() = System.Array.CreateInstance(GetType(Byte), ChunkedDataSize)
             File1.Read(dataIn, 0, ChunkDiff)
             provider.Decipher(dataIn, dataOut)
-            Encrypted &= enc.GetString(dataOut)
+            Decrypted &= enc.GetString(dataOut)
             DataLength -= ChunkDiff
             CurrentDecryptProgress.DecryptChunkNumber += ChunkDiff
         End While
-        DisplayDialog = Encrypted
+        DisplayDialog = Decrypted
         File1.Close()
         Me.Close()
     End Function

@@ -142,11 +142,11 @@ Partial Public Class MainForm
         BackupReminderTimer = New System.Timers.Timer
         ' Ticks run on the form's own thread, which owns the controls they touch.
         BackupReminderTimer.SynchronizingObject = Me
-        AddHandler BackupReminderTimer.Elapsed, AddressOf OnTimerBackReminder
+        AddHandler BackupReminderTimer.Elapsed, AddressOf OnTimerBackupReminder
         BackupReminderTimer.Interval = 60000
         BackupReminderTimer.Enabled = True
         ' Runs the reminder check once at startup instead of waiting for the first 60-second tick.
-        OnTimerBackReminder(Nothing, Nothing)
+        OnTimerBackupReminder(Nothing, Nothing)
 
         StatusBar1.Text = Res.GetString("Welcome")
     End Sub
@@ -609,7 +609,7 @@ Partial Public Class MainForm
 
         Dim pd As New PrintData(s)
 
-        pd.printButton_Click(sender, e)
+        pd.Print(sender, e)
     End Sub
 #End Region
 

@@ -40,7 +40,7 @@ Partial Public Class MainForm
     Private Sub LoadDatabase(Filename As String)
 
         Dim NewWindow As Integer
-        Dim SuccessfullyLoaded As Boolean
+        Dim RetryLoad As Boolean
 
         Try
 
@@ -63,8 +63,7 @@ Partial Public Class MainForm
         End Try
 
         ' The loop runs again only when a failed login is answered Yes, reopening the same file
-        ' into the same slot. Any other outcome ends it, so SuccessfullyLoaded works as a retry
-        ' flag.
+        ' into the same slot. Any other outcome ends it.
         Do
             ' *** Open Datafile ***
             WindowsData(NewWindow) = New WindowData(Filename, True, ClassOptions.GetOption("PasswordDatabaseFolder"), Res, AppInfo)
@@ -76,10 +75,10 @@ Partial Public Class MainForm
 
                 Select Case LoginFailedDialog.DisplayDialog(DialogResult.Yes)
                     Case DialogResult.Yes
-                        SuccessfullyLoaded = True
+                        RetryLoad = True
                     Case Else
                         WindowsData(NewWindow) = Nothing
-                        SuccessfullyLoaded = False
+                        RetryLoad = False
                 End Select
             Else
                 If Not WindowsData(NewWindow).HasAborted Then
@@ -106,9 +105,9 @@ Partial Public Class MainForm
                 Else
                     WindowsData(NewWindow) = Nothing
                 End If
-                SuccessfullyLoaded = False
+                RetryLoad = False
             End If
-        Loop While SuccessfullyLoaded
+        Loop While RetryLoad
 
     End Sub
 
@@ -133,9 +132,9 @@ Partial Public Class MainForm
         Dim SupportCenter As New Desktop(AppInfo)
 
         If SupportCenter.IsUnread = True Then
-            Dim DataAvailbleDialog As QuestionDialog = New QuestionDialog(AppInfo, "MainForm.xml", "ShowSupportCenterDialog", Res.GetString("SupportCenterDialog"))
-            DataAvailbleDialog.ClassOptions = ClassOptions
-            If DataAvailbleDialog.DisplayDialog(DialogResult.Yes) = DialogResult.Yes Then
+            Dim UnreadTicketsQuestion As QuestionDialog = New QuestionDialog(AppInfo, "MainForm.xml", "ShowSupportCenterDialog", Res.GetString("SupportCenterDialog"))
+            UnreadTicketsQuestion.ClassOptions = ClassOptions
+            If UnreadTicketsQuestion.DisplayDialog(DialogResult.Yes) = DialogResult.Yes Then
                 SupportCenter.RefreshList()
                 If Not SupportCenter.IsDisposed Then SupportCenter.ShowDialog()
             End If

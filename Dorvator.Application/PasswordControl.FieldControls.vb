@@ -333,10 +333,10 @@ Partial Public Class PasswordControl
         Dim temp() As String
         Dim datecalendar As New CalendarDialog
         Dim selectedDate As DateTime
-        Dim currPassword As Button
-        currPassword = CType(sender, Button)
+        Dim ClickedControl As Button
+        ClickedControl = CType(sender, Button)
         Dim tag As String
-        tag = CType(currPassword.Tag, String)
+        tag = CType(ClickedControl.Tag, String)
         temp = tag.Split(","c)
         Dim i As Integer
         i = CInt(temp(0))
@@ -366,10 +366,10 @@ Partial Public Class PasswordControl
     Private Sub PasswordBoldControls_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim temp() As String
-            Dim currPassword As Button
-            currPassword = CType(sender, Button)
+            Dim ClickedControl As Button
+            ClickedControl = CType(sender, Button)
             Dim tag As String
-            tag = CType(currPassword.Tag, String)
+            tag = CType(ClickedControl.Tag, String)
             temp = tag.Split(","c)
             Dim i As Integer
             i = CInt(temp(0))
@@ -405,10 +405,10 @@ Partial Public Class PasswordControl
     Private Sub PasswordItalicControls_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim temp() As String
-            Dim currPassword As Button
-            currPassword = CType(sender, Button)
+            Dim ClickedControl As Button
+            ClickedControl = CType(sender, Button)
             Dim tag As String
-            tag = CType(currPassword.Tag, String)
+            tag = CType(ClickedControl.Tag, String)
             temp = tag.Split(","c)
             Dim i As Integer
             i = CInt(temp(0))
@@ -437,10 +437,10 @@ Partial Public Class PasswordControl
     Private Sub PasswordUnderlineControls_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim temp() As String
-            Dim currPassword As Button
-            currPassword = CType(sender, Button)
+            Dim ClickedControl As Button
+            ClickedControl = CType(sender, Button)
             Dim tag As String
-            tag = CType(currPassword.Tag, String)
+            tag = CType(ClickedControl.Tag, String)
             temp = tag.Split(","c)
             Dim i As Integer
             i = CInt(temp(0))
@@ -470,17 +470,17 @@ Partial Public Class PasswordControl
     Private Sub PasswordFontControls_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim temp() As String
-            Dim currPassword As ComboBox
-            currPassword = CType(sender, ComboBox)
+            Dim ClickedControl As ComboBox
+            ClickedControl = CType(sender, ComboBox)
             Dim tag As String
-            tag = CType(currPassword.Tag, String)
+            tag = CType(ClickedControl.Tag, String)
             temp = tag.Split(","c)
             Dim i As Integer
             i = CInt(temp(0))
 
             ' SelectionFont is Nothing when the selection mixes fonts. The exception is then
             ' caught and the change is dropped.
-            Dim changeFont As New Font(currPassword.Text, PasswordTextBoxControls(i).SelectionFont.SizeInPoints, PasswordTextBoxControls(i).SelectionFont.Style, GraphicsUnit.Point)
+            Dim changeFont As New Font(ClickedControl.Text, PasswordTextBoxControls(i).SelectionFont.SizeInPoints, PasswordTextBoxControls(i).SelectionFont.Style, GraphicsUnit.Point)
 
             PasswordTextBoxControls(i).SelectionFont = changeFont
             PasswordTextBoxControls(i).Focus()
@@ -496,16 +496,16 @@ Partial Public Class PasswordControl
     Private Sub PasswordColorControls_Click(ByVal sender As Object, ByVal e As EventArgs)
         Try
             Dim temp() As String
-            Dim currPassword As Label
-            currPassword = CType(sender, Label)
+            Dim ClickedControl As Label
+            ClickedControl = CType(sender, Label)
             Dim tag As String
-            tag = CType(currPassword.Tag, String)
+            tag = CType(ClickedControl.Tag, String)
             temp = tag.Split(","c)
             Dim i As Integer
             i = CInt(temp(0))
             ' Only OK applies the colour. Cancel changes neither the swatch nor the text.
             If ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-                currPassword.BackColor = ColorDialog1.Color
+                ClickedControl.BackColor = ColorDialog1.Color
                 PasswordTextBoxControls(i).SelectionColor = ColorDialog1.Color
             End If
         Catch ex As Exception

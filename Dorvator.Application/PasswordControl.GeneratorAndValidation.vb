@@ -36,17 +36,17 @@ Partial Public Class PasswordControl
         ' is the field GUID. A tag with fewer items, or a bad GUID, throws here.
         Dim RichTextBoxTag() As String = CType(butPasswordGenerator.Tag, String).Split(",")
         Dim FieldNumber As Integer = RichTextBoxTag(0)
-        Dim FieldID As New Guid(RichTextBoxTag(2))
+        Dim TemplateFieldGuid As New Guid(RichTextBoxTag(2))
         Dim PassCode As String = ""
-        Dim MinimumNumberOfCharacters As Integer = DataStorage.Fields.GetMinimumNumberOfCharacters(FieldID)
-        Dim MaximumNumberOfCharacters As Integer = DataStorage.Fields.GetMaximumNumberOfCharacters(FieldID)
+        Dim MinimumNumberOfCharacters As Integer = DataStorage.Fields.GetMinimumNumberOfCharacters(TemplateFieldGuid)
+        Dim MaximumNumberOfCharacters As Integer = DataStorage.Fields.GetMaximumNumberOfCharacters(TemplateFieldGuid)
         Dim PasswordLength As Integer
         Dim PolicyType As PasswordStorage.Field.PolicyType
         Dim Character As String
         ' CInt rounds to the nearest integer rather than truncating, so both ends of the range can
         ' occur. With min 8 and max 12 the length is one of 8 to 12.
         PasswordLength = CInt(SecureRnd() * (MaximumNumberOfCharacters - MinimumNumberOfCharacters)) + MinimumNumberOfCharacters
-        PolicyType = DataStorage.Fields.GetPolicyType(FieldID)
+        PolicyType = DataStorage.Fields.GetPolicyType(TemplateFieldGuid)
         Dim N As Integer
         ' A zero length leaves PassCode empty, and the text box is cleared.
         If PasswordLength > 0 Then
@@ -59,7 +59,7 @@ Partial Public Class PasswordControl
                     Dim P As String
                     Dim N2, GetCharacterPolicyTypeByPolicyIndex As Integer
                     Dim CharacterPolicyTypeByCharacterIndex, CharacterPolicyTypeByPolicyIndex, IndexedCharacterPolicyType As PasswordStorage.Field.CharacterPolicyType
-                    Dim Quit As Boolean
+                    Dim UsesGeneralPolicy As Boolean
                     Dim SpecifiedCharacters As String
                     Do
                         ' Each retry rebuilds only the current position on top of the accepted
@@ -70,9 +70,9 @@ Partial Public Class PasswordControl
                         ' The scan order matters. A general policy (index -1) seen later replaces
                         ' an earlier one. The first position-specific policy whose 1-based index
                         ' equals N + 1 ends the scan. If nothing matches, Any applies.
-                        For GetCharacterPolicyTypeByPolicyIndex = 0 To DataStorage.Fields.CountPasswordPolicies(FieldID) - 1
-                            IndexedCharacterPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
-                            N2 = DataStorage.Fields.GetCharacterIndexByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                        For GetCharacterPolicyTypeByPolicyIndex = 0 To DataStorage.Fields.CountPasswordPolicies(TemplateFieldGuid) - 1
+                            IndexedCharacterPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
+                            N2 = DataStorage.Fields.GetCharacterIndexByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             If N2 = -1 Then
                                 CharacterPolicyTypeByCharacterIndex = IndexedCharacterPolicyType 'Get general policy
                             Else
@@ -82,13 +82,13 @@ Partial Public Class PasswordControl
                                 End If
                             End If
                         Next
-                        ' Quit marks that no position-specific policy matched. It is used only to
+                        ' UsesGeneralPolicy marks that no position-specific policy matched. It is used only to
                         ' choose which policy index supplies the character list below.
                         If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then
                             CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex
-                            Quit = True
+                            UsesGeneralPolicy = True
                         Else
-                            Quit = False
+                            UsesGeneralPolicy = False
                         End If
                         ' After Exit For, GetCharacterPolicyTypeByPolicyIndex still holds the
                         ' index of the matching policy. The lookups below rely on that, so nothing
@@ -101,12 +101,12 @@ Partial Public Class PasswordControl
                             Character = Chr(I)
                             P = P & Character
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
-                            If Quit Then 'General policy, has no conditions
+                            If UsesGeneralPolicy Then 'General policy, has no conditions
                                 ' For a general policy, the characters are read from policy index
                                 ' 0.
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, 0)
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, 0)
                             Else 'Character specific policy, may have condition
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             End If
                             ' 1000000 draws. For this policy type the list holds characters to
                             ' avoid, and the loop redraws while the character is in it.
@@ -155,10 +155,10 @@ Partial Public Class PasswordControl
                             Character = Chr(I)
                             P = P & Character
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters
-                            If Quit Then 'General policy, has no conditions
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, 0)
+                            If UsesGeneralPolicy Then 'General policy, has no conditions
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, 0)
                             Else 'Character specific policy, may have condition
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             End If
                             ' Checked before Substring, which would throw on an empty list anyway.
                             If SpecifiedCharacters.Length = 0 Then Throw New Exception("Bad character policy; no legal characters")
@@ -172,7 +172,7 @@ Partial Public Class PasswordControl
                         ' Counts rejected prefixes for this position only.
                         Tries = Tries - 1
                         If Tries = 0 Then Throw New Exception("List of illegal words is too strict")
-                    Loop Until DataStorage.Fields.ContainsIllegalWord(FieldID, P) = False
+                    Loop Until DataStorage.Fields.ContainsIllegalWord(TemplateFieldGuid, P) = False
                     PassCode = P
                 Case PasswordStorage.Field.PolicyType.NoCharacterRestrictions
                     Dim I As Integer = CInt(Fix(SecureRnd() * 92.999) + 33) 'ASCII 33-125
@@ -224,16 +224,16 @@ Partial Public Class PasswordControl
         For N = 0 To UBound(PasswordTextBoxControls)
             Dim CurrentControl As RichTextBox = PasswordTextBoxControls(N)
             ' Entries may be Nothing, and those are skipped.
-            If CurrentControl Is Nothing Then GoTo Try_again
+            If CurrentControl Is Nothing Then GoTo NextField
             Dim RichTextBoxTag() As String = CType(CurrentControl.Tag, String).Split(",")
-            Dim CategoryID As New Guid(RichTextBoxTag(3))
-            Dim FieldID As New Guid(RichTextBoxTag(2))
+            Dim FieldInstanceGuid As New Guid(RichTextBoxTag(3))
+            Dim TemplateFieldGuid As New Guid(RichTextBoxTag(2))
             Dim CurrentValue As String = CurrentControl.Text
             ' An empty value is accepted here, whatever the length limits say.
-            If CurrentValue.Length = 0 Then GoTo Try_again
-            If DataStorage.Fields.GetFieldType(FieldID) <> PasswordStorage.FieldType.Password Then GoTo Try_again
-            Dim MinimumNumberOfCharacters As Integer = DataStorage.Fields.GetMinimumNumberOfCharacters(FieldID)
-            Dim MaximumNumberOfCharacters As Integer = DataStorage.Fields.GetMaximumNumberOfCharacters(FieldID)
+            If CurrentValue.Length = 0 Then GoTo NextField
+            If DataStorage.Fields.GetFieldType(TemplateFieldGuid) <> PasswordStorage.FieldType.Password Then GoTo NextField
+            Dim MinimumNumberOfCharacters As Integer = DataStorage.Fields.GetMinimumNumberOfCharacters(TemplateFieldGuid)
+            Dim MaximumNumberOfCharacters As Integer = DataStorage.Fields.GetMaximumNumberOfCharacters(TemplateFieldGuid)
             If CurrentValue.Length < MinimumNumberOfCharacters Then
                 ' When min equals max, the message names one exact length instead of a range.
                 If MinimumNumberOfCharacters = MaximumNumberOfCharacters Then
@@ -257,18 +257,18 @@ Partial Public Class PasswordControl
                 Return False
             End If
             ' Banned words are checked on the whole value before any per-character rule.
-            If DataStorage.Fields.ContainsIllegalWord(FieldID, CurrentValue) Then
+            If DataStorage.Fields.ContainsIllegalWord(TemplateFieldGuid, CurrentValue) Then
                 MsgBox(Res.GetString("IllegalWord"), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                 CurrentControl.Focus()
                 CurrentControl.SelectAll()
                 Return False
             End If
-            Dim PolicyType As PasswordStorage.Field.PolicyType = DataStorage.Fields.GetPolicyType(FieldID)
+            Dim PolicyType As PasswordStorage.Field.PolicyType = DataStorage.Fields.GetPolicyType(TemplateFieldGuid)
             Dim CurrentValueLength As Integer = CurrentValue.Length
-            Dim [Each] As Integer
+            Dim Position As Integer
             If CurrentValueLength > 0 Then
-                For [Each] = 0 To CurrentValueLength - 1
-                    Dim CurrentCharacter As Char = CurrentValue.Substring([Each], 1)
+                For Position = 0 To CurrentValueLength - 1
+                    Dim CurrentCharacter As Char = CurrentValue.Substring(Position, 1)
                     Select Case PolicyType
                     Case PasswordStorage.Field.PolicyType.AdvancedPolicies
                         Dim GetCharacterPolicyTypeByPolicyIndex, GetCharacterIndexByPolicyIndex As Integer
@@ -278,13 +278,13 @@ Partial Public Class PasswordControl
                         CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined 'First try to get a policy that applies on a specific character
                         ' This must pick policies the same way as the generator. Otherwise
                         ' generated passwords could be rejected here.
-                        For GetCharacterPolicyTypeByPolicyIndex = 0 To DataStorage.Fields.CountPasswordPolicies(FieldID) - 1
-                            IndexedCharacterPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
-                            GetCharacterIndexByPolicyIndex = DataStorage.Fields.GetCharacterIndexByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                        For GetCharacterPolicyTypeByPolicyIndex = 0 To DataStorage.Fields.CountPasswordPolicies(TemplateFieldGuid) - 1
+                            IndexedCharacterPolicyType = DataStorage.Fields.GetCharacterPolicyTypeByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
+                            GetCharacterIndexByPolicyIndex = DataStorage.Fields.GetCharacterIndexByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             If GetCharacterIndexByPolicyIndex = -1 Then
                                 CharacterPolicyTypeByCharacterIndex = IndexedCharacterPolicyType 'Get general policy
                             Else
-                                If GetCharacterIndexByPolicyIndex - 1 = [Each] Then
+                                If GetCharacterIndexByPolicyIndex - 1 = Position Then
                                     CharacterPolicyTypeByPolicyIndex = IndexedCharacterPolicyType 'Get character specific policy
                                     Exit For
                                 End If
@@ -297,62 +297,62 @@ Partial Public Class PasswordControl
                         Select Case CharacterPolicyTypeByPolicyIndex
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
-                            SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                            SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             ' For this policy type the list holds forbidden characters, so finding
                             ' the character is the failure.
                             If InStr(SpecifiedCharacters, CurrentCharacter.ToString) > 0 Then
-                                MsgBox(Res.GetString("IllegalCharAtPos").Replace("%1", ([Each] + 1).ToString).Replace("%2", SpecifiedCharacters), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("IllegalCharAtPos").Replace("%1", (Position + 1).ToString).Replace("%2", SpecifiedCharacters), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
                                 ' Selects just the offending character, using the 0-based
                                 ' position. The message shows the 1-based position.
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeCapitalLetter
                             If (Char.IsUpper(CurrentCharacter) = False) Then
-                                MsgBox(Res.GetString("NotUppercaseAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("NotUppercaseAtPos").Replace("%1", (Position + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeDigit
                             ' Char.IsNumber accepts any Unicode numeric character, not only 0 to
                             ' 9. Char.IsUpper, IsLower and IsLetter are Unicode-wide as well.
                             If (Char.IsNumber(CurrentCharacter) = False) Then
-                                MsgBox(Res.GetString("NotDigitAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("NotDigitAtPos").Replace("%1", (Position + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeEitherDigitOrLetter
                             If (Char.IsLetterOrDigit(CurrentCharacter) = False) Then
-                                MsgBox(Res.GetString("NotLetterOrDigitAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("NotLetterOrDigitAtPos").Replace("%1", (Position + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLetter
                             If (Char.IsLetter(CurrentCharacter) = False) Then
-                                MsgBox(Res.GetString("NotLetterAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("NotLetterAtPos").Replace("%1", (Position + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeLowercaseLetter
                             If (Char.IsLower(CurrentCharacter) = False) Then
-                                MsgBox(Res.GetString("NotLowercaseAtPos").Replace("%1", ([Each] + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("NotLowercaseAtPos").Replace("%1", (Position + 1).ToString), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters
-                            SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(FieldID, GetCharacterPolicyTypeByPolicyIndex)
+                            SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             ' For this policy type the list holds the only allowed characters, so
                             ' absence is the failure.
                             If InStr(SpecifiedCharacters, CurrentCharacter.ToString) = 0 Then
-                                MsgBox(Res.GetString("LegalCharAtPos").Replace("%1", ([Each] + 1).ToString).Replace("%2", SpecifiedCharacters), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
+                                MsgBox(Res.GetString("LegalCharAtPos").Replace("%1", (Position + 1).ToString).Replace("%2", SpecifiedCharacters), MsgBoxStyle.ApplicationModal Or MsgBoxStyle.Exclamation, AppInfo.Name)
                                 CurrentControl.Focus()
-                                CurrentControl.Select([Each], 1)
+                                CurrentControl.Select(Position, 1)
                                 Return False
                             End If
                         End Select
@@ -398,7 +398,7 @@ Partial Public Class PasswordControl
                     End Select
                 Next
             End If
-Try_again:
+NextField:
         Next
         Return True
     End Function

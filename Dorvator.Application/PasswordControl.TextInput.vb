@@ -53,7 +53,7 @@ Partial Public Class PasswordControl
         PasswordLabelControls(j).Height = 1
 
         Dim x As Integer           ' Temporary variable
-        Dim Lefte As Integer = 0        ' Left position of current control
+        Dim NextLeft As Integer = 0        ' Left position of current control
         Dim font1 As System.Drawing.Font
         Dim Font4 As System.Drawing.Font
         Dim FontSmall As System.Drawing.Font
@@ -163,7 +163,7 @@ Partial Public Class PasswordControl
                 .Parent = Me
                 .Anchor = AnchorStyles.None
                 .Left = 8
-                Lefte = .Left
+                NextLeft = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = RichTextButtonWidth
                 .Height = RichTextButtonHeight
@@ -200,8 +200,8 @@ Partial Public Class PasswordControl
             With PasswordItalicControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte + RichTextButtonWidth
-                Lefte = .Left
+                .Left = NextLeft + RichTextButtonWidth
+                NextLeft = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = RichTextButtonWidth
                 .Height = RichTextButtonHeight
@@ -234,8 +234,8 @@ Partial Public Class PasswordControl
             With PasswordUnderlineControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte + RichTextButtonWidth
-                Lefte = .Left
+                .Left = NextLeft + RichTextButtonWidth
+                NextLeft = .Left
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = RichTextButtonWidth
                 .Height = RichTextButtonHeight
@@ -268,10 +268,10 @@ Partial Public Class PasswordControl
             With PasswordFontControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte + 24 + 8
+                .Left = NextLeft + 24 + 8
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = 160
-                Lefte = .Left + .Width + 8
+                NextLeft = .Left + .Width + 8
                 .Tag = panelPos.ToString & "," & i.ToString & "," & currentGUID.ToString() & "," & currentFieldGUID.ToString()
                 ' DropDownList stops free text, so only a listed font family can be chosen.
                 .DropDownStyle = ComboBoxStyle.DropDownList
@@ -286,7 +286,7 @@ Partial Public Class PasswordControl
                     AddHandler .SelectedIndexChanged, AddressOf Me.PasswordFontControls_SelectedIndexChanged
                 End If
             End With
-            AddAvailibleFontFamiliesToComboBox(PasswordFontControls(j))
+            AddAvailableFontFamiliesToComboBox(PasswordFontControls(j))
 
 
             ' Font size textbox
@@ -303,10 +303,10 @@ Partial Public Class PasswordControl
             With PasswordSizeControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte
+                .Left = NextLeft
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = 40
-                Lefte = .Left + .Width
+                NextLeft = .Left + .Width
                 .Height = 24
                 .ForeColor = Color.Black
                 .BackColor = Color.White
@@ -338,10 +338,10 @@ Partial Public Class PasswordControl
             With PasswordColorControls(j)
                 .Parent = Me
                 .Anchor = AnchorStyles.None
-                .Left = Lefte
+                .Left = NextLeft
                 .Top = PasswordTextBoxControls(textBoxNr).Top + PasswordTextBoxControls(textBoxNr).Height
                 .Width = 24
-                Lefte = .Left + .Width
+                NextLeft = .Left + .Width
                 .Height = 24
                 .ForeColor = Color.White
                 .BackColor = Color.Black

@@ -16,7 +16,7 @@ Public Class PrintData
     Sub New(ByRef textToPrint As String)
         printText = textToPrint
     End Sub
-    Public Sub printButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Public Sub Print(ByVal sender As Object, ByVal e As EventArgs)
 
         Dim ae As System.Text.ASCIIEncoding = New System.Text.ASCIIEncoding
         ' Characters outside ASCII come out as '?' in the printed text.

@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class RecentList
 
-    Private Filename1 As String
+    Private ChosenFilename As String
 
     Public Sub New(ByVal ApplicationInformation As Information, ByVal AllRecent As String())
         MyBase.New()
@@ -22,13 +22,13 @@ Public Class RecentList
 
     Public ReadOnly Property Filename() As String
         Get
-            Return Filename1
+            Return ChosenFilename
         End Get
     End Property
 
     Private Sub butOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOk.Click, lstRecent.DoubleClick
         If lstRecent.SelectedItem Is Nothing Then Exit Sub
-        Filename1 = CStr(lstRecent.SelectedItem)
+        ChosenFilename = CStr(lstRecent.SelectedItem)
         Me.DialogResult = DialogResult.OK
     End Sub
 

@@ -21,7 +21,7 @@ Public Class StartPage
         AllRecent = AllRecentlyOpened
     End Sub
 
-    Private Filename1 As String
+    Private ChosenFilename As String
 
     Private PasswordDatabaseFolder As String
 
@@ -56,10 +56,10 @@ Public Class StartPage
 
     Public Property Filename() As String
         Get
-            Return Filename1
+            Return ChosenFilename
         End Get
         Set(ByVal Value As String)
-            Filename1 = Value
+            ChosenFilename = Value
         End Set
     End Property
 

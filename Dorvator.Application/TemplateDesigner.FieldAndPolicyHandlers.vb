@@ -358,10 +358,10 @@ Partial Public Class TemplateDesigner
     End Sub
 
     Private Sub butSaveAs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butSaveAs.Click
-        Dim butDlg As SaveFileDialog = New Windows.Forms.SaveFileDialog()
+        Dim SaveDialog As SaveFileDialog = New Windows.Forms.SaveFileDialog()
         Dim FileName As String
 
-        With butDlg
+        With SaveDialog
             ' This handler only records the chosen path in txtFile and writes no file, which is
             ' why OverwritePrompt is off.
             .InitialDirectory = FileSystem.UserAppProductPath + "\" + Res.GetString("MyPasswordTemplates")
@@ -410,7 +410,7 @@ Partial Public Class TemplateDesigner
 #End Region
 
 #Region " ------------------ Information Form Event Handlers ------------------ "
-    Private Function Tab1Validation() As Boolean
+    Private Function ValidateNameTab() As Boolean
 
         ' If you changed the template name by just typing it in and then clicking on Display, then lets clicking apply.
         If Not txtName.Text = "" And butApplyNameDesc.Enabled = True Then
@@ -443,7 +443,7 @@ Partial Public Class TemplateDesigner
 
     End Function
 
-    Private Function Tab3Validation() As Boolean
+    Private Function ValidateFieldsTab() As Boolean
         'If you haven't created any fields, tell the user they need to and show them where it is. And why.
         If lstCreated.Items.Count = 0 Then
             'Always disply the Fields tab so the user has the focus.
@@ -579,14 +579,14 @@ Partial Public Class TemplateDesigner
         ResumeLayout(False)
     End Sub
 
-    Private Sub RefreshFieldList(ByVal ReselectAfterRedresh As Boolean)
+    Private Sub RefreshFieldList(ByVal ReselectAfterRefresh As Boolean)
         Dim i As Integer
         Dim ReselectIndex As Integer
         Dim DisplayValue As String
 
         ' The index must be read before Items.Clear() wipes the selection. Only a single selection
         ' is restored, and -1 means restore nothing.
-        If ReselectAfterRedresh = True Then
+        If ReselectAfterRefresh = True Then
             If lstCreated.SelectedItems.Count = 1 Then
                 ReselectIndex = lstCreated.SelectedItems(0).Index
             Else
@@ -627,7 +627,7 @@ Partial Public Class TemplateDesigner
         cboPolicyType.Enabled = False
         butAdvanced.Enabled = False
         butDynamicPassword.Enabled = False
-        If ReselectAfterRedresh = True Then
+        If ReselectAfterRefresh = True Then
             If ReselectIndex <> -1 Then
                 lstCreated.Items(ReselectIndex).Selected = True
             End If

@@ -500,21 +500,21 @@ Partial Public Class TemplateDesigner
                 Me.txtName.Focus()
             Case 1
                 ' If validation fails, the navigation buttons keep their previous state.
-                If Me.Tab1Validation Then
+                If Me.ValidateNameTab Then
                     Me.butPrev.Enabled = True
                     Me.butNext.Enabled = True
                     Me.lstIcons.Focus()
                 End If
             Case 2
-                If Me.Tab1Validation Then
+                If Me.ValidateNameTab Then
                     Me.butPrev.Enabled = True
                     Me.butNext.Enabled = True
                     Me.lstIcons.Focus()
                 End If
 
             Case 3
-                If Me.Tab1Validation Then  ' Name/Desc
-                    If Me.Tab3Validation Then
+                If Me.ValidateNameTab Then  ' Name/Desc
+                    If Me.ValidateFieldsTab Then
                         Me.butPrev.Enabled = True
                         Me.butNext.Enabled = True
                     End If
@@ -523,8 +523,8 @@ Partial Public Class TemplateDesigner
             ' On the last tab the preview is rebuilt each time it is shown, and Next is
             ' disabled.
             Case 4
-                If Me.Tab1Validation Then  ' Name/Desc
-                    If Me.Tab3Validation Then  'Fields created
+                If Me.ValidateNameTab Then  ' Name/Desc
+                    If Me.ValidateFieldsTab Then  'Fields created
                         Me.butPrev.Enabled = True
                         Me.butNext.Enabled = False
 

@@ -277,11 +277,11 @@ Public Class WindowData
                 Dim Data2Write(ChunkedDataSize - 1) As Byte
                 Dim Data2Encrypt(ChunkedDataSize - 1) As Byte
                 If ChunkSize < ChunkedDataSize Then
-                    Dim MyLatinSpace(1) As Byte
+                    Dim SpaceBytes(1) As Byte
                     For j = 0 To ChunkedDataSize - 1 Step 2
-                        MyLatinSpace = ByteConverter.GetBytes(" ")
-                        Data2Encrypt(j) = MyLatinSpace(0)
-                        Data2Encrypt(j + 1) = MyLatinSpace(1)
+                        SpaceBytes = ByteConverter.GetBytes(" ")
+                        Data2Encrypt(j) = SpaceBytes(0)
+                        Data2Encrypt(j + 1) = SpaceBytes(1)
                     Next
                 End If
 

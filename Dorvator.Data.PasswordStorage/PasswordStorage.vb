@@ -311,14 +311,14 @@ Partial Public Class DataStorage
         Private Function Create256BitHash(ByVal InString As String) As Byte()
             Dim TextString As Byte()
             Dim Conv As System.Text.UnicodeEncoding
-            Dim SHHash256 As System.Security.Cryptography.SHA256Managed
+            Dim Sha256 As System.Security.Cryptography.SHA256Managed
             Dim ha As Byte()
 
             Conv = New System.Text.UnicodeEncoding()
 
             TextString = Conv.GetBytes(InString)
-            SHHash256 = New System.Security.Cryptography.SHA256Managed()
-            ha = SHHash256.ComputeHash(TextString)
+            Sha256 = New System.Security.Cryptography.SHA256Managed()
+            ha = Sha256.ComputeHash(TextString)
             Return ha
         End Function
 

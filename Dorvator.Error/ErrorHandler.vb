@@ -15,7 +15,7 @@ Public Class ErrorHandler
     Private Shared Resource As New Dorvator.Globalization.Language.Resource("Dorvator.Error", "Errors")
     Private Shared ErrorCounter As Integer = 0
     Private Const MaxAllowedErrors As Integer = 5
-    Private Const MaxAllowedErrorsEndThread As Integer = 100
+    Private Const MaxAllowedErrorsEndProcess As Integer = 100
 
 #Region " Raising One-way Errors "
 
@@ -105,7 +105,7 @@ Public Class ErrorHandler
             ' Clearing Err means a later call to ShowDialog() without an argument won't show the
             ' same error again.
             Err.Clear()
-        ElseIf ErrorCounter = MaxAllowedErrorsEndThread Then
+        ElseIf ErrorCounter = MaxAllowedErrorsEndProcess Then
             CloseProcess()
         End If
     End Sub
@@ -117,7 +117,7 @@ Public Class ErrorHandler
             Dim Dialog As New ErrorDialog(Err1)
             Dialog.ShowDialog()
             Err.Clear()
-        ElseIf ErrorCounter = MaxAllowedErrorsEndThread Then
+        ElseIf ErrorCounter = MaxAllowedErrorsEndProcess Then
             CloseProcess()
         End If
 
@@ -131,7 +131,7 @@ Public Class ErrorHandler
             Dim Dialog As New ErrorDialog(Err())
             Dialog.Show()
             Err.Clear()
-        ElseIf ErrorCounter = MaxAllowedErrorsEndThread Then
+        ElseIf ErrorCounter = MaxAllowedErrorsEndProcess Then
             CloseProcess()
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class ErrorHandler
             Dim Dialog As New ErrorDialog(Err1)
             Dialog.Show()
             Err.Clear()
-        ElseIf ErrorCounter = MaxAllowedErrorsEndThread Then
+        ElseIf ErrorCounter = MaxAllowedErrorsEndProcess Then
             CloseProcess()
         End If
     End Sub

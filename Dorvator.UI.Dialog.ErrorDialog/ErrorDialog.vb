@@ -99,10 +99,10 @@ Public Class ErrorDialog
             If Save.ShowDialog = DialogResult.OK Then
                 FileStream = Save.OpenFile()
                 If Not FileStream Is Nothing Then
-                    Dim UniCode As New System.Text.UTF8Encoding
+                    Dim Utf8 As New System.Text.UTF8Encoding
                     ' GetBytes writes no byte-order mark. The labels' captions are written into
                     ' the file as shown on screen.
-                    Dim FileBytes() As Byte = UniCode.GetBytes(gbErrDescription.Text & ": " & vbCrLf & txtErrDescription.Text & vbCrLf & vbCrLf & lblErrNumber2.Text & " " & lblErrNumber.Text & vbCrLf & lblErrSource2.Text & " " & lblErrSource.Text & vbCrLf & lblDate2.Text & " " & lblDate.Text)
+                    Dim FileBytes() As Byte = Utf8.GetBytes(gbErrDescription.Text & ": " & vbCrLf & txtErrDescription.Text & vbCrLf & vbCrLf & lblErrNumber2.Text & " " & lblErrNumber.Text & vbCrLf & lblErrSource2.Text & " " & lblErrSource.Text & vbCrLf & lblDate2.Text & " " & lblDate.Text)
                     Try
                         FileStream.Write(FileBytes, 0, FileBytes.Length)
                     Finally

@@ -60,7 +60,7 @@ Public Class QuestionDialog
     End Sub
 
     ' adjusts the top of the panel
-    Private Sub InformationDialog_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub QuestionDialog_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Me.SuspendLayout()
         'adjust panTitle.width
         'adjust width of panel index 0(title panel) to width of form - lblTitlePadding.width - pbLeft.width - 8

@@ -394,11 +394,11 @@ Public Class Options
 
             ' "Intro" reuses the InformationDialog icon. A Type outside these five adds no list
             ' item, which shifts item indices against panel indices.
-            Case "Form" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageIistEnum.Form)
-            Case "QuestionDialog" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageIistEnum.QuestionDialog)
-            Case "InformationDialog" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageIistEnum.InformationDialog)
-            Case "Control" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageIistEnum.Control)
-            Case "Intro" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageIistEnum.InformationDialog)
+            Case "Form" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageListEnum.Form)
+            Case "QuestionDialog" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageListEnum.QuestionDialog)
+            Case "InformationDialog" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageListEnum.InformationDialog)
+            Case "Control" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageListEnum.Control)
+            Case "Intro" : item = lstObjects.Items.Add(CurrentOptionHandler.Name, IconImageListEnum.InformationDialog)
 
         End Select
 
@@ -660,7 +660,7 @@ Public Class Options
     ''' These values are image indexes into IconImageIist, so they must follow the order of images
     ''' in that list.
     ''' </summary>
-    Private Enum IconImageIistEnum
+    Private Enum IconImageListEnum
         Form = 0
         QuestionDialog = 1
         InformationDialog = 2

@@ -102,8 +102,8 @@ Partial Public Class SendSupportTicket
             Req.ContentLength = System.Text.Encoding.UTF8.GetByteCount(strParam)
             Req.ContentType = "application/x-www-form-urlencoded"
 
-            Using Vrit As New StreamWriter(Req.GetRequestStream())
-                Vrit.Write(strParam)
+            Using Writer As New StreamWriter(Req.GetRequestStream())
+                Writer.Write(strParam)
             End Using
 
             Dim Resp As HttpWebResponse = Req.GetResponse()
@@ -115,16 +115,16 @@ Partial Public Class SendSupportTicket
                 Exit Sub
             End If
 
-            Dim ConnectMsg As String = Nothing
+            Dim ReplyText As String = Nothing
             Try
                 Using str As New StreamReader(Resp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    ConnectMsg = str.ReadToEnd()
+                    ReplyText = str.ReadToEnd()
                 End Using
             Finally
                 Resp.Close()
             End Try
 
-            MsgBox(ConnectMsg, MsgBoxStyle.Information, "")
+            MsgBox(ReplyText, MsgBoxStyle.Information, "")
 
             Me.Close()
 

@@ -365,7 +365,7 @@ Public Class Utilities
       End Function
 
       'Simple function to add all the FontFamilies to any Combo
-      Public Shared Sub AddAvailibleFontFamiliesToComboBox(ByRef Combo As ComboBox)
+      Public Shared Sub AddAvailableFontFamiliesToComboBox(ByRef Combo As ComboBox)
          Dim llNames As Integer, intCount As Integer
          ' get the LCID of the current culture
          llNames = System.Threading.Thread.CurrentThread().CurrentCulture.LCID
