@@ -194,7 +194,6 @@ Public Class TVClass
         Dim CurrentNodeGUID, TreeviewNodeGUID As Guid
         Dim TreeViewNode As Windows.Forms.TreeNode
         Dim FoundNode As Xml.XmlNode
-        Dim AddCounter As Guid
         'loop through nodes
         LocalNodeList = oNode.SelectNodes("Row[@RowType='" & PasswordStorage.RowType.DataSheet & "' or @RowType='" & PasswordStorage.RowType.Folder & "' or @RowType='" & PasswordStorage.RowType.Trashcan & "']")
         For I = 0 To LocalNodeList.Count - 1 'loop through the childnodes
@@ -203,8 +202,7 @@ Public Class TVClass
             NodeRowType = LocalNodeList.Item(I).Attributes.GetNamedItem("RowType").Value
             ' The GUID attribute must be in a valid Guid format. New Guid throws a
             ' FormatException otherwise, and Draw does not catch it.
-            AddCounter = New Guid(LocalNodeList.Item(I).Attributes.GetNamedItem("GUID").Value)
-            CurrentNodeGUID = AddCounter
+            CurrentNodeGUID = New Guid(LocalNodeList.Item(I).Attributes.GetNamedItem("GUID").Value)
             NodeName = DataStorage.Name(CurrentCultureName, CurrentNodeGUID)
             If NodeRowType <> PasswordStorage.RowType.DataSheet Then '<test is for the data node so we do not add that node to the treeview
                 If Not (TVParentNode Is Nothing) Then
@@ -264,7 +262,6 @@ Public Class TVClass
 
     Public Sub RefreshTreeview()
         Dim XMLRootNode As Xml.XmlNode
-        Dim Counter As Integer
         TVGfx.SuspendLayout()
         ' While this flag is True, the tree and list event handlers return at once. Removing
         ' and redrawing nodes, calling Expand and setting SelectedNode would otherwise fire
@@ -1129,8 +1126,7 @@ Public Class TVClass
 
                 For Each CurrentRowXMLNode In DataStorage.AllPasswordFields(CurrentGUID)
                     CurrentRowGuid = New Guid(CurrentRowXMLNode.Attributes.GetNamedItem("GUID").Value)
-                    Dim StrippedTemplateGUID As Guid = New Guid(CurrentRowXMLNode.Attributes.GetNamedItem("TemplateFieldGUID").Value)
-                    Dim TemplateFieldGUID As Guid = StrippedTemplateGUID
+                    Dim TemplateFieldGUID As Guid = New Guid(CurrentRowXMLNode.Attributes.GetNamedItem("TemplateFieldGUID").Value)
                     ReDim Preserve lblCollection(lblCollection.Length - 1)
                     IconCounter = lblCollection.Length - 1
                     lblCollection(IconCounter) = New Windows.Forms.Label

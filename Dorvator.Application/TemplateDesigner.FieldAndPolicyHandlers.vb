@@ -657,7 +657,7 @@ Partial Public Class TemplateDesigner
                 LVItemCollection = lstPasswordFields.Items
                 ' i counts password fields only, so it is a position in lstPasswordFields and not
                 ' in lstCreated.
-                LVItemCollection.Add(DataStorage.Fields.GetPasswordFieldName(TemplateGUID, i, CStr(CStr(cboLanguage.SelectedValue))))
+                LVItemCollection.Add(DataStorage.Fields.GetPasswordFieldName(TemplateGUID, i, CStr(cboLanguage.SelectedValue)))
                 LVItemCollection.Item(i).SubItems.Add(CStr(DataStorage.Fields.GetMinimumNumberOfCharacters(TemplateGUID, i)))
                 LVItemCollection.Item(i).SubItems.Add(CStr(DataStorage.Fields.GetMaximumNumberOfCharacters(TemplateGUID, i)))
                 Index = CInt(DataStorage.Fields.GetPolicyType(TemplateGUID, i))

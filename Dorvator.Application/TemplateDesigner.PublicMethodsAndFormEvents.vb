@@ -70,7 +70,6 @@ Partial Public Class TemplateDesigner
         End Try
 
         ' generate random GUID for templates
-        TemplateGUID = Nothing
         TemplateGUID = System.Guid.NewGuid
 
         ' give fields in template new GUIDs

@@ -373,10 +373,10 @@ Public Class TemplateList
             If Height + Top > Screen.PrimaryScreen.WorkingArea.Height Then Height = Screen.PrimaryScreen.WorkingArea.Height - Top
 
             'Set options
-            Me.Top = CInt(Top)
-            Me.Left = CInt(Left)
-            Me.Width = CInt(Width)
-            Me.Height = CInt(Height)
+            Me.Top = Top
+            Me.Left = Left
+            Me.Width = Width
+            Me.Height = Height
         Catch x As Exception
             ErrorHandler.ShowDialog()
             Me.Close()

@@ -17,7 +17,7 @@ Partial Public Class DataStorage
             ' Adds a new field to the database
             Public Function AddRow(ByVal ParentGUID As Guid, ByVal Name As String, ByVal Description As String, ByVal FieldType As FieldType, _
                                     ByVal MinimumNumberOfChars As Integer, ByVal MaximumNumberOfChars As Integer, ByVal PolicyType As PolicyType, ByVal CultureName As String) As Guid
-                Dim FieldGUID As New Guid
+                Dim FieldGUID As Guid
                 FieldGUID = Guid.NewGuid
 
                 Dim RowNode As XmlNode = xmldoc.CreateNode(XmlNodeType.Element, "Row", "")
@@ -421,8 +421,7 @@ Partial Public Class DataStorage
             End Sub
 
             Public Function GetFieldForeColor(ByVal ParentGUID As Guid, ByVal Index As Integer) As Drawing.Color
-                Dim ReturnColor As New Drawing.Color
-                GetFieldForeColor = ReturnColor.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("ForeColor").Value))
+                GetFieldForeColor = Drawing.Color.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("ForeColor").Value))
             End Function
 
             Public Sub SetFieldForeColor(ByVal ParentGUID As Guid, ByVal Index As Integer, ByRef Value As Drawing.Color)
@@ -430,8 +429,7 @@ Partial Public Class DataStorage
             End Sub
 
             Public Function GetFieldBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer) As Drawing.Color
-                Dim ReturnColor As New Drawing.Color
-                GetFieldBackColor = ReturnColor.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("BackColor").Value))
+                GetFieldBackColor = Drawing.Color.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("BackColor").Value))
             End Function
 
             Public Sub SetFieldBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer, ByRef Value As Drawing.Color)
@@ -439,8 +437,7 @@ Partial Public Class DataStorage
             End Sub
 
             Public Function GetFieldPanelBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer) As Drawing.Color
-                Dim ReturnColor As New Drawing.Color
-                GetFieldPanelBackColor = ReturnColor.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("PanelBackColor").Value))
+                GetFieldPanelBackColor = Drawing.Color.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("PanelBackColor").Value))
             End Function
 
             Public Sub SetFieldPanelBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer, ByRef Value As Drawing.Color)
@@ -484,8 +481,7 @@ Partial Public Class DataStorage
             End Sub
 
             Public Function GetFieldInputForeColor(ByVal ParentGUID As Guid, ByVal Index As Integer) As Drawing.Color
-                Dim ReturnColor As New Drawing.Color
-                GetFieldInputForeColor = ReturnColor.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("ForeInputColor").Value))
+                GetFieldInputForeColor = Drawing.Color.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("ForeInputColor").Value))
             End Function
 
             Public Sub SetFieldInputForeColor(ByVal ParentGUID As Guid, ByVal Index As Integer, ByRef Value As Drawing.Color)
@@ -493,8 +489,7 @@ Partial Public Class DataStorage
             End Sub
 
             Public Function GetFieldInputBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer) As Drawing.Color
-                Dim ReturnColor As New Drawing.Color
-                GetFieldInputBackColor = ReturnColor.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("InputBackColor").Value))
+                GetFieldInputBackColor = Drawing.Color.FromArgb(CInt(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("InputBackColor").Value))
             End Function
 
             Public Sub SetFieldInputBackColor(ByVal ParentGUID As Guid, ByVal Index As Integer, ByRef Value As Drawing.Color)
@@ -556,14 +551,14 @@ Partial Public Class DataStorage
             Public Function GetFieldType(ByVal ParentGUID As Guid, ByVal Index As Integer) As FieldType
                 Dim FieldTypeVal As String
 
-                FieldTypeVal = CStr(AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("Type").Value)
+                FieldTypeVal = AllFields(ParentGUID).Item(Index).Attributes.GetNamedItem("Type").Value
                 GetFieldType = CInt(FieldTypeVal)
             End Function
 
             Public Function GetFieldType(ByVal TemplateFieldGUID As Guid) As FieldType
                 Dim FieldTypeVal As String
 
-                FieldTypeVal = CStr(xmldoc.SelectSingleNode("/Root/Row/Row[@GUID='" & TemplateFieldGUID.ToString & "']").Attributes.GetNamedItem("Type").Value)
+                FieldTypeVal = xmldoc.SelectSingleNode("/Root/Row/Row[@GUID='" & TemplateFieldGUID.ToString & "']").Attributes.GetNamedItem("Type").Value
                 GetFieldType = CInt(FieldTypeVal)
             End Function
 

@@ -47,9 +47,8 @@ Partial Public Class DataStorage
             Dim DoFolder As Guid
 
             ' Create Trashcan folder row
-            Dim RowNode As XmlNode = XMLdoc.CreateNode(XmlNodeType.Element, "Row", "")
+            Dim RowNode As XmlNode
             Dim TrashcanGUID As Guid
-            TrashcanGUID = Nothing
             TrashcanGUID = Guid.NewGuid
             RowNode = XMLdoc.CreateNode(XmlNodeType.Element, "Row", "")
 
@@ -302,7 +301,6 @@ Partial Public Class DataStorage
 
         Private Sub CreateKey()
             Dim Key As Guid
-            Key = Nothing
             Key = Guid.NewGuid()
             KeyAsByteArr = Create256BitHash(Key.ToString())
         End Sub
@@ -533,7 +531,6 @@ Partial Public Class DataStorage
             Dim SubNodeCollection As XmlNodeList
             SubNodeCollection = OutRootXMLNode.SelectNodes("//*")
             For i = 0 To SubNodeCollection.Count - 1
-                NewGUID = Nothing
                 NewGUID = Guid.NewGuid()
                 nodechild = SubNodeCollection.Item(i)
                 nodechild.Attributes.GetNamedItem("GUID").Value = NewGUID.ToString
@@ -759,7 +756,6 @@ Partial Public Class DataStorage
             Dim attrNode As XmlNode
             Dim RowNode As XmlNode
 
-            FolderGUID = Nothing
             FolderGUID = Guid.NewGuid
 
             ' Create new row node
@@ -903,7 +899,6 @@ Partial Public Class DataStorage
                 newFieldRow = XMLdoc.CreateNode(XmlNodeType.Element, "Row", "")
 
                 ' Create GUIDs of new node
-                FieldRowGUID = Nothing
                 FieldRowGUID = Guid.NewGuid
 
                 ' Create Field ID of fieldData
