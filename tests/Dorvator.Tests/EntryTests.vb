@@ -133,7 +133,8 @@ Public Class EntryTests
     Public Sub PrintSendsTheEntryToThePrinter()
         Dim Printed As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim Before As String() = If(Directory.Exists(Printed), Directory.GetFiles(Printed), {})
-        Dim Value As String = "print" & Guid.NewGuid().ToString("N").Substring(0, 8)
+        ' No "f" in it: the PDF sets "ff" as one ligature glyph, which the text extraction misreads.
+        Dim Value As String = "print" & Guid.NewGuid().ToString("N").Substring(0, 8).Replace("f", "x")
         ' Notes that reach the lower part of the page: every line is printed.
         Dim Lines As String() = Enumerable.Range(1, 24).Select(Function(i) Value & "-" & i.ToString("00")).ToArray()
         Using App As Running = NewDatabase()
