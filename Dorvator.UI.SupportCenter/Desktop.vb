@@ -34,14 +34,7 @@ Public Class Desktop
                 Exit Sub
             End If
             ' The body is decoded as ISO-8859-1 whatever the response headers say.
-            Dim Response As String = Nothing
-            Try
-                Using GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    Response = GetTicketsReader.ReadToEnd()
-                End Using
-            Finally
-                GetTicketsResp.Close()
-            End Try
+            Dim Response As String = ReadAndClose(GetTicketsResp)
             XMLdoc.LoadXml(Response)
             Dim TicketNodes As XmlNodeList = XMLdoc.SelectNodes("//row")
             lstTickets.Items.Clear()
@@ -166,14 +159,7 @@ Public Class Desktop
                     ' False, the same as no unread tickets.
                     Exit Property
                 End If
-                Dim Response As String = Nothing
-                Try
-                    Using GetTicketsReader As StreamReader = New StreamReader(GetTicketsResp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                        Response = GetTicketsReader.ReadToEnd()
-                    End Using
-                Finally
-                    GetTicketsResp.Close()
-                End Try
+                Dim Response As String = ReadAndClose(GetTicketsResp)
                 XMLdoc.LoadXml(Response)
                 Dim TicketNodes As XmlNodeList = XMLdoc.SelectNodes("//row")
                 For Each Ticket As XmlNode In TicketNodes

@@ -110,14 +110,7 @@ Public Class ReplyToSupportTicket
             End If
 
             'read the response
-            Dim strResult As String = ""
-            Try
-                Using oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    strResult = oStreamReader.ReadToEnd()
-                End Using
-            Finally
-                objResponse.Close()
-            End Try
+            Dim strResult As String = ReadAndClose(objResponse)
             MsgBox(strResult, MsgBoxStyle.Information, "")
 
             Me.Close()
@@ -159,13 +152,7 @@ Public Class ReplyToSupportTicket
             End If
 
             'read the response
-            Try
-                Using oStreamReader As New StreamReader(objResponse.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    strTicket = oStreamReader.ReadToEnd()
-                End Using
-            Finally
-                objResponse.Close()
-            End Try
+            strTicket = ReadAndClose(objResponse)
 
             xmlDoc.LoadXml(strTicket)
             ' Only the first row is read; a missing row or attribute throws and is reported as a

@@ -115,14 +115,7 @@ Partial Public Class SendSupportTicket
                 Exit Sub
             End If
 
-            Dim ReplyText As String = Nothing
-            Try
-                Using str As New StreamReader(Resp.GetResponseStream, System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    ReplyText = str.ReadToEnd()
-                End Using
-            Finally
-                Resp.Close()
-            End Try
+            Dim ReplyText As String = ReadAndClose(Resp)
 
             MsgBox(ReplyText, MsgBoxStyle.Information, "")
 

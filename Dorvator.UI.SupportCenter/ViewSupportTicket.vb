@@ -64,14 +64,7 @@ Public Class ViewSupportTicket
                 response.Close()
                 Exit Sub
             End If
-            Dim xmlString As String = Nothing
-            Try
-                Using DataReader As New StreamReader(response.GetResponseStream(), System.Text.Encoding.GetEncoding("iso-8859-1"))
-                    xmlString = DataReader.ReadToEnd
-                End Using
-            Finally
-                response.Close()
-            End Try
+            Dim xmlString As String = ReadAndClose(response)
 
             xml.LoadXml(xmlString)
 
