@@ -67,7 +67,10 @@ Public Class WindowData
         Dim n As Integer
         Dim IsPasswordWrong As Boolean = False
 
-        If IsNew Then Return True
+        If IsNew Then
+            IsLocked = False
+            Return True
+        End If
 
         Do
             Dim Dialog As New Login(File, IsNew, IsPasswordWrong, True)
@@ -174,8 +177,7 @@ Public Class WindowData
 
                 If .ShowDialog() = DialogResult.OK Then
                     File = Dialog.FileName
-                    SaveEncryptedDataStorage(FileMode.Create, keyAsByteArr)
-                    IsNew = False
+                    If SaveEncryptedDataStorage(FileMode.Create, keyAsByteArr) Then IsNew = False
                 End If
             End With
         Catch E As Exception

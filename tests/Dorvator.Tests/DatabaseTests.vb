@@ -17,6 +17,14 @@ Public Class DatabaseTests
             App.Main.mnuNewDatabase.PerformClick()
             Assert.Equal({"Trash", "My database"}, Names(App.Main.treeViewGfx.Nodes))
 
+            ' A first save that can't be written leaves the database new, so the next one asks again.
+            App.Dialogs.Answer(Of NewPasswordDialog)(Sub(d)
+                                                          d.txtNew.Text = "Secret1"
+                                                          d.txtConfirm.Text = "Secret1"
+                                                          d.butOk.PerformClick()
+                                                      End Sub).File("/proc/Safe.pdb").Message(DialogResult.OK)
+            App.Main.mnuSave.PerformClick()
+
             ' A mismatch is told, and the dialog stays for a second try.
             Dim File1 As String = Path.Combine(Running.NewFolder(), "Safe.pdb")
             App.Dialogs.Answer(Of NewPasswordDialog)(Sub(d)
@@ -28,7 +36,7 @@ Public Class DatabaseTests
                                                       End Sub).Message(DialogResult.OK).File(File1)
             App.Main.mnuSave.PerformClick()
             Assert.True(App.Dialogs.Done)
-            Assert.Single(App.Dialogs.Messages)
+            Assert.Equal(2, App.Dialogs.Messages.Count)
             Assert.True(File.Exists(File1))
             ' The progress dialog shown while saving leaves the window usable.
             Assert.True(App.Main.Enabled)
@@ -108,6 +116,19 @@ Public Class DatabaseTests
     <Fact>
     Public Sub LockdownHidesTheDatabaseUntilItsPasswordIsGiven()
         Using App As New Running()
+            ' A new database has no password: restored, it is back at once, and once saved it is not
+            ' locked, so coming back to it from another asks nothing.
+            App.Main.mnuNewDatabase.PerformClick()
+            App.Main.mnuActionLockdown.PerformClick()
+            App.Main.WindowState = FormWindowState.Normal
+            App.Main.Width += 10
+            Save(App, "New1")
+            App.Main.mnuNewDatabase.PerformClick()
+            Raise(App.Main.mnuDatabases, "OnPopup", EventArgs.Empty)
+            App.Main.mnuDatabases.MenuItems(0).PerformClick()
+            Assert.True(App.Dialogs.Done)
+            Assert.Equal({"Trash", "My database"}, Names(App.Main.treeViewGfx.Nodes))
+
             SaveNew(App, "Lock1")
             App.Main.mnuActionLockdown.PerformClick()
             Assert.Empty(App.Main.treeViewGfx.Nodes)
