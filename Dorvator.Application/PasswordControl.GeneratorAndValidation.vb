@@ -57,7 +57,7 @@ Partial Public Class PasswordControl
                     ' pass of the For loop, so the count restarts for every character.
                     Dim Tries As Integer = &H2710 'Try this many times to generate a word not included in the word list
                     Dim P As String
-                    Dim N2, GetCharacterPolicyTypeByPolicyIndex As Integer
+                    Dim N2, GetCharacterPolicyTypeByPolicyIndex, GeneralPolicyIndex As Integer
                     Dim CharacterPolicyTypeByCharacterIndex, CharacterPolicyTypeByPolicyIndex, IndexedCharacterPolicyType As PasswordStorage.Field.CharacterPolicyType
                     Dim UsesGeneralPolicy As Boolean
                     Dim SpecifiedCharacters As String
@@ -75,6 +75,7 @@ Partial Public Class PasswordControl
                             N2 = DataStorage.Fields.GetCharacterIndexByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             If N2 = -1 Then
                                 CharacterPolicyTypeByCharacterIndex = IndexedCharacterPolicyType 'Get general policy
+                                GeneralPolicyIndex = GetCharacterPolicyTypeByPolicyIndex
                             Else
                                 If N2 - 1 = N Then
                                     CharacterPolicyTypeByPolicyIndex = IndexedCharacterPolicyType 'Get character specific policy
@@ -102,9 +103,9 @@ Partial Public Class PasswordControl
                             P = P & Character
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters
                             If UsesGeneralPolicy Then 'General policy, has no conditions
-                                ' For a general policy, the characters are read from policy index
-                                ' 0.
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, 0)
+                                ' For a general policy, the characters are read from that policy's
+                                ' index.
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GeneralPolicyIndex)
                             Else 'Character specific policy, may have condition
                                 SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             End If
@@ -156,7 +157,7 @@ Partial Public Class PasswordControl
                             P = P & Character
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterMustBeOneOfTheseSpecifiedCharacters
                             If UsesGeneralPolicy Then 'General policy, has no conditions
-                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, 0)
+                                SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GeneralPolicyIndex)
                             Else 'Character specific policy, may have condition
                                 SpecifiedCharacters = DataStorage.Fields.GetSpecifiedCharactersByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             End If
@@ -271,7 +272,7 @@ Partial Public Class PasswordControl
                     Dim CurrentCharacter As Char = CurrentValue.Substring(Position, 1)
                     Select Case PolicyType
                     Case PasswordStorage.Field.PolicyType.AdvancedPolicies
-                        Dim GetCharacterPolicyTypeByPolicyIndex, GetCharacterIndexByPolicyIndex As Integer
+                        Dim GetCharacterPolicyTypeByPolicyIndex, GetCharacterIndexByPolicyIndex, GeneralPolicyIndex As Integer
                         Dim CharacterPolicyTypeByCharacterIndex, CharacterPolicyTypeByPolicyIndex, IndexedCharacterPolicyType As PasswordStorage.Field.CharacterPolicyType
                         Dim SpecifiedCharacters As String
                         CharacterPolicyTypeByCharacterIndex = PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
@@ -283,6 +284,7 @@ Partial Public Class PasswordControl
                             GetCharacterIndexByPolicyIndex = DataStorage.Fields.GetCharacterIndexByPolicyIndex(TemplateFieldGuid, GetCharacterPolicyTypeByPolicyIndex)
                             If GetCharacterIndexByPolicyIndex = -1 Then
                                 CharacterPolicyTypeByCharacterIndex = IndexedCharacterPolicyType 'Get general policy
+                                GeneralPolicyIndex = GetCharacterPolicyTypeByPolicyIndex
                             Else
                                 If GetCharacterIndexByPolicyIndex - 1 = Position Then
                                     CharacterPolicyTypeByPolicyIndex = IndexedCharacterPolicyType 'Get character specific policy
@@ -291,9 +293,9 @@ Partial Public Class PasswordControl
                             End If
                         Next
                         ' With no position-specific match this falls back to the last general
-                        ' policy, or Any if there was none. Its characters are read from policy
-                        ' index 0, as the generator reads them.
-                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex : GetCharacterPolicyTypeByPolicyIndex = 0
+                        ' policy, or Any if there was none. Its characters are read from that
+                        ' policy's index, as the generator reads them.
+                        If CharacterPolicyTypeByPolicyIndex = PasswordStorage.Field.CharacterPolicyType.Undefined Then CharacterPolicyTypeByPolicyIndex = CharacterPolicyTypeByCharacterIndex : GetCharacterPolicyTypeByPolicyIndex = GeneralPolicyIndex
                         Select Case CharacterPolicyTypeByPolicyIndex
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanBeAnything
                         Case PasswordStorage.Field.CharacterPolicyType.CharacterCanNotBeOneOfTheseSpecifiedCharacters

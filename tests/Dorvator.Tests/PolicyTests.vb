@@ -10,12 +10,14 @@ Imports CharPolicy = Dorvator.Data.DataStorage.PasswordStorage.Field.CharacterPo
 Public Class PolicyTests
     ''' <summary>
     ''' An entry of a template with one password field of the given policy and length; Rule may
-    ''' add character policies (-1 is the general one, n the nth character) or a banned word.
+    ''' add character policies (-1 is the general one, n the nth character) or a banned word;
+    ''' DigitFirst stores a rule that character 1 is a digit ahead of it.
     ''' </summary>
-    Private Shared Function Sheet(ByVal Type As Policy, ByVal Min As Integer, ByVal Max As Integer, ByVal Rule As CharPolicy, ByVal Index As Integer, ByVal Chars As String, Optional ByVal Banned As String = Nothing) As PasswordForm
+    Private Shared Function Sheet(ByVal Type As Policy, ByVal Min As Integer, ByVal Max As Integer, ByVal Rule As CharPolicy, ByVal Index As Integer, ByVal Chars As String, Optional ByVal Banned As String = Nothing, Optional ByVal DigitFirst As Boolean = False) As PasswordForm
         Dim DS As New PasswordStorage
         Dim TemplateGuid As Guid = DS.AddTemplateRow()
         DS.Fields.AddRow(TemplateGuid, "Password", "", PasswordStorage.FieldType.Password, Min, Max, Type, "")
+        If DigitFirst Then DS.Fields.AddPolicy(TemplateGuid, 0, CharPolicy.CharacterMustBeDigit, 1)
         If Rule <> CharPolicy.Undefined Then DS.Fields.AddPolicy(TemplateGuid, 0, Rule, Index, Chars)
         If Banned IsNot Nothing Then DS.Fields.AddIllegalWord(TemplateGuid, 0, Banned)
         Dim Form As New PasswordForm(AppInfo, DS, Entry(DS, TemplateGuid), False)
@@ -45,7 +47,8 @@ Public Class PolicyTests
         End Using
     End Sub
 
-    ''' <summary>Each character policy, as the general rule and as the rule of character 2 only.</summary>
+    ''' <summary>Each character policy, as the general rule (also when stored after the rule of
+    ''' character 1) and as the rule of character 2 only.</summary>
     <Theory>
     <InlineData(CharPolicy.CharacterMustBeDigit, "[0-9]")>
     <InlineData(CharPolicy.CharacterMustBeLetter, "[A-Za-z]")>
@@ -57,9 +60,11 @@ Public Class PolicyTests
     <InlineData(CharPolicy.CharacterCanBeAnything, "[!-}]")>
     Public Sub GeneratedPasswordKeepsEachCharacterPolicy(ByVal Rule As CharPolicy, ByVal Character As String)
         Using General As PasswordForm = Sheet(Policy.AdvancedPolicies, 10, 10, Rule, -1, "x#7"),
+              Behind As PasswordForm = Sheet(Policy.AdvancedPolicies, 10, 10, Rule, -1, "x#7", DigitFirst:=True),
               Second As PasswordForm = Sheet(Policy.AdvancedPolicies, 10, 10, Rule, 2, "x#7")
             For Round As Integer = 1 To 20
                 Assert.Matches("^" & Character & "{10}$", Generated(General))
+                Assert.Matches("^[0-9]" & Character & "{9}$", Generated(Behind))
                 Assert.Matches("^[!-}]" & Character & "[!-}]{8}$", Generated(Second))
             Next
         End Using
@@ -83,8 +88,9 @@ Public Class PolicyTests
     <InlineData(Policy.AdvancedPolicies, 1, 9, CharPolicy.CharacterMustBeDigit, 2, "", "ab1", "The character at position 2 must be a digit.")>
     <InlineData(Policy.AdvancedPolicies, 1, 9, CharPolicy.CharacterMustBeOneOfTheseSpecifiedCharacters, -1, "ab", "abc", "The character at position 3 must be one of these characters: ab")>
     <InlineData(Policy.AdvancedPolicies, 1, 9, CharPolicy.CharacterCanNotBeOneOfTheseSpecifiedCharacters, -1, "c", "abc", "The character at position 3 must not be one of these characters: c")>
-    Public Sub OkNamesTheBrokenRuleAndKeepsTheSheetOpen(ByVal Type As Policy, ByVal Min As Integer, ByVal Max As Integer, ByVal Rule As CharPolicy, ByVal Index As Integer, ByVal Chars As String, ByVal Value As String, ByVal Message As String)
-        Using Form As PasswordForm = Sheet(Type, Min, Max, Rule, Index, Chars), Answers As New Dialogs
+    <InlineData(Policy.AdvancedPolicies, 1, 9, CharPolicy.CharacterMustBeOneOfTheseSpecifiedCharacters, -1, "ab", "1ac", "The character at position 3 must be one of these characters: ab", True)>
+    Public Sub OkNamesTheBrokenRuleAndKeepsTheSheetOpen(ByVal Type As Policy, ByVal Min As Integer, ByVal Max As Integer, ByVal Rule As CharPolicy, ByVal Index As Integer, ByVal Chars As String, ByVal Value As String, ByVal Message As String, Optional ByVal DigitFirst As Boolean = False)
+        Using Form As PasswordForm = Sheet(Type, Min, Max, Rule, Index, Chars, DigitFirst:=DigitFirst), Answers As New Dialogs
             Jobs.Boxes(Form.PasswordControl1).Single().Text = Value
             Answers.Message(DialogResult.OK)
             Form.butOk.PerformClick()
