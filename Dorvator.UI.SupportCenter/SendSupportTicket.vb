@@ -97,7 +97,7 @@ Partial Public Class SendSupportTicket
             strParam = "Culture=" & System.Threading.Thread.CurrentThread.CurrentCulture.ToString & _
                         "&Product=" & AppInfo.Name.Replace(" ", "%20") & _
                         "&Version=" & License.Version & _
-                        "&new=1" & "&guid=" & License.LicenseKey & "&dialog=" & Replace
+                        If(IsNew, "&new=1", "") & "&guid=" & License.LicenseKey & "&dialog=" & Replace
 
             Req.ContentLength = System.Text.Encoding.UTF8.GetByteCount(strParam)
             Req.ContentType = "application/x-www-form-urlencoded"

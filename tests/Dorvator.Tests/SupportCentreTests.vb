@@ -35,6 +35,14 @@ Public Class SupportCentreTests
             Assert.Equal(2, Icon)
             Assert.Equal(Text, Shown)
             Assert.Equal("Support ticket (unresolved)", Title)
+
+            ' Opened to follow up a ticket, the dialog sends a reply, not a new ticket.
+            App.Dialogs.Answer(Of SendSupportTicket)(Sub(d)
+                                                               d.txtDescription.Text = "More"
+                                                               d.butOk.PerformClick()
+                                                           End Sub).Message(DialogResult.OK)
+            Call New SendSupportTicket(AppInfo, False).ShowDialog()
+            Assert.StartsWith("Your reply has been received.", App.Dialogs.Messages.Last())
         End Using
     End Sub
 
