@@ -493,7 +493,7 @@ Public Class TVClass
         Dim LevelCounter As Integer = 0
 
         CurrentGUID = oTVNode.Tag
-        ParentNode = DataStorage.TemplateRow(CurrentGUID)
+        ParentNode = DataStorage.GetRowNode(CurrentGUID)
         Do
             LevelCounter = LevelCounter + 1
             ParentNode = ParentNode.ParentNode
