@@ -23,8 +23,10 @@ Private XMLdoc As XmlDocument
     Default Public Property Attribute(ByVal attributeName As String) As String
         Get
             ' Before LoadNew this returns Nothing; the root must be named row.
+            ' A missing attribute returns Nothing as well.
             If Me.IsLoaded Then
-                Return XMLdoc.SelectSingleNode("/row").Attributes.GetNamedItem(attributeName).Value
+                Dim attrNode As XmlNode = XMLdoc.SelectSingleNode("/row").Attributes.GetNamedItem(attributeName)
+                If Not attrNode Is Nothing Then Return attrNode.Value
             End If
         End Get
         Set(ByVal Value As String)
